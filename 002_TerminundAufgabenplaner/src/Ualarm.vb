@@ -1,0 +1,3 @@
+Public Class ualarm
+
+End Class
