@@ -22,6 +22,26 @@ Partial Public Class MDIForm
 
     Public WithEvents Synprüfer As Prüfer
 
+    ' Synchron schaltet den Countdown und die Timer des Prüfers; vor dem Laden gibt es ihn noch nicht.
+    Private Property SZaehler As Integer
+        Get
+            Return If(Synprüfer Is Nothing, 0, Synprüfer.SZaehler)
+        End Get
+        Set(value As Integer)
+            If Synprüfer IsNot Nothing Then Synprüfer.SZaehler = value
+        End Set
+    End Property
+    Private ReadOnly Property SynchTim As Timer
+        Get
+            Return If(Synprüfer Is Nothing, New Timer, Synprüfer.SynchTim)
+        End Get
+    End Property
+    Private ReadOnly Property Tim As Timer
+        Get
+            Return If(Synprüfer Is Nothing, New Timer, Synprüfer.Tim)
+        End Get
+    End Property
+
     Private Sub Lade(ByVal _Text As String)
 
         MeldStart.Label2.Text = _Text
