@@ -10,9 +10,9 @@ Public Class IntromodulTests
         AddHandler meldLaden.Geladen, handler
         Using meld As New meldLaden
             meld.Show()
-            Assert.True(Feld(Of Panel)(meld, "PanelDemo").Visible)
-            Assert.Equal("DEMO Version 11.0.2", Feld(Of Label)(meld, "Label3").Text)
-            Feld(Of Button)(meld, "ButtonweiterDemo").PerformClick()
+            Assert.True(meld.PanelDemo.Visible)
+            Assert.Equal("DEMO Version 11.0.2", meld.Label3.Text)
+            meld.ButtonweiterDemo.PerformClick()
             Assert.True(Warten(Function() geladen))
             Assert.False(meld.Lizenz)
         End Using
@@ -23,9 +23,9 @@ Public Class IntromodulTests
     Public Sub FreischaltenNurBeiGenau32Zeichen()
         Using meld As New meldLaden
             meld.Show()
-            Feld(Of Button)(meld, "ButtonhabeNummer").PerformClick()
-            Dim box = Feld(Of TextBox)(meld, "TextBoxSeriennummer")
-            Dim knopf = Feld(Of Button)(meld, "Buttonfreischalten")
+            meld.ButtonhabeNummer.PerformClick()
+            Dim box = meld.TextBoxSeriennummer
+            Dim knopf = meld.Buttonfreischalten
             box.Text = New String("A"c, 31)
             Assert.False(knopf.Enabled)
             box.Text = New String("A"c, 32)
