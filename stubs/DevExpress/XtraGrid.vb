@@ -1,0 +1,675 @@
+' Stand-in for DevExpress.XtraGrid (DevExpress WinForms, not to be had here): GridControl hosts a DataGridView that shows and edits
+' the rows of DataSource/DataMember through the columns of its GridView; row handles are the grid's row indexes.
+Imports System.ComponentModel
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports DevExpress.Utils
+Imports DevExpress.XtraEditors.Repository
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Views.Base
+Imports DevExpress.XtraGrid.Views.Grid
+
+Namespace DevExpress.XtraGrid
+    Public Class RepositoryItemCollection
+        Inherits System.Collections.ObjectModel.Collection(Of RepositoryItem)
+        Public Sub AddRange(items As RepositoryItem())
+            For Each i In items
+                Add(i)
+            Next
+        End Sub
+    End Class
+
+    Public Class ViewCollection
+        Inherits System.Collections.ObjectModel.Collection(Of BaseView)
+        Public Sub AddRange(views As BaseView())
+            For Each v In views
+                Add(v)
+            Next
+        End Sub
+    End Class
+
+    Public Class GridControl
+        Inherits Control
+        Implements ISupportInitialize
+        Friend ReadOnly Grid As New DataGridView With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToAddRows = False,
+            .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .RowHeadersVisible = False, .BackgroundColor = SystemColors.Window,
+            .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill}
+        Friend ReadOnly CaptionLabel As New Label With {.Dock = DockStyle.Top, .Visible = False, .TextAlign = ContentAlignment.MiddleCenter}
+        Private _dataSource As Object
+        Private _dataMember As String = ""
+        Private _mainView As BaseView
+        Private _initializing As Boolean
+        Public ReadOnly Property RepositoryItems As New RepositoryItemCollection
+        Public ReadOnly Property ViewCollection As New ViewCollection
+        Public Property MenuManager As Object
+
+        Public Sub New()
+            Controls.Add(Grid)
+            Controls.Add(CaptionLabel)
+            AddHandler Grid.DataError, Sub(s, e) e.ThrowException = False
+        End Sub
+
+        Public Property MainView As BaseView
+            Get
+                Return _mainView
+            End Get
+            Set(value As BaseView)
+                _mainView = value
+                If value IsNot Nothing Then value.GridControl = Me
+            End Set
+        End Property
+
+        Public Property DataSource As Object
+            Get
+                Return _dataSource
+            End Get
+            Set(value As Object)
+                _dataSource = value : Rebind()
+            End Set
+        End Property
+
+        Public Property DataMember As String
+            Get
+                Return _dataMember
+            End Get
+            Set(value As String)
+                _dataMember = If(value, "") : Rebind()
+            End Set
+        End Property
+
+        Friend Sub Rebind()
+            If _initializing Then Return
+            Dim gv = TryCast(_mainView, GridView)
+            If gv IsNot Nothing Then gv.BuildColumns()
+            Grid.DataMember = _dataMember
+            Grid.DataSource = _dataSource
+            If gv IsNot Nothing Then gv.ApplySort()
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _initializing = True
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _initializing = False
+            Rebind()
+        End Sub
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Columns
+    Public Class OptionsColumn
+        Public Property AllowEdit As Boolean = True
+        Public Property AllowFocus As Boolean = True
+        Public Property AllowMove As Boolean = True
+        Public Property AllowSort As DefaultBoolean = DefaultBoolean.Default
+        Public Property [ReadOnly] As Boolean
+    End Class
+    Public Class OptionsColumnFilter
+        Public Property AllowAutoFilter As Boolean = True
+        Public Property AllowFilter As Boolean = True
+        Public Property AllowInHeaderSearch As DefaultBoolean = DefaultBoolean.Default
+        Public Property FilterBySortField As DefaultBoolean = DefaultBoolean.Default
+        Public Property ShowBlanksFilterItems As DefaultBoolean = DefaultBoolean.Default
+    End Class
+
+    Public Class GridColumn
+        Inherits Component
+        Private _visible As Boolean = False
+        Private _visibleIndex As Integer = -1
+        Public Property Name As String = ""
+        Public Property FieldName As String = ""
+        Public Property Caption As String = ""
+        Public Property Width As Integer = 75
+        Public Property ColumnEdit As RepositoryItem
+        Public Property View As GridView
+        Public ReadOnly Property AppearanceCell As New AppearanceObject
+        Public ReadOnly Property AppearanceHeader As New AppearanceObject
+        Public ReadOnly Property OptionsColumn As New OptionsColumn
+        Public ReadOnly Property OptionsFilter As New OptionsColumnFilter
+        Public Property SortOrder As DevExpress.Data.ColumnSortOrder
+
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(value As Boolean)
+                _visible = value
+                If value AndAlso _visibleIndex < 0 Then _visibleIndex = Integer.MaxValue
+                If Not value Then _visibleIndex = -1
+            End Set
+        End Property
+        Public Property VisibleIndex As Integer
+            Get
+                Return _visibleIndex
+            End Get
+            Set(value As Integer)
+                _visibleIndex = value
+                _visible = value >= 0
+            End Set
+        End Property
+        Public Function GetCaption() As String
+            Return If(String.IsNullOrEmpty(Caption), FieldName, Caption)
+        End Function
+    End Class
+
+    Public Class GridColumnCollection
+        Inherits System.Collections.ObjectModel.Collection(Of GridColumn)
+        Private ReadOnly _view As GridView
+        Public Sub New(view As GridView)
+            _view = view
+        End Sub
+        Public Sub AddRange(columns As GridColumn())
+            For Each c In columns
+                Add(c)
+            Next
+        End Sub
+        Protected Overrides Sub InsertItem(index As Integer, item As GridColumn)
+            item.View = _view
+            MyBase.InsertItem(index, item)
+        End Sub
+        ''' <summary>The column with that field name (or component name).</summary>
+        Default Public Overloads ReadOnly Property Item(fieldName As String) As GridColumn
+            Get
+                For Each c In Me
+                    If String.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase) Then Return c
+                Next
+                For Each c In Me
+                    If c.Name = fieldName Then Return c
+                Next
+                Return Nothing
+            End Get
+        End Property
+        Public Function ColumnByFieldName(fieldName As String) As GridColumn
+            Return Item(fieldName)
+        End Function
+    End Class
+
+    Public Class GridColumnSortInfo
+        Public ReadOnly Property Column As GridColumn
+        Public ReadOnly Property SortOrder As DevExpress.Data.ColumnSortOrder
+        Public Sub New(column As GridColumn, sortOrder As DevExpress.Data.ColumnSortOrder)
+            Me.Column = column : Me.SortOrder = sortOrder
+        End Sub
+    End Class
+
+    Public Class GridColumnSortInfoCollection
+        Inherits System.Collections.ObjectModel.Collection(Of GridColumnSortInfo)
+        Public Sub AddRange(infos As GridColumnSortInfo())
+            For Each i In infos
+                Add(i)
+            Next
+        End Sub
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Views.Base
+    Public Enum ShowButtonModeEnum
+        [Default]
+        ShowAlways
+        ShowForFocusedRow
+        ShowForFocusedCell
+        ShowOnlyInEditor
+    End Enum
+
+    Public Class BaseView
+        Inherits Component
+        Implements ISupportInitialize
+        Private _grid As GridControl
+        Public Property Name As String = ""
+        Public Property PaintStyleName As String = ""
+        Public Event Click As EventHandler
+        Public Event KeyDown As KeyEventHandler
+
+        Public Property GridControl As GridControl
+            Get
+                Return _grid
+            End Get
+            Set(value As GridControl)
+                If _grid Is value Then Return
+                _grid = value
+                If value IsNot Nothing Then Attach(value)
+            End Set
+        End Property
+
+        Protected Overridable Sub Attach(grid As GridControl)
+        End Sub
+        Protected Sub RaiseClick(e As EventArgs)
+            RaiseEvent Click(Me, e)
+        End Sub
+        Protected Sub RaiseKeyDown(e As KeyEventArgs)
+            RaiseEvent KeyDown(Me, e)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class CellValueChangedEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Column As GridColumn
+        Public ReadOnly Property Value As Object
+        Public Sub New(rowHandle As Integer, column As GridColumn, value As Object)
+            Me.RowHandle = rowHandle : Me.Column = column : Me.Value = value
+        End Sub
+    End Class
+    Public Delegate Sub CellValueChangedEventHandler(sender As Object, e As CellValueChangedEventArgs)
+
+    Public Class RowCellCustomDrawEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Column As GridColumn
+        Public ReadOnly Property CellValue As Object
+        Public Property DisplayText As String
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property Handled As Boolean
+        Public Sub New(rowHandle As Integer, column As GridColumn, cellValue As Object, displayText As String)
+            Me.RowHandle = rowHandle : Me.Column = column : Me.CellValue = cellValue : Me.DisplayText = displayText
+        End Sub
+    End Class
+    Public Delegate Sub RowCellCustomDrawEventHandler(sender As Object, e As RowCellCustomDrawEventArgs)
+End Namespace
+
+Namespace DevExpress.XtraGrid.Views.Grid
+    Public Enum NewItemRowPosition
+        None
+        Top
+        Bottom
+    End Enum
+    Public Enum DrawFocusRectStyle
+        None
+        CellFocus
+        RowFocus
+        RowFullFocus
+    End Enum
+    Public Enum GridFindPanelLocation
+        [Default]
+        Panel
+        GroupPanel
+    End Enum
+
+    Public Class GridViewAppearances
+        Public ReadOnly Property ColumnFilterButton As New AppearanceObject
+        Public ReadOnly Property ColumnFilterButtonActive As New AppearanceObject
+        Public ReadOnly Property Empty As New AppearanceObject
+        Public ReadOnly Property EvenRow As New AppearanceObject
+        Public ReadOnly Property FilterCloseButton As New AppearanceObject
+        Public ReadOnly Property FilterPanel As New AppearanceObject
+        Public ReadOnly Property FixedLine As New AppearanceObject
+        Public ReadOnly Property FocusedCell As New AppearanceObject
+        Public ReadOnly Property FocusedRow As New AppearanceObject
+        Public ReadOnly Property FooterPanel As New AppearanceObject
+        Public ReadOnly Property GroupButton As New AppearanceObject
+        Public ReadOnly Property GroupFooter As New AppearanceObject
+        Public ReadOnly Property GroupPanel As New AppearanceObject
+        Public ReadOnly Property GroupRow As New AppearanceObject
+        Public ReadOnly Property HeaderPanel As New AppearanceObject
+        Public ReadOnly Property HideSelectionRow As New AppearanceObject
+        Public ReadOnly Property HorzLine As New AppearanceObject
+        Public ReadOnly Property OddRow As New AppearanceObject
+        Public ReadOnly Property Preview As New AppearanceObject
+        Public ReadOnly Property Row As New AppearanceObject
+        Public ReadOnly Property RowSeparator As New AppearanceObject
+        Public ReadOnly Property SelectedRow As New AppearanceObject
+        Public ReadOnly Property VertLine As New AppearanceObject
+        Public ReadOnly Property ViewCaption As New AppearanceObject
+    End Class
+
+    Public Class GridOptionsCustomization
+        Public Property AllowGroup As Boolean = True
+    End Class
+    Public Class GridOptionsFilter
+        Public Property AllowFilterEditor As Boolean = True
+        Public Property AllowMRUFilterList As Boolean = True
+    End Class
+    Public Class GridOptionsFind
+        Public Property AlwaysVisible As Boolean
+        Public Property FindPanelLocation As GridFindPanelLocation
+    End Class
+    Public Class OptionsLayoutColumns
+        Public Property AddNewColumns As Boolean = True
+        Public Property RemoveOldColumns As Boolean = True
+    End Class
+    Public Class GridOptionsLayout
+        Public ReadOnly Property Columns As New OptionsLayoutColumns
+    End Class
+    Public Class GridOptionsNavigation
+        Public Property AutoFocusNewRow As Boolean
+        Public Property EnterMoveNextColumn As Boolean
+    End Class
+    Public Class GridOptionsSelection
+        Public Property CheckBoxSelectorField As String = ""
+        Public Property EnableAppearanceFocusedCell As Boolean = True
+        Public Property MultiSelect As Boolean
+        Public Property ShowCheckBoxSelectorInGroupRow As DefaultBoolean = DefaultBoolean.Default
+    End Class
+    Public Class GridOptionsView
+        Public Property AllowHtmlDrawHeaders As Boolean
+        Public Property EnableAppearanceEvenRow As Boolean
+        Public Property EnableAppearanceOddRow As Boolean
+        Public Property NewItemRowPosition As NewItemRowPosition
+        Public Property RowAutoHeight As Boolean
+        Public Property ShowButtonMode As ShowButtonModeEnum
+        Public Property ShowDetailButtons As Boolean = True
+        Public Property ShowErrorPanel As DefaultBoolean = DefaultBoolean.Default
+        Public Property ShowGroupPanel As Boolean = True
+        Public Property ShowViewCaption As Boolean
+        Public Property ShowIndicator As Boolean = True
+    End Class
+
+    Public Class RowClickEventArgs
+        Inherits MouseEventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public Property Handled As Boolean
+        Public Sub New(e As MouseEventArgs, rowHandle As Integer)
+            MyBase.New(e.Button, e.Clicks, e.X, e.Y, e.Delta)
+            Me.RowHandle = rowHandle
+        End Sub
+    End Class
+    Public Delegate Sub RowClickEventHandler(sender As Object, e As RowClickEventArgs)
+
+    Public Class InitNewRowEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public Sub New(rowHandle As Integer)
+            Me.RowHandle = rowHandle
+        End Sub
+    End Class
+    Public Delegate Sub InitNewRowEventHandler(sender As Object, e As InitNewRowEventArgs)
+
+    Public Class CustomRowCellEditEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Column As GridColumn
+        Public Property RepositoryItem As RepositoryItem
+        Public Sub New(rowHandle As Integer, column As GridColumn, item As RepositoryItem)
+            Me.RowHandle = rowHandle : Me.Column = column : RepositoryItem = item
+        End Sub
+    End Class
+    Public Delegate Sub CustomRowCellEditEventHandler(sender As Object, e As CustomRowCellEditEventArgs)
+
+    ''' <summary>The rows of the grid's data source in the columns named by FieldName, shown and edited in the hosted DataGridView.</summary>
+    Public Class GridView
+        Inherits BaseView
+        Private _viewCaption As String = ""
+        Private _sortInfo As New GridColumnSortInfoCollection
+        Public ReadOnly Property Columns As GridColumnCollection
+        Public ReadOnly Property Appearance As New GridViewAppearances
+        Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
+        Public ReadOnly Property OptionsFilter As New GridOptionsFilter
+        Public ReadOnly Property OptionsFind As New GridOptionsFind
+        Public ReadOnly Property OptionsLayout As New GridOptionsLayout
+        Public ReadOnly Property OptionsNavigation As New GridOptionsNavigation
+        Public ReadOnly Property OptionsSelection As New GridOptionsSelection
+        Public ReadOnly Property OptionsView As New GridOptionsView
+        Public Property FocusRectStyle As DrawFocusRectStyle
+        Public Property ColumnPanelRowHeight As Integer = -1
+        Public Property RowSeparatorHeight As Integer
+        Public Property ViewCaptionHeight As Integer = -1
+        Public Property NewItemRowText As String = ""
+
+        Public Event CustomDrawCell As RowCellCustomDrawEventHandler
+        Public Event RowClick As RowClickEventHandler
+        Public Event SelectionChanged As DevExpress.Data.SelectionChangedEventHandler
+        Public Event CellValueChanged As CellValueChangedEventHandler
+        Public Event InitNewRow As InitNewRowEventHandler
+        Public Event CustomRowCellEditForEditing As CustomRowCellEditEventHandler
+        Public Event HiddenEditor As EventHandler
+
+        Public Sub New()
+            Columns = New GridColumnCollection(Me)
+            AddHandler Appearance.ViewCaption.Changed, Sub() ShowCaption()
+        End Sub
+
+        Public ReadOnly Property SortInfo As GridColumnSortInfoCollection
+            Get
+                Return _sortInfo
+            End Get
+        End Property
+
+        Public Property ViewCaption As String
+            Get
+                Return _viewCaption
+            End Get
+            Set(value As String)
+                _viewCaption = value : ShowCaption()
+            End Set
+        End Property
+
+        Private ReadOnly Property Grid As DataGridView
+            Get
+                Return If(GridControl Is Nothing, Nothing, GridControl.Grid)
+            End Get
+        End Property
+
+        Private Sub ShowCaption()
+            If GridControl Is Nothing Then Return
+            Dim l = GridControl.CaptionLabel
+            l.Visible = OptionsView.ShowViewCaption
+            l.Text = _viewCaption
+            l.Height = If(ViewCaptionHeight > 0, ViewCaptionHeight, 22)
+            Appearance.ViewCaption.ApplyTo(l)
+        End Sub
+
+        Protected Overrides Sub Attach(grid As GridControl)
+            Dim g = grid.Grid
+            AddHandler g.CellFormatting, AddressOf OnCellFormatting
+            AddHandler g.CellMouseClick, Sub(s, e) If e.RowIndex >= 0 Then RaiseEvent RowClick(Me, New RowClickEventArgs(e, e.RowIndex))
+            AddHandler g.Click, Sub(s, e) RaiseClick(e)
+            AddHandler g.KeyDown, Sub(s, e) RaiseKeyDown(e)
+            AddHandler g.SelectionChanged, Sub() RaiseEvent SelectionChanged(Me, New DevExpress.Data.SelectionChangedEventArgs(DevExpress.Data.CollectionChangeAction.Refresh, FocusedRowHandle))
+            AddHandler g.CellValueChanged, Sub(s, e)
+                                               If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+                                               RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(e.RowIndex, ColumnOf(e.ColumnIndex), g.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))
+                                           End Sub
+            AddHandler g.UserAddedRow, Sub(s, e) RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(Math.Max(0, e.Row.Index - 1)))
+            AddHandler g.CellBeginEdit, Sub(s, e)
+                                            Dim col = ColumnOf(e.ColumnIndex)
+                                            RaiseEvent CustomRowCellEditForEditing(Me, New CustomRowCellEditEventArgs(e.RowIndex, col, If(col Is Nothing, Nothing, col.ColumnEdit)))
+                                        End Sub
+            AddHandler g.CellEndEdit, Sub() RaiseEvent HiddenEditor(Me, EventArgs.Empty)
+            AddHandler g.CellDoubleClick, AddressOf OnCellDoubleClick
+            ShowCaption()
+            grid.Rebind()
+        End Sub
+
+        Private Function ColumnOf(index As Integer) As GridColumn
+            If index < 0 OrElse Grid Is Nothing Then Return Nothing
+            Return TryCast(Grid.Columns(index).Tag, GridColumn)
+        End Function
+
+        ''' <summary>Makes the DataGridView's columns from the visible columns, in VisibleIndex order.</summary>
+        Friend Sub BuildColumns()
+            Dim g = Grid
+            If g Is Nothing Then Return
+            g.Columns.Clear()
+            Dim props As PropertyDescriptorCollection = Nothing
+            Try
+                If GridControl.DataSource IsNot Nothing Then props = ListBindingHelper.GetListItemProperties(GridControl.DataSource, GridControl.DataMember, Nothing)
+            Catch
+            End Try
+            Dim visible = Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.VisibleIndex).ToList()
+            For Each c In visible
+                Dim pd = If(props Is Nothing, Nothing, props.Find(c.FieldName, True))
+                Dim dc As DataGridViewColumn
+                Dim combo = TryCast(c.ColumnEdit, RepositoryItemComboBox)
+                If combo IsNot Nothing Then
+                    Dim cc As New DataGridViewComboBoxColumn With {.DisplayStyle = DataGridViewComboBoxDisplayStyle.ComboBox}
+                    For Each it In combo.Items
+                        cc.Items.Add(it)
+                    Next
+                    dc = cc
+                ElseIf pd IsNot Nothing AndAlso pd.PropertyType Is GetType(Boolean) Then
+                    dc = New DataGridViewCheckBoxColumn
+                Else
+                    dc = New DataGridViewTextBoxColumn
+                End If
+                dc.Name = If(String.IsNullOrEmpty(c.Name), c.FieldName, c.Name)
+                dc.DataPropertyName = c.FieldName
+                dc.HeaderText = c.GetCaption()
+                dc.Tag = c
+                dc.MinimumWidth = 5
+                dc.FillWeight = Math.Max(1, c.Width)
+                dc.ReadOnly = Not c.OptionsColumn.AllowEdit OrElse TypeOf c.ColumnEdit Is RepositoryItemColorEdit
+                c.AppearanceCell.ApplyTo(dc.DefaultCellStyle)
+                c.AppearanceHeader.ApplyTo(dc.HeaderCell.Style)
+                If c.OptionsColumn.AllowSort = DefaultBoolean.False Then dc.SortMode = DataGridViewColumnSortMode.NotSortable
+                g.Columns.Add(dc)
+            Next
+            g.AllowUserToAddRows = OptionsView.NewItemRowPosition <> NewItemRowPosition.None
+            g.MultiSelect = OptionsSelection.MultiSelect
+            g.RowHeadersVisible = OptionsView.ShowIndicator AndAlso False
+            g.ColumnHeadersVisible = True
+            g.AutoSizeRowsMode = If(OptionsView.RowAutoHeight, DataGridViewAutoSizeRowsMode.AllCells, DataGridViewAutoSizeRowsMode.None)
+            If OptionsView.RowAutoHeight Then g.DefaultCellStyle.WrapMode = DataGridViewTriState.True
+            Appearance.Row.ApplyTo(g.DefaultCellStyle)
+            Appearance.HeaderPanel.ApplyTo(g.ColumnHeadersDefaultCellStyle)
+            If OptionsView.EnableAppearanceOddRow Then Appearance.OddRow.ApplyTo(g.AlternatingRowsDefaultCellStyle)
+            If Appearance.SelectedRow.Options.UseBackColor Then g.DefaultCellStyle.SelectionBackColor = Appearance.SelectedRow.BackColor
+            If Appearance.SelectedRow.Options.UseForeColor Then g.DefaultCellStyle.SelectionForeColor = Appearance.SelectedRow.ForeColor
+            If Appearance.Empty.Options.UseBackColor Then g.BackgroundColor = Appearance.Empty.BackColor
+            g.EnableHeadersVisualStyles = Not Appearance.HeaderPanel.Options.UseBackColor
+            ShowCaption()
+        End Sub
+
+        Friend Sub ApplySort()
+            Dim g = Grid
+            If g Is Nothing OrElse _sortInfo.Count = 0 Then Return
+            Dim si = _sortInfo(0)
+            For Each dc As DataGridViewColumn In g.Columns
+                If dc.Tag Is si.Column AndAlso g.DataSource IsNot Nothing Then
+                    Try
+                        g.Sort(dc, If(si.SortOrder = DevExpress.Data.ColumnSortOrder.Descending, ListSortDirection.Descending, ListSortDirection.Ascending))
+                    Catch
+                    End Try
+                End If
+            Next
+        End Sub
+
+        ''' <summary>Raises CustomDrawCell for each shown cell and takes the handler's colours and font style.</summary>
+        Private Sub OnCellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            Dim col = ColumnOf(e.ColumnIndex)
+            If col Is Nothing Then Return
+            If TypeOf col.ColumnEdit Is RepositoryItemColorEdit Then
+                Dim c = DevExpress.XtraEditors.ColorEdit.ToColor(e.Value)
+                If Not c.IsEmpty Then
+                    e.CellStyle.BackColor = Color.FromArgb(255, c)
+                    e.CellStyle.SelectionBackColor = e.CellStyle.BackColor
+                End If
+                e.Value = "" : e.FormattingApplied = True
+            End If
+            Dim args As New RowCellCustomDrawEventArgs(e.RowIndex, col, Grid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, If(e.Value Is Nothing, "", e.Value.ToString()))
+            RaiseEvent CustomDrawCell(Me, args)
+            args.Appearance.ApplyTo(e.CellStyle)
+            If args.Appearance.Options.UseForeColor Then e.CellStyle.SelectionForeColor = args.Appearance.ForeColor
+        End Sub
+
+        ''' <summary>A colour column opens the colour dialog; the value is stored as Integer with StoreColorAsInteger, else as the colour's name.</summary>
+        Private Sub OnCellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+            Dim col = ColumnOf(e.ColumnIndex)
+            If e.RowIndex < 0 OrElse col Is Nothing OrElse Not col.OptionsColumn.AllowEdit Then Return
+            Dim rep = TryCast(col.ColumnEdit, RepositoryItemColorEdit)
+            If rep Is Nothing Then Return
+            Dim cell = Grid.Rows(e.RowIndex).Cells(e.ColumnIndex)
+            Using dlg As New ColorDialog With {.Color = DevExpress.XtraEditors.ColorEdit.ToColor(cell.Value)}
+                If dlg.ShowDialog(Grid.FindForm()) <> DialogResult.OK Then Return
+                Dim newValue As Object
+                If rep.StoreColorAsInteger OrElse rep.ColorText = DevExpress.XtraEditors.Controls.ColorText.Integer Then
+                    newValue = dlg.Color.ToArgb()
+                Else
+                    newValue = If(dlg.Color.IsNamedColor, dlg.Color.Name, ColorTranslator.ToHtml(dlg.Color))
+                End If
+                RaiseEvent CustomRowCellEditForEditing(Me, New CustomRowCellEditEventArgs(e.RowIndex, col, rep))
+                cell.Value = newValue
+                Grid.EndEdit()
+                RaiseEvent HiddenEditor(Me, EventArgs.Empty)
+            End Using
+        End Sub
+
+        Private ReadOnly Property Manager As CurrencyManager
+            Get
+                If GridControl Is Nothing OrElse GridControl.DataSource Is Nothing Then Return Nothing
+                Return TryCast(GridControl.BindingContext(GridControl.DataSource, GridControl.DataMember), CurrencyManager)
+            End Get
+        End Property
+
+        Public Function GetDataRow(rowHandle As Integer) As DataRow
+            Dim g = Grid
+            If g Is Nothing OrElse rowHandle < 0 OrElse rowHandle >= g.Rows.Count Then Return Nothing
+            Dim drv = TryCast(g.Rows(rowHandle).DataBoundItem, DataRowView)
+            Return If(drv Is Nothing, Nothing, drv.Row)
+        End Function
+
+        Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
+            Dim r = GetDataRow(rowHandle)
+            Return If(r Is Nothing, Nothing, r(fieldName))
+        End Function
+
+        Public Function GetSelectedRows() As Integer()
+            Dim g = Grid
+            If g Is Nothing Then Return New Integer() {}
+            Return g.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Index).OrderBy(Function(i) i).ToArray()
+        End Function
+
+        Public Property FocusedRowHandle As Integer
+            Get
+                Dim g = Grid
+                If g Is Nothing OrElse g.CurrentCell Is Nothing Then Return -1
+                Return g.CurrentCell.RowIndex
+            End Get
+            Set(value As Integer)
+                Dim g = Grid
+                If g Is Nothing OrElse value < 0 OrElse value >= g.Rows.Count Then Return
+                Dim firstVisible = g.Columns.Cast(Of DataGridViewColumn)().FirstOrDefault(Function(c) c.Visible)
+                If firstVisible IsNot Nothing Then g.CurrentCell = g.Rows(value).Cells(firstVisible.Index)
+            End Set
+        End Property
+
+        Public Function GetVisibleIndex(rowHandle As Integer) As Integer
+            Return rowHandle
+        End Function
+
+        Public ReadOnly Property RowCount As Integer
+            Get
+                Dim g = Grid
+                Return If(g Is Nothing, 0, g.Rows.Count - If(g.AllowUserToAddRows, 1, 0))
+            End Get
+        End Property
+
+        ''' <summary>Adds a row to the bound list, focuses it and raises InitNewRow.</summary>
+        Public Sub AddNewRow()
+            Dim cm = Manager
+            If cm Is Nothing Then Return
+            cm.AddNew()
+            Dim handle = cm.Position
+            FocusedRowHandle = handle
+            RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(handle))
+        End Sub
+
+        Public Sub DeleteRow(rowHandle As Integer)
+            Dim cm = Manager
+            If cm Is Nothing OrElse rowHandle < 0 OrElse rowHandle >= cm.Count Then Return
+            cm.RemoveAt(rowHandle)
+        End Sub
+
+        Public Sub RefreshData()
+            Dim cm = Manager
+            If cm IsNot Nothing Then cm.Refresh()
+            If Grid IsNot Nothing Then Grid.Invalidate()
+        End Sub
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
+    Public Class GridHitInfo
+        Public Property RowHandle As Integer = -1
+        Public ReadOnly Property InRow As Boolean
+            Get
+                Return RowHandle >= 0
+            End Get
+        End Property
+    End Class
+End Namespace
