@@ -41,7 +41,7 @@ Public Class OutlookAppointmentForm
         For Each r As Resource In _storage.Resources.Items
             ComboTeilnehmer.Items.Add(New Eintrag(r.Caption, r.Id))
         Next
-        For Each l As AppointmentLabel In _storage.Labels.Items
+        For Each l As DevExpress.XtraScheduler.AppointmentLabel In _storage.Labels.Items
             ComboTerminart.Items.Add(New Eintrag(l.DisplayName, l.Id))
         Next
         For Each s As AppointmentStatus In _storage.Statuses.Items

@@ -128,6 +128,12 @@ Partial Public Class TerminplanerDataSet
             Next
         End Sub
 
+        Public ReadOnly Property Count As Integer
+            Get
+                Return Rows.Count
+            End Get
+        End Property
+
         Protected Overrides Function GetRowType() As Type
             Return GetType(TRow)
         End Function
@@ -562,6 +568,150 @@ Partial Public Class TerminplanerDataSet
         Friend Sub New(rb As DataRowBuilder)
             MyBase.New(rb)
         End Sub
+
+        Public Property Bemerkung As String
+            Get
+                Return Wert(Of String)("Bemerkung")
+            End Get
+            Set(value As String)
+                Me("Bemerkung") = value
+            End Set
+        End Property
+
+        Public Property Anrede As String
+            Get
+                Return Wert(Of String)("Anrede")
+            End Get
+            Set(value As String)
+                Me("Anrede") = value
+            End Set
+        End Property
+
+        Public Property Firma As String
+            Get
+                Return Wert(Of String)("Firma")
+            End Get
+            Set(value As String)
+                Me("Firma") = value
+            End Set
+        End Property
+
+        Public Property Vorname As String
+            Get
+                Return Wert(Of String)("Vorname")
+            End Get
+            Set(value As String)
+                Me("Vorname") = value
+            End Set
+        End Property
+
+        Public Property Nachname As String
+            Get
+                Return Wert(Of String)("Nachname")
+            End Get
+            Set(value As String)
+                Me("Nachname") = value
+            End Set
+        End Property
+
+        Public Property Strasse As String
+            Get
+                Return Wert(Of String)("Strasse")
+            End Get
+            Set(value As String)
+                Me("Strasse") = value
+            End Set
+        End Property
+
+        Public Property PLZOrt As String
+            Get
+                Return Wert(Of String)("PLZOrt")
+            End Get
+            Set(value As String)
+                Me("PLZOrt") = value
+            End Set
+        End Property
+
+        Public Property Ort As String
+            Get
+                Return Wert(Of String)("Ort")
+            End Get
+            Set(value As String)
+                Me("Ort") = value
+            End Set
+        End Property
+
+        Public Property TelefonZentrale As String
+            Get
+                Return Wert(Of String)("TelefonZentrale")
+            End Get
+            Set(value As String)
+                Me("TelefonZentrale") = value
+            End Set
+        End Property
+
+        Public Property TelefonDurchwahl As String
+            Get
+                Return Wert(Of String)("TelefonDurchwahl")
+            End Get
+            Set(value As String)
+                Me("TelefonDurchwahl") = value
+            End Set
+        End Property
+
+        Public Property Mobil As String
+            Get
+                Return Wert(Of String)("Mobil")
+            End Get
+            Set(value As String)
+                Me("Mobil") = value
+            End Set
+        End Property
+
+        Public Property EMail As String
+            Get
+                Return Wert(Of String)("EMail")
+            End Get
+            Set(value As String)
+                Me("EMail") = value
+            End Set
+        End Property
+
+        Public Property Anlagedatum As Date
+            Get
+                Return Wert(Of Date)("Anlagedatum")
+            End Get
+            Set(value As Date)
+                Me("Anlagedatum") = value
+            End Set
+        End Property
+
+        Public Property WWWAdresse As String
+            Get
+                Return Wert(Of String)("WWWAdresse")
+            End Get
+            Set(value As String)
+                Me("WWWAdresse") = value
+            End Set
+        End Property
+
+        Public Property Rubrik As String
+            Get
+                Return Wert(Of String)("Rubrik")
+            End Get
+            Set(value As String)
+                Me("Rubrik") = value
+            End Set
+        End Property
+
+        Public Property KDNR As String
+            Get
+                Return Wert(Of String)("KDNR")
+            End Get
+            Set(value As String)
+                Me("KDNR") = value
+            End Set
+        End Property
     End Class
 
     ''' <summary>Only a BindingSource names it; nothing reads or fills it.</summary>

@@ -155,7 +155,8 @@ Namespace DevExpress.Utils
         End Sub
 
         Friend Sub ApplyTo(c As Control)
-            If Options.UseBackColor AndAlso Not _backColor.IsEmpty Then c.BackColor = _backColor
+            ' a control that can't be transparent keeps its own background
+            If Options.UseBackColor AndAlso Not _backColor.IsEmpty AndAlso (_backColor.A = 255 OrElse TypeOf c Is UserControl OrElse TypeOf c Is Panel OrElse TypeOf c Is Label) Then c.BackColor = _backColor
             If Options.UseForeColor AndAlso Not _foreColor.IsEmpty Then c.ForeColor = _foreColor
             If Options.UseFont AndAlso _font IsNot Nothing Then c.Font = _font
         End Sub

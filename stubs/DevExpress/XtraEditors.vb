@@ -654,6 +654,10 @@ Namespace DevExpress.XtraEditors
 
     Public Class XtraUserControl
         Inherits UserControl
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+        End Sub
     End Class
 
     Public Class XtraForm

@@ -14,19 +14,19 @@ Namespace DevExpress.XtraTab
             _owner = owner
         End Sub
         Public Sub AddRange(pages As XtraTabPage())
-            _owner.TabPages.AddRange(pages)
+            CType(_owner, TabControl).TabPages.AddRange(pages)
         End Sub
         Public Sub Add(page As XtraTabPage)
-            _owner.TabPages.Add(page)
+            CType(_owner, TabControl).TabPages.Add(page)
         End Sub
         Public ReadOnly Property Count As Integer
             Get
-                Return _owner.TabPages.Count
+                Return CType(_owner, TabControl).TabPages.Count
             End Get
         End Property
         Default Public ReadOnly Property Item(index As Integer) As XtraTabPage
             Get
-                Return CType(_owner.TabPages(index), XtraTabPage)
+                Return CType(CType(_owner, TabControl).TabPages(index), XtraTabPage)
             End Get
         End Property
     End Class
