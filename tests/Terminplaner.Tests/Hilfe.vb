@@ -69,6 +69,7 @@ Module Hilfe
 
     ''' <summary>Closes the main window as the user does (the demo notice is answered).</summary>
     Public Sub Beenden(haupt As MDIForm)
+        haupt.MeldStart = Nothing ' a later splash's shared Geladen event must not reach this window
         If Not haupt.IsDisposed Then haupt.Close()
         If Not haupt.IsDisposed Then haupt.Dispose()
         Waechter.Stop()
