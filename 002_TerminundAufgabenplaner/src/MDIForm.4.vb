@@ -72,11 +72,11 @@ Partial Public Class MDIForm
                             Pfade_aktualisieren()
                         Else
                             Deklar.formschliessen = False
-                            Me.Close()
+                            Me.Close() : Application.Exit() : Exit Sub
                         End If
                     Case Windows.Forms.DialogResult.Cancel
                         Deklar.formschliessen = False
-                        Me.Close()
+                        Me.Close() : Application.Exit() : Exit Sub
                 End Select
             End If
         Else
@@ -278,7 +278,13 @@ Partial Public Class MDIForm
             sqlConnection1.ConnectionString = "Provider=SQLOLEDB;Data Source=" & SQL_Adr & ";User ID=" & SQL_Name & ";Password=" & SQL_Pass & ";Initial Catalog=" & SQL_DB
             Dim da As New OleDbDataAdapter("Select * from " & Adressen, sqlConnection1)
             Dim ds As New DataSet()
-            da.Fill(ds)
+            If Deklar.MySQLorSQL Then ' the MySQL choice saved by frmSQL: read through MySql.Data as frmSQL does
+                Dim con1 As New MySqlConnection("server=" & SQL_Adr & "; User ID=" & SQL_Name & ";Password=" & SQL_Pass & "; Database=" & SQL_DB & ";")
+                Dim da1 As New MySqlDataAdapter("Select * from " & Adressen, con1)
+                da1.Fill(ds)
+            Else
+                da.Fill(ds)
+            End If
             sqlConnection1.Close()
             Dim reader As New Resources.ResourceReader(DB_Datei & "\MySQLPfade.res")
             Dim Enume As System.Collections.IDictionaryEnumerator = reader.GetEnumerator
@@ -381,7 +387,7 @@ Partial Public Class MDIForm
                 Counter -= 1
             Next
             AdressenBindingNavigator.AddNewItem.Visible = False
-            AdressenBindingNavigator.DeleteItem.Visible = False
+            BindingNavigatorDeleteItem.Visible = False ' the navigator's DeleteItem is unset: its own handler asks first
             AdressenBindingNavigatorSaveItem.Visible = False
             AdressenAktualisieren.Visible = True
 

@@ -329,7 +329,7 @@ Partial Public Class MDIForm
                     Dim alarmControl As New ualarm
                     alarmControl.Dock = DockStyle.Top
                     If GesandterR.Count > 1 Then alarmControl.LabelTeilnehmer.Text = "Termine von " & drPerson.Person Else alarmControl.LabelTeilnehmer.Text = "Termin von " & drPerson.Person
-                    alarmControl.LabelTeilnehmer.BackColor = Color.FromName(drPerson.Farbe)
+                    alarmControl.LabelTeilnehmer.BackColor = SchedulerDataStorage1.Resources.GetResourceById(drPerson.ID).GetColor ' Farbe holds ARGB text
                     RemForm.Controls.Add(alarmControl)
                     Dim args As ReminderEventArgs = New ReminderEventArgs(GesandterR)
                     RemForm.OnReminderAlert(args)
@@ -453,6 +453,7 @@ Partial Public Class MDIForm
     Private Sub Adressen_speichern()
         ' EndEdit commits pending edits in the bound controls into the table. Without it, Update
         ' misses the last change.
+        For Each b As Binding In Me.AdressenBindingSource.CurrencyManager.Bindings : b.WriteValue() : Next ' Mono's EndEdit leaves this out
         Me.AdressenBindingSource.EndEdit()
         Me.AdressenTableAdapter.Update(Me.TerminplanerDataSet.Adressen)
         MessageBox.Show("Ihre Adressen wurden gespeichert.", "Adressen speichern", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -1539,6 +1539,7 @@ Partial Class MDIForm
         Me.TextBoxVorname.TabIndex = 4
         'AnlagedatumDateTimePicker
         Me.AnlagedatumDateTimePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.AdressenBindingSource, "Anlagedatum", True))
+        Me.AnlagedatumDateTimePicker.DataBindings(0).FormattingEnabled = True ' Mono's Binding drops the argument above: an empty date would throw
         Me.AnlagedatumDateTimePicker.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.AnlagedatumDateTimePicker.Location = New System.Drawing.Point(225, 34)
         Me.AnlagedatumDateTimePicker.Name = "AnlagedatumDateTimePicker"

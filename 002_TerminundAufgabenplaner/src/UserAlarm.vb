@@ -47,6 +47,7 @@ Public Class UserAlarm
                 MDIForm.Alarm = MDIForm.Alarm & Nodeele.GetValue("ID") & ","
             End If
         Next
+        If Not IO.Directory.Exists(appData) Then IO.Directory.CreateDirectory(appData)
         Dim UserAlarmWriter As New ResourceWriter(appData & "Alarm_" & KalenderTitel & ".res")
         UserAlarmWriter.AddResource("Alarm", MDIForm.Alarm)
         UserAlarmWriter.Close()

@@ -41,6 +41,7 @@ Public Class UserDesign
 
         ' For example, a calendar titled "Team" writes "Reihenfolge_Team.res" under appData. Keys
         ' "1" to "6" hold person IDs.
+        If Not IO.Directory.Exists(appData) Then IO.Directory.CreateDirectory(appData)
         Dim data As New Resources.ResourceWriter(appData & "Reihenfolge_" & KalenderTitel & ".res")
         data.AddResource("1", GibTeilnehmer(Teil1.Text))
         data.AddResource("2", GibTeilnehmer(Teil2.Text))

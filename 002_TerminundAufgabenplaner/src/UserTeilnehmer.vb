@@ -46,9 +46,8 @@ Public Class UserTeilnehmer
     End Sub
 
     Private Sub UltraColorFarbe1_EditValueChanged(sender As Object, e As EventArgs) Handles UltraColorFarbe1.EditValueChanged
-        ' Picks the resource by the same index as the current person row, so both lists must be in
-        ' the same order.
-        Dim AktResource As DevExpress.XtraScheduler.Resource = MDIForm.SchedulerDataStorage1.Resources(PersonenBindingSource.Position)
+        ' Picks the resource of the current person by its ID; a new person has none until it is saved.
+        Dim AktResource As DevExpress.XtraScheduler.Resource = MDIForm.SchedulerDataStorage1.Resources.GetResourceById(PersonenBindingSource.Current("ID"))
         AktResource.SetColor(UltraColorFarbe1.Color)
         ' Stored as signed ARGB integer text, e.g. opaque red gives -65536.
         TextFarbe.Text = UltraColorFarbe1.Color.ToArgb()

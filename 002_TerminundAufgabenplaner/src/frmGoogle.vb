@@ -16,8 +16,8 @@ Public Class frmGoogle
             ButtonGoogleVerbinden.Visible = False
             LabelInfo1.Visible = False
             GoogleJaNein = False
-            MDIForm.StatusBar1.Panels(3).Text = ""
-            MDIForm.StatusBar1.Panels(3).Icon = Nothing
+            MDIForm.StatusBar1.Panels(4).Text = ""
+            MDIForm.StatusBar1.Panels(4).Icon = Nothing
             ' Cleared before saving, since Google_Speichern shows PictureBoxGut from this flag.
             mitGoogleverbunden = False
             Google_Speichern()
@@ -44,6 +44,8 @@ Public Class frmGoogle
         PictureBoxGut.Visible = mitGoogleverbunden
     End Sub
     Private Sub frmGoogle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' A start with the database as argument has written no MyPfade.res yet.
+        If Not File.Exists(appData & "MyPfade.res") Then Return
         Dim rr As New ResourceReader(appData & "MyPfade.res")
         Dim dict As System.Collections.IDictionaryEnumerator = rr.GetEnumerator
         While dict.MoveNext

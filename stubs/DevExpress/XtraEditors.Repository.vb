@@ -46,9 +46,13 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItem
         Inherits Component
         Implements ISupportInitialize
+        ''' <summary>True between BeginInit and EndInit: the designer's values raise no EditValueChanged.</summary>
+        Public ReadOnly Property IsLoading As Boolean
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _IsLoading = True
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _IsLoading = False
             OnPropertiesChanged()
         End Sub
         Public Property Name As String = ""

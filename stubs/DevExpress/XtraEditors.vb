@@ -101,6 +101,7 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overridable Sub OnEditValueChanged()
+            If Properties.IsLoading Then Return
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             MyBase.OnTextChanged(EventArgs.Empty)
         End Sub
@@ -475,6 +476,23 @@ Namespace DevExpress.XtraEditors
                                                End Sub
             AddHandler _box.CheckedChanged, Sub(s, e) RaiseEvent CheckedChanged(Me, e)
         End Sub
+        ''' <summary>A Boolean column bound to CheckState: Mono's Binding lacks .NET's Boolean to CheckState conversion.</summary>
+        Shared Sub New()
+            TypeDescriptor.AddAttributes(GetType(CheckState), New TypeConverterAttribute(GetType(CheckStateConverter)))
+        End Sub
+        Private Class CheckStateConverter
+            Inherits EnumConverter
+            Public Sub New()
+                MyBase.New(GetType(CheckState))
+            End Sub
+            Public Overrides Function CanConvertFrom(context As ITypeDescriptorContext, sourceType As Type) As Boolean
+                Return sourceType Is GetType(Boolean) OrElse MyBase.CanConvertFrom(context, sourceType)
+            End Function
+            Public Overrides Function ConvertFrom(context As ITypeDescriptorContext, culture As Globalization.CultureInfo, value As Object) As Object
+                If TypeOf value Is Boolean Then Return If(CBool(value), CheckState.Checked, CheckState.Unchecked)
+                Return MyBase.ConvertFrom(context, culture, value)
+            End Function
+        End Class
         Protected Overrides Function CreateProperties() As RepositoryItem
             Return New RepositoryItemCheckEdit
         End Function

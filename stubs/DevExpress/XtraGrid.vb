@@ -31,7 +31,7 @@ Namespace DevExpress.XtraGrid
     Public Class GridControl
         Inherits Control
         Implements ISupportInitialize
-        Friend ReadOnly Grid As New DataGridView With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToAddRows = False,
+        Friend ReadOnly Grid As New DataGridView With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .RowHeadersVisible = False, .BackgroundColor = SystemColors.Window,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill}
         Friend ReadOnly CaptionLabel As New Label With {.Dock = DockStyle.Top, .Visible = False, .TextAlign = ContentAlignment.MiddleCenter}
@@ -39,6 +39,7 @@ Namespace DevExpress.XtraGrid
         Private _dataMember As String = ""
         Private _mainView As BaseView
         Private _initializing As Boolean
+        Private _quelle As BindingSource
         Public ReadOnly Property RepositoryItems As New RepositoryItemCollection
         Public ReadOnly Property ViewCollection As New ViewCollection
         Public Property MenuManager As Object
@@ -84,6 +85,17 @@ Namespace DevExpress.XtraGrid
             Grid.DataMember = _dataMember
             Grid.DataSource = _dataSource
             If gv IsNot Nothing Then gv.ApplySort()
+            If _quelle IsNot Nothing Then RemoveHandler _quelle.ListChanged, AddressOf QuelleGeaendert
+            _quelle = TryCast(_dataSource, BindingSource)
+            If _quelle IsNot Nothing Then AddHandler _quelle.ListChanged, AddressOf QuelleGeaendert
+        End Sub
+
+        ''' <summary>A new row added to the bound BindingSource outside the grid (a navigator's "add") is focused and raises InitNewRow.</summary>
+        Private Sub QuelleGeaendert(sender As Object, e As ListChangedEventArgs)
+            Dim gv = TryCast(_mainView, GridView)
+            If gv Is Nothing OrElse e.ListChangedType <> ListChangedType.ItemAdded OrElse e.NewIndex < 0 OrElse e.NewIndex >= _quelle.Count Then Return
+            Dim neu = TryCast(_quelle(e.NewIndex), DataRowView)
+            If neu IsNot Nothing AndAlso neu.IsNew Then gv.NeueZeile(_quelle, e.NewIndex)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -639,11 +651,24 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
+        Private _fuegtHinzu As Boolean
+
+        Friend Sub NeueZeile(quelle As BindingSource, handle As Integer)
+            If _fuegtHinzu OrElse Grid Is Nothing OrElse Grid.AllowUserToAddRows Then Return
+            quelle.Position = handle
+            RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(handle))
+        End Sub
+
         ''' <summary>Adds a row to the bound list, focuses it and raises InitNewRow.</summary>
         Public Sub AddNewRow()
             Dim cm = Manager
             If cm Is Nothing Then Return
-            cm.AddNew()
+            _fuegtHinzu = True
+            Try
+                cm.AddNew()
+            Finally
+                _fuegtHinzu = False
+            End Try
             Dim handle = cm.Position
             FocusedRowHandle = handle
             RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(handle))

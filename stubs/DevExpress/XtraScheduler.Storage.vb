@@ -1631,7 +1631,13 @@ Namespace DevExpress.XtraScheduler
             Return c
         End Function
 
+        ''' <summary>Reloads the rows; a stored occurrence, or an exception whose pattern is missing, can't be loaded.</summary>
         Public Sub RefreshData() Implements ISchedulerStorageBase.RefreshData
+            For Each a In Appointments.AllAppointments()
+                If a.Type = AppointmentType.Occurrence OrElse (a.IsException AndAlso a.RecurrencePattern Is Nothing) Then
+                    Throw New Exception("Fehlerhafter Wiederholungstermin: " & Convert.ToString(a.Id))
+                End If
+            Next
             OnDataChanged()
         End Sub
 

@@ -15,6 +15,12 @@ Module Hilfe
     ''' <summary>The folder of the running start: the database copy and the settings (XDG_CONFIG_HOME).</summary>
     Public Ordner As String
     Private WithEvents Waechter As New Timer With {.Interval = 50}
+    ''' <summary>Exceptions of event handlers since the start (without a handler Mono ends all forms of the test host).</summary>
+    Public Fehler As New List(Of Exception)
+
+    Private Sub Merken(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        Fehler.Add(e.Exception)
+    End Sub
 
     Public Function Warten(bedingung As Func(Of Boolean), Optional sekunden As Integer = 10) As Boolean
         Dim ende = Date.Now.AddSeconds(sekunden)
@@ -28,6 +34,13 @@ Module Hilfe
 
     Public Sub Antworte(ergebnis As DialogResult)
         Antworten.Enqueue(Function(f) ergebnis)
+    End Sub
+
+    ''' <summary>Answers the modal dialogs of a form a test shows without a start (True), or stops (False).</summary>
+    Public Sub Wachen(an As Boolean)
+        Antworten.Clear()
+        If an Then Meldungen.Clear()
+        Waechter.Enabled = an
     End Sub
 
     ''' <summary>Clicks "weiter Demo" on the modal splash and answers the other modal dialogs.</summary>
@@ -60,6 +73,9 @@ Module Hilfe
         Deklar.DatenbankPfad = Nothing
         Deklar.formschliessen = True
         Meldungen.Clear()
+        Fehler.Clear()
+        RemoveHandler Application.ThreadException, AddressOf Merken
+        AddHandler Application.ThreadException, AddressOf Merken
         Waechter.Start()
         Dim haupt = Termin_und_Aufgabenplaner.My.MyProject.Forms.MDIForm
         haupt.Show()
@@ -74,5 +90,27 @@ Module Hilfe
         If Not haupt.IsDisposed Then haupt.Dispose()
         Waechter.Stop()
         Antworten.Clear()
+        Application.DoEvents() ' takes up the quit message of an Application.Exit, so the next test's dialogs run
+    End Sub
+
+    ''' <summary>Adds a participant as the participant panel's save does (row, Update, Fill, Personen_laden); returns its ID.</summary>
+    Public Function TeilnehmerAnlegen(haupt As MDIForm, name As String, Optional farbe As String = "Red", Optional kategorie As Integer = 1) As Integer
+        Dim personen = haupt.TerminplanerDataSet.Personen
+        Dim zeile = CType(personen.NewRow(), TerminplanerDataSet.PersonenRow)
+        zeile.Person = name : zeile.Kategorie = kategorie : zeile.Farbe = farbe
+        personen.Rows.Add(zeile)
+        haupt.PersonenTableAdapter.Update(personen)
+        haupt.PersonenTableAdapter.Fill(personen)
+        haupt.Personen_laden()
+        Return personen.Rows.Cast(Of TerminplanerDataSet.PersonenRow)().First(Function(p) p.Person = name).ID
+    End Function
+
+    ''' <summary>Raises a stand-in control's event as the control does on the user's action (for a right-click or a repaint).</summary>
+    Public Sub Ausloesen(quelle As Object, ereignis As String, args As EventArgs)
+        Dim typ = quelle.GetType()
+        Do While typ.GetField(ereignis & "Event", BindingFlags.Instance Or BindingFlags.NonPublic) Is Nothing
+            typ = typ.BaseType
+        Loop
+        CType(typ.GetField(ereignis & "Event", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(quelle), [Delegate]).DynamicInvoke(quelle, args)
     End Sub
 End Module

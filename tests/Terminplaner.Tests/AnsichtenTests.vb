@@ -1,0 +1,95 @@
+Imports System.Reflection
+Imports DevExpress.XtraScheduler
+Imports DevExpress.XtraTreeList
+Imports DevExpress.XtraTreeList.Nodes
+Imports Termin_und_Aufgabenplaner
+Imports Xunit
+
+' Job 4: the ribbon pages and nav bar groups through Ansichten, the participant tree and the resource box.
+Public Class AnsichtenTests
+
+    <Fact>
+    Public Sub SeitenUndNavBarGruppenSchaltenDieAnsicht()
+        Dim haupt = Starten()
+        Try
+            haupt.RibbonControl.SelectedPage = haupt.RibbonUrlaub
+            Assert.Equal({"TerminTyp = 1", "Gantt", "TabTermine", "NavbarUrlaub"},
+                         {haupt.TermineBindingSource.Filter, haupt.SchedulerControl1.ActiveViewType.ToString(), haupt.TabControlKalender.SelectedTabPage.Name, haupt.NavBarControl.ActiveGroup.Name})
+            haupt.RibbonControl.SelectedPage = haupt.RibbonAufgaben
+            Assert.Same(haupt.TabAufgaben, haupt.TabControlKalender.SelectedTabPage)
+            haupt.RibbonControl.SelectedPage = haupt.RibbonAdressen
+            Assert.Same(haupt.TabAdressen, haupt.TabControlKalender.SelectedTabPage)
+            haupt.RibbonControl.SelectedPage = haupt.RibbonEinstellung
+            Assert.Same(haupt.TabTermine, haupt.TabControlKalender.SelectedTabPage)
+            Assert.Single(haupt.TabTermine.Controls.OfType(Of UserKalender)())
+            Assert.Equal(DockStyle.Right, haupt.SchedulerControl1.Dock)
+
+            ' the nav bar's "Terminplaner" group, as the user clicks its header
+            haupt.NavBarControl.Controls.OfType(Of Button)().Single(Function(b) b.Text = haupt.NavBarTerminplaner.Caption).PerformClick()
+            Assert.Same(haupt.RibbonTermin, haupt.RibbonControl.SelectedPage)
+            Assert.Equal({"TerminTyp = 0", "Day", "TabTermine"},
+                         {haupt.TermineBindingSource.Filter, haupt.SchedulerControl1.ActiveViewType.ToString(), haupt.TabControlKalender.SelectedTabPage.Name})
+            Assert.Empty(haupt.TabTermine.Controls.OfType(Of UserKalender)())
+            Assert.Equal(DockStyle.Fill, haupt.SchedulerControl1.Dock)
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    ''' <summary>Checks or unchecks a node as the user does with the space key.</summary>
+    Private Shared Sub Umschalten(baum As TreeList, knoten As TreeListNode)
+        baum.SelectedNode = knoten
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(baum, {New KeyEventArgs(Keys.Space)})
+    End Sub
+
+    <Fact>
+    Public Sub TeilnehmerbaumBlendetRessourcenAusUndEin()
+        Dim haupt = Starten()
+        Try
+            Dim anna = TeilnehmerAnlegen(haupt, "Anna")
+            Dim ben = TeilnehmerAnlegen(haupt, "Ben", "Blue")
+            Dim baum = haupt.TreeListTeilnehmer
+            Dim ressourcen = haupt.SchedulerDataStorage1.Resources
+            Dim sichtbar = Function() String.Join(",", {anna, ben}.Where(Function(id) ressourcen.GetResourceById(id).Visible))
+            Dim kategorie = CType(baum.Nodes(0), TreeListNode)
+            Dim annaKnoten = baum.FindNodeByFieldValue("Person", "Anna")
+
+            Umschalten(baum, annaKnoten)
+            Assert.Equal(CStr(ben), sichtbar())
+            Assert.Equal(CheckState.Checked, kategorie.CheckState) ' Ben is still checked
+            Umschalten(baum, kategorie)
+            Assert.Equal("", sichtbar())
+            Assert.False(baum.FindNodeByFieldValue("Person", "Ben").Checked)
+            Umschalten(baum, kategorie)
+            Assert.Equal(anna & "," & ben, sichtbar())
+
+            ' the node colours: a category is cyan, a participant has its resource's colour
+            Dim farbe = Function(k As TreeListNode)
+                            Dim e As New GetCustomNodeCellStyleEventArgs(k, baum.Columns(0))
+                            Ausloesen(baum, "NodeCellStyle", e)
+                            Return e.Appearance.BackColor
+                        End Function
+            Assert.Equal(Color.Cyan, farbe(kategorie))
+            Assert.Equal(ressourcen.GetResourceById(ben).GetColor().ToArgb(), farbe(baum.FindNodeByFieldValue("Person", "Ben")).ToArgb())
+            Assert.Equal(Color.Blue.ToArgb(), ressourcen.GetResourceById(ben).GetColor().ToArgb())
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RessourcenauswahlFiltertAufEinenTeilnehmerUndAlle()
+        Dim haupt = Starten()
+        Try
+            TeilnehmerAnlegen(haupt, "Anna")
+            TeilnehmerAnlegen(haupt, "Ben")
+            Dim box = haupt.AppointmentResourceSuchen.CreateEditor()
+            box.SelectedItem = box.Properties.Items.Cast(Of Object)().Single(Function(i) i.ToString() = "Ben")
+            Assert.Equal("Caption='Ben'", haupt.SchedulerDataStorage1.Resources.Filter)
+            box.SelectedItem = "(Alle)"
+            Assert.Null(haupt.SchedulerDataStorage1.Resources.Filter)
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+End Class

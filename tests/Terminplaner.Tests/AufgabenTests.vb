@@ -1,0 +1,95 @@
+Imports DevExpress.XtraGrid.Views.Base
+Imports Termin_und_Aufgabenplaner
+Imports Xunit
+
+' Job 5: the task lists of the Aufgaben page (AufgabenEintragen, MyAufgaben) and the task buttons of the ribbon.
+Public Class AufgabenTests
+
+    Private Shared Function Liste(haupt As MDIForm, id As Integer) As MyAufgaben
+        Return CType(haupt.StackPanelAufgaben.Controls(CStr(id)), MyAufgaben)
+    End Function
+
+    Private Shared Function Aufgaben(haupt As MDIForm) As DataRow()
+        Return haupt.TerminplanerDataSet.Aufgaben.Rows.Cast(Of DataRow)().ToArray()
+    End Function
+
+    <Fact>
+    Public Sub NeueAufgabeTypenUndLoeschenInDerZuletztGeklicktenListe()
+        Dim haupt = Starten()
+        Try
+            Dim anna = TeilnehmerAnlegen(haupt, "Anna")
+            Dim ben = TeilnehmerAnlegen(haupt, "Ben")
+            haupt.RibbonControl.SelectedPage = haupt.RibbonAufgaben
+            Assert.Equal({CStr(anna), CStr(ben)}, haupt.StackPanelAufgaben.Controls.Cast(Of Control)().Select(Function(c) c.Name))
+            Assert.False(haupt.RibbonPageGroupAufgaben.Enabled)
+
+            Ausloesen(Liste(haupt, ben).GridAufgaben, "Click", EventArgs.Empty)
+            Assert.True(haupt.RibbonPageGroupAufgaben.Enabled And haupt.RibbonPageGroupAufgL.Enabled)
+            haupt.BarButtonAufgabenNeu.PerformClick()
+            Liste(haupt, ben).AufgabenBindingSource.EndEdit() ' the user leaves the new row
+            Dim neu = Aufgaben(haupt).Single()
+            Assert.Equal({Date.Today, ben, "neue Aufgabe", 0, False}, {neu("Datum"), neu("Wer"), neu("Notiz"), neu("AufgabenTyp"), neu("Erledigt")})
+            Assert.Equal(1, Liste(haupt, ben).AufgabenBindingSource.Count)
+            Assert.Equal(0, Liste(haupt, anna).AufgabenBindingSource.Count)
+
+            Dim typen As New List(Of Object)
+            For Each knopf In {haupt.BarButtonAufgabenWichtig, haupt.BarButtonAufgabenArbeit, haupt.BarButtonAufgabenStand}
+                knopf.PerformClick()
+                typen.Add(neu("AufgabenTyp"))
+            Next
+            Assert.Equal(New Object() {1, 2, 0}, typen)
+
+            Antworte(DialogResult.No)
+            haupt.BarButtonAufgabeLoesch.PerformClick()
+            Assert.Equal(DataRowState.Added, neu.RowState)
+            Antworte(DialogResult.Yes)
+            haupt.BarButtonAufgabeLoesch.PerformClick()
+            Assert.Empty(Aufgaben(haupt))
+            Assert.Equal(Termin_und_Aufgabenplaner.My.Resources.Aufgabeloeschen & ": " & Termin_und_Aufgabenplaner.My.Resources.AufgabeloeschenFrage, Meldungen.Last())
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FarbeUndDurchstreichenNachTypDatumUndErledigt()
+        Dim haupt = Starten()
+        Try
+            Dim anna = TeilnehmerAnlegen(haupt, "Anna")
+            Dim morgen = Date.Today.AddDays(1)
+            Dim faelle = {({morgen, 0, False}), ({morgen, 1, False}), ({morgen, 2, False}), ({Date.Today.AddDays(-1), 2, False}), ({morgen, 1, True})}
+            For Each f In faelle
+                haupt.TerminplanerDataSet.Aufgaben.Rows.Add(Nothing, f(0), "Aufgabe", f(2), f(1), anna)
+            Next
+            haupt.RibbonControl.SelectedPage = haupt.RibbonAufgaben
+            Dim grid = Liste(haupt, anna).GridAufgaben
+            Dim gezeichnet As New List(Of String)
+            For i = 0 To faelle.Length - 1
+                Dim e As New RowCellCustomDrawEventArgs(i, grid.Columns("Notiz"), "Aufgabe", "Aufgabe")
+                Ausloesen(grid, "CustomDrawCell", e)
+                gezeichnet.Add(e.Appearance.ForeColor.Name & If(e.Appearance.FontStyleDelta = FontStyle.Strikeout, " durch", ""))
+            Next
+            Assert.Equal({"Black", "Red", "DarkGreen", "Red", "Black durch"}, gezeichnet)
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AuchErledigteZeigtAlleSonstNurOffeneAufgaben()
+        Dim haupt = Starten()
+        Try
+            Dim anna = TeilnehmerAnlegen(haupt, "Anna")
+            Dim tabelle = haupt.TerminplanerDataSet.Aufgaben
+            tabelle.Rows.Add(Nothing, Date.Today, "offen", False, 0, anna)
+            tabelle.Rows.Add(Nothing, Date.Today, "fertig", True, 0, anna)
+            haupt.AufgabenTableAdapter.Update(tabelle)
+            haupt.BarCheckItem1.PerformClick()
+            Assert.Equal({"offen", "fertig"}, Aufgaben(haupt).Select(Function(r) r("Notiz")).OrderByDescending(Function(n) n))
+            haupt.BarCheckItem1.PerformClick()
+            Assert.Equal({"offen"}, Aufgaben(haupt).Select(Function(r) r("Notiz")))
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,91 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports Termin_und_Aufgabenplaner
+Imports Termin_und_Aufgabenplaner.TerminplanerDataSetTableAdapters
+Imports Xunit
+
+' Job 24 (repair: the damaged database, the faulty recurrences of Bilder_anzeigen) and job 23 (the update form).
+' An exception that leaves an event handler goes to Application.ThreadException (without a handler Mono ends the
+' test host's forms), so the tests that reach one catch it there.
+Public Class WartungTests
+
+    <Fact>
+    Public Sub DefekteDatenbankWirdBeiseiteKopiertUndJetcompGerufen()
+        Dim datei = Kopie()
+        File.WriteAllText(datei, "keine Datenbank, nur Text")
+        Dim fehler As Exception = Nothing
+        Dim handler As ThreadExceptionEventHandler = Sub(o, e) fehler = e.Exception
+        AddHandler Application.ThreadException, handler
+        Dim haupt = Starten(datei, False)
+        Try
+            Assert.True(Warten(Function() fehler IsNot Nothing, 30))
+            Assert.Equal("Datenbank Fehler: Ihre Datenbank ist defekt und muss repariert werden!", Meldungen(0))
+            Dim ordner = Path.GetDirectoryName(datei)
+            Assert.Equal("keine Datenbank, nur Text", File.ReadAllText(Path.Combine(ordner, "Terminplaner_defekt.ri11")))
+            Assert.True(File.Exists(Path.Combine(ordner, "Terminplaner_Temp.ri11")))
+            Assert.False(File.Exists(datei))
+            Assert.IsType(Of FileNotFoundException)(fehler) ' JETCOMP.exe (Windows) is not beside the program
+        Finally
+            RemoveHandler Application.ThreadException, handler
+            If haupt.MeldStart IsNot Nothing Then haupt.MeldStart.Close()
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FehlerhafteWiederholungenWerdenKorrigiertUndDerPlanerStartetNeu()
+        Dim datei = Kopie()
+        Dim ds As New TerminplanerDataSet
+        Dim g1 = Guid.NewGuid(), g2 = Guid.NewGuid()
+        Dim serie = NeuerTermin(ds, "Serie", Date.Today.AddHours(8), art:=1)
+        serie.RecurrenceInfo = "<RecurrenceInfo Id=""" & g1.ToString() & """ Type=""0"" Range=""1"" OccurrenceCount=""5"" Periodicity=""1"" />"
+        NeuerTermin(ds, "geändert", Date.Today.AddDays(1).AddHours(9), art:=3).RecurrenceInfo = "<RecurrenceInfo Id=""" & g1.ToString() & """ Index=""1"" />"
+        NeuerTermin(ds, "verwaist", Date.Today.AddHours(9), art:=4).RecurrenceInfo = "<RecurrenceInfo Id=""" & g2.ToString() & """ Index=""2"" />"
+        NeuerTermin(ds, "gespeichertes Vorkommen", Date.Today.AddDays(2).AddHours(8), art:=2).RecurrenceInfo = "<RecurrenceInfo Id=""" & g1.ToString() & """ Index=""2"" />"
+        Adapter(Of TermineTableAdapter)(datei).Update(ds.Termine)
+
+        ' Closing the notice (no OK) ends the branch: the start goes on with the rows as they are.
+        Antworte(DialogResult.Cancel)
+        Dim haupt = Starten(datei)
+        Try
+            Assert.Equal("Fehler in Termin-Datenbank: ", Meldungen(0).Substring(0, 28))
+            Assert.True(haupt.Visible)
+            Assert.Equal(4, Adapter(Of TermineTableAdapter)(datei).Anzahl())
+
+            Assert.Null(Assembly.GetEntryAssembly()) ' so Application.Restart throws here and restarts nothing
+            Antworte(DialogResult.OK)
+            Assert.Throws(Of NotSupportedException)(Sub() haupt.Bilder_anzeigen())
+            Dim neu As New TerminplanerDataSet
+            Adapter(Of TermineTableAdapter)(datei).Fill(neu.Termine)
+            Dim arten = neu.Termine.Rows.Cast(Of TerminplanerDataSet.TermineRow).ToDictionary(Function(r) CStr(r("Betreff")), Function(r) r.EventType)
+            Assert.Equal(New Dictionary(Of String, Integer) From {{"Serie", 1}, {"geändert", 3}, {"gespeichertes Vorkommen", 3}}, arten)
+            Assert.False(Deklar.formschliessen)
+        Finally
+            Application.OpenForms.OfType(Of Meldung).ToList().ForEach(Sub(m) m.Close())
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UpdateFormLaedtOhneHostNichtsUndAbbrechenGibtCancel()
+        Dim installer = Path.GetTempPath() & Deklar.UdateFile
+        If File.Exists(installer) Then File.Delete(installer)
+        Using form As New update
+            form.Show()
+            form.abbrechenButton.PerformClick()
+            Assert.Equal(DialogResult.Cancel, form.DialogResult)
+        End Using
+        Using form As New update
+            form.Show()
+            form.Buttonstart.PerformClick()
+            Assert.False(form.Buttonstart.Enabled)
+            Assert.True(form.ProgressBar1.Visible)
+            Assert.False(form.abbrechenButton.Visible)
+            Assert.True(Warten(Function() form.DialogResult = DialogResult.OK, 30)) ' the download ends (in error) and the installer start is tried
+            Assert.False(Deklar.formschliessen)
+            Assert.False(File.Exists(installer) AndAlso New FileInfo(installer).Length > 0)
+        End Using
+        Deklar.formschliessen = True
+    End Sub
+End Class
