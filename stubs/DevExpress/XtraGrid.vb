@@ -663,11 +663,15 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub AddNewRow()
             Dim cm = Manager
             If cm Is Nothing Then Return
+            ' Mono's DataGridView takes a row added while its new-item row shows for the user's own and throws in CancelEdit; it shows again after.
+            Dim zeigtNeue = Grid IsNot Nothing AndAlso Grid.AllowUserToAddRows
             _fuegtHinzu = True
             Try
+                If zeigtNeue Then Grid.AllowUserToAddRows = False
                 cm.AddNew()
             Finally
                 _fuegtHinzu = False
+                If zeigtNeue Then Grid.AllowUserToAddRows = True
             End Try
             Dim handle = cm.Position
             FocusedRowHandle = handle
