@@ -1497,66 +1497,44 @@ Namespace DevExpress.XtraScheduler
         End Property
     End Class
 
-    Public Class AppointmentLabelStorage
+    ''' <summary>Labels and statuses: items of type T over the source, by index or by id.</summary>
+    Public MustInherit Class ItemStorage(Of T As {BoundObject, New}, TMapping As {MappingInfo, New})
         Inherits BoundStorage
-        Public ReadOnly Property Mappings As New AppointmentLabelMappingInfo
+        Public ReadOnly Property Mappings As New TMapping
         Friend Overrides ReadOnly Property MappingInfoBase As MappingInfo
             Get
                 Return Mappings
             End Get
         End Property
         Friend Overrides Function CreateObject() As BoundObject
-            Return New AppointmentLabel()
+            Return New T()
         End Function
         Public ReadOnly Property Count As Integer
             Get
                 Return ListObjects().Count
             End Get
         End Property
-        Default Public ReadOnly Property Item(index As Integer) As AppointmentLabel
+        Default Public ReadOnly Property Item(index As Integer) As T
             Get
-                Return CType(ListObjects()(index), AppointmentLabel)
+                Return CType(ListObjects()(index), T)
             End Get
         End Property
-        Public Function GetById(id As Object) As AppointmentLabel
-            Return TryCast(FindById(id), AppointmentLabel)
+        Public Function GetById(id As Object) As T
+            Return TryCast(FindById(id), T)
         End Function
-        Public ReadOnly Property Items As List(Of AppointmentLabel)
+        Public ReadOnly Property Items As List(Of T)
             Get
-                Return ListObjects().Cast(Of AppointmentLabel).ToList()
+                Return ListObjects().Cast(Of T).ToList()
             End Get
         End Property
     End Class
 
+    Public Class AppointmentLabelStorage
+        Inherits ItemStorage(Of AppointmentLabel, AppointmentLabelMappingInfo)
+    End Class
+
     Public Class AppointmentStatusStorage
-        Inherits BoundStorage
-        Public ReadOnly Property Mappings As New AppointmentStatusMappingInfo
-        Friend Overrides ReadOnly Property MappingInfoBase As MappingInfo
-            Get
-                Return Mappings
-            End Get
-        End Property
-        Friend Overrides Function CreateObject() As BoundObject
-            Return New AppointmentStatus()
-        End Function
-        Public ReadOnly Property Count As Integer
-            Get
-                Return ListObjects().Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(index As Integer) As AppointmentStatus
-            Get
-                Return CType(ListObjects()(index), AppointmentStatus)
-            End Get
-        End Property
-        Public Function GetById(id As Object) As AppointmentStatus
-            Return TryCast(FindById(id), AppointmentStatus)
-        End Function
-        Public ReadOnly Property Items As List(Of AppointmentStatus)
-            Get
-                Return ListObjects().Cast(Of AppointmentStatus).ToList()
-            End Get
-        End Property
+        Inherits ItemStorage(Of AppointmentStatus, AppointmentStatusMappingInfo)
     End Class
 
     Public Class AppointmentDependencyStorage
