@@ -278,7 +278,7 @@ Partial Public Class MDIForm
             sqlConnection1.ConnectionString = "Provider=SQLOLEDB;Data Source=" & SQL_Adr & ";User ID=" & SQL_Name & ";Password=" & SQL_Pass & ";Initial Catalog=" & SQL_DB
             Dim da As New OleDbDataAdapter("Select * from " & Adressen, sqlConnection1)
             Dim ds As New DataSet()
-            If Deklar.MySQLorSQL Then ' the MySQL choice saved by frmSQL: read through MySql.Data as frmSQL does
+            If Deklar.MySQLorSQL Then ' the MySQL choice saved by frmSQL: read through the MySQL client as frmSQL does
                 Dim con1 As New MySqlConnection("server=" & SQL_Adr & "; User ID=" & SQL_Name & ";Password=" & SQL_Pass & "; Database=" & SQL_DB & ";")
                 Dim da1 As New MySqlDataAdapter("Select * from " & Adressen, con1)
                 da1.Fill(ds)
