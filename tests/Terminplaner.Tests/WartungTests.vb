@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 Imports System.Threading
 Imports Termin_und_Aufgabenplaner
 Imports Termin_und_Aufgabenplaner.TerminplanerDataSetTableAdapters
@@ -10,24 +11,48 @@ Imports Xunit
 ' test host's forms), so the tests that reach one catch it there.
 Public Class WartungTests
 
+    ' The test host runs as testhost.net48.exe from the dotnet SDK, so Application.StartupPath (argument 0) is not the program's
+    ' folder, where JETCOMP.exe lies: the test sets argument 0 as "mono Terminplaner.exe" has it, through Mono's runtime.
+    <DllImport("__Internal")>
+    Private Shared Function mono_runtime_set_main_args(argc As Integer, argv As String()) As Integer
+    End Function
+
     <Fact>
-    Public Sub DefekteDatenbankWirdBeiseiteKopiertUndJetcompGerufen()
+    Public Sub DefekteDatenbankWirdBeiseiteKopiertUndRepariert()
         Dim datei = Kopie()
-        File.WriteAllText(datei, "keine Datenbank, nur Text")
+        Dim ds As New TerminplanerDataSet
+        For i = 1 To 60
+            NeuerTermin(ds, "Termin " & i, Date.Today.AddHours(i))
+        Next
+        Adapter(Of TermineTableAdapter)(datei).Update(ds.Termine)
+        Using f = File.OpenWrite(datei) ' the last page (appointments) gets a broken header
+            f.Seek(-4096, SeekOrigin.End)
+            f.Write(Enumerable.Repeat(CByte(255), 16).ToArray(), 0, 16)
+        End Using
+        Dim defekt = File.ReadAllBytes(datei)
         Dim fehler As Exception = Nothing
         Dim handler As ThreadExceptionEventHandler = Sub(o, e) fehler = e.Exception
         AddHandler Application.ThreadException, handler
+        Dim argumente = Environment.GetCommandLineArgs()
+        mono_runtime_set_main_args(1, {Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Terminplaner.exe")})
         Dim haupt = Starten(datei, False)
         Try
-            Assert.True(Warten(Function() fehler IsNot Nothing, 30))
+            Assert.True(Warten(Function() fehler IsNot Nothing, 60))
             Assert.Equal("Datenbank Fehler: Ihre Datenbank ist defekt und muss repariert werden!", Meldungen(0))
+            Assert.IsType(Of NotSupportedException)(fehler) ' Application.Restart: the test host has no entry assembly
+            Assert.Equal("die Datenbank wurde repariert! Terminplaner wird neu gestartet!", Application.OpenForms.OfType(Of Meldung).Single().Label1.Text)
             Dim ordner = Path.GetDirectoryName(datei)
-            Assert.Equal("keine Datenbank, nur Text", File.ReadAllText(Path.Combine(ordner, "Terminplaner_defekt.ri11")))
-            Assert.True(File.Exists(Path.Combine(ordner, "Terminplaner_Temp.ri11")))
-            Assert.False(File.Exists(datei))
-            Assert.IsType(Of FileNotFoundException)(fehler) ' JETCOMP.exe (Windows) is not beside the program
+            Assert.Equal(defekt, File.ReadAllBytes(Path.Combine(ordner, "Terminplaner_defekt.ri11")))
+            Assert.False(File.Exists(Path.Combine(ordner, "Terminplaner_Temp.ri11")))
+            Dim neu As New TerminplanerDataSet ' the repaired file reads: the appointments before the broken page are back
+            Adapter(Of TermineTableAdapter)(datei).Fill(neu.Termine)
+            Dim betreffe = neu.Termine.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Betreff"))).ToList()
+            Assert.InRange(betreffe.Count, 1, 59)
+            Assert.Equal(Enumerable.Range(1, betreffe.Count).Select(Function(i) "Termin " & i), betreffe)
         Finally
+            mono_runtime_set_main_args(argumente.Length, argumente)
             RemoveHandler Application.ThreadException, handler
+            Application.OpenForms.OfType(Of Meldung).ToList().ForEach(Sub(m) m.Close())
             If haupt.MeldStart IsNot Nothing Then haupt.MeldStart.Close()
             Beenden(haupt)
         End Try
