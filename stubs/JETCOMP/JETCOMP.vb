@@ -2,7 +2,6 @@
 ' "JETCOMP.exe -src:Quelle -dest:Ziel" writes what can still be read of the SQLite database file Quelle into the new file
 ' Ziel, through Debian's sqlite3: its .dump reads each table (past a damaged page it reads the table backwards) and the
 ' statements build Ziel. The other switches (-v4 Jet format, -L1, -y) are ignored.
-Imports System.Diagnostics
 Imports System.IO
 Imports System.Text
 
