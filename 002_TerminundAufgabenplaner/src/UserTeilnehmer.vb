@@ -32,6 +32,7 @@ Public Class UserTeilnehmer
     Private Sub Buttonspeichern_Click(sender As Object, e As EventArgs) Handles Buttonspeichern.Click
         ' Push pending edits from the bound controls into the current row first, or Update would
         ' miss the last change.
+        For Each b As Binding In PersonenBindingSource.CurrencyManager.Bindings : b.WriteValue() : Next ' Mono's EndEdit leaves this out
         PersonenBindingSource.EndEdit()
         PersonenTableAdapter.Update(TerminplanerDataSet.Personen)
         ' Reload the main form's own copy so its scheduler sees the saved people.

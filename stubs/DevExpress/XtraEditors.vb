@@ -380,6 +380,8 @@ Namespace DevExpress.XtraEditors
             MyBase.OnCreateControl()
             Dim mask = Properties.Mask.EditMask
             If Not String.IsNullOrEmpty(mask) Then
+                ' a one-letter mask is the culture's standard pattern ("t" short time), not a custom format
+                If mask.Length = 1 Then mask = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetAllDateTimePatterns(mask(0))(0)
                 Picker.Format = DateTimePickerFormat.Custom
                 Picker.CustomFormat = mask
             End If
@@ -416,8 +418,8 @@ Namespace DevExpress.XtraEditors
             Using dlg As New ColorDialog With {.Color = Color, .FullOpen = Properties.ShowCustomColors}
                 If dlg.ShowDialog(FindForm()) = DialogResult.OK Then
                     Dim c = dlg.Color
-                    SetValueFromUser(If(Properties.StoreColorAsInteger, CObj(c.ToArgb()), c))
                     SetColor(c)
+                    SetValueFromUser(If(Properties.StoreColorAsInteger, CObj(c.ToArgb()), c))
                 End If
             End Using
         End Sub
@@ -548,6 +550,10 @@ Namespace DevExpress.XtraEditors
         Public Event ImageChanged As EventHandler
         Public Sub New()
             Host(_picture)
+            ' Mono's Binding fails to format DBNull as Image and leaves the last picture: show none, as .NET does
+            AddHandler DataBindings.CollectionChanged, Sub(s, e)
+                                                           If TypeOf e.Element Is Binding Then AddHandler CType(e.Element, Binding).BindingComplete, Sub(b, c) If c.Exception IsNot Nothing AndAlso c.BindingCompleteContext = BindingCompleteContext.ControlUpdate Then EditValue = Nothing
+                                                       End Sub
         End Sub
         Protected Overrides Function CreateProperties() As RepositoryItem
             Return New RepositoryItemPictureEdit

@@ -594,6 +594,8 @@ Namespace DevExpress.XtraScheduler
         Public Event RemindersFormShowing As EventHandler(Of RemindersFormEventArgs)
         Public Event ActiveViewChanged As EventHandler
         Public Event VisibleIntervalChanged As EventHandler
+        ''' <summary>The list was rebuilt (view, period or data changed): the date navigator follows.</summary>
+        Friend Event Filled As EventHandler
 
         Public Sub New()
             Views = New SchedulerViewRepository(Me)
@@ -855,6 +857,7 @@ Namespace DevExpress.XtraScheduler
             For Each r As DataGridViewRow In _grid.Rows
                 If TypeOf r.Tag Is Appointment AndAlso selected.Any(Function(s) SameAppointment(s, CType(r.Tag, Appointment))) Then r.Selected = True
             Next
+            RaiseEvent Filled(Me, EventArgs.Empty)
         End Sub
 
         Private Sub AddHeaderRow(day As Date, dayEnd As Date)
@@ -1165,7 +1168,7 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property DayCell As New AppearanceObject
     End Class
 
-    ''' <summary>A month calendar: choosing a day shows it in the scheduler; days with appointments are bold.</summary>
+    ''' <summary>A month calendar following its scheduler: its visible days selected, days with appointments bold; choosing a day shows it in the scheduler.</summary>
     Public Class DateNavigator
         Inherits MonthCalendar
         Implements ISupportInitialize
@@ -1182,7 +1185,9 @@ Namespace DevExpress.XtraScheduler
 
         Public Sub New()
             MyBase.FirstDayOfWeek = Day.Monday
-            MaxSelectionCount = 1
+            MaxSelectionCount = 366
+            ' Mono's cells are one Font.Height high; at 8.25 pt its text is taller and no day number is drawn
+            Font = New Font(Font.FontFamily, 8)
         End Sub
 
         Public Property DateTime As Date
@@ -1208,9 +1213,18 @@ Namespace DevExpress.XtraScheduler
                 Return _scheduler
             End Get
             Set(value As SchedulerControl)
+                If _scheduler IsNot Nothing Then RemoveHandler _scheduler.Filled, AddressOf Scheduler_Filled
                 _scheduler = value
+                If _scheduler IsNot Nothing Then AddHandler _scheduler.Filled, AddressOf Scheduler_Filled
             End Set
         End Property
+
+        Private Sub Scheduler_Filled(sender As Object, e As EventArgs)
+            Dim shown = _scheduler.ActiveView.GetVisibleIntervals()
+            SelectionRange = New SelectionRange(shown.Start, shown.End.AddDays(-1))
+            Dim range = GetDisplayRange(False)
+            BoldedDates = _scheduler.VisibleAppointments(New TimeInterval(range.Start, range.End.AddDays(1))).Select(Function(a) a.Start.Date).ToArray()
+        End Sub
 
         Protected Overrides Sub OnDateSelected(e As DateRangeEventArgs)
             MyBase.OnDateSelected(e)

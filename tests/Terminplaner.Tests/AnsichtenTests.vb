@@ -31,6 +31,21 @@ Public Class AnsichtenTests
                          {haupt.TermineBindingSource.Filter, haupt.SchedulerControl1.ActiveViewType.ToString(), haupt.TabControlKalender.SelectedTabPage.Name})
             Assert.Empty(haupt.TabTermine.Controls.OfType(Of UserKalender)())
             Assert.Equal(DockStyle.Fill, haupt.SchedulerControl1.Dock)
+
+            ' the date navigator shows and follows the scheduler's days: Vor, a view change, a picked day
+            Dim navi = haupt.DateNavigator1
+            Dim gezeigt = Function() navi.SelectionStart & "-" & navi.SelectionEnd
+            Assert.True(Warten(Function() gezeigt() = Date.Today & "-" & Date.Today))
+            haupt.NavigateViewForwardItem1.PerformClick()
+            Assert.True(Warten(Function() gezeigt() = Date.Today.AddDays(1) & "-" & Date.Today.AddDays(1)))
+            haupt.RibbonControl.SelectedPage = haupt.RibbonUrlaub
+            Assert.True(Warten(Function() gezeigt() = Date.Today.AddDays(1) & "-" & Date.Today.AddDays(31)), gezeigt())
+            Dim punkt As New Point(navi.Width \ 2, navi.Height \ 2)
+            If navi.HitTest(punkt).Time = haupt.SchedulerControl1.Start Then punkt.X += navi.Width \ 7
+            Dim tag = navi.HitTest(punkt).Time
+            Eingeben(navi, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, punkt.X, punkt.Y, 0))
+            Eingeben(navi, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, punkt.X, punkt.Y, 0))
+            Assert.Equal(tag, haupt.SchedulerControl1.Start)
         Finally
             Beenden(haupt)
         End Try

@@ -16,13 +16,13 @@ Public Class EinstellungenTests
         Return CType(c.Controls.Find(name, True).Single(), T)
     End Function
 
-    ' Writes the edited fields to their rows, as leaving them does.
-    Private Shared Sub Verlassen(c As Control)
-        For Each b As Binding In c.DataBindings
-            b.WriteValue()
-        Next
-        For Each k As Control In c.Controls
-            Verlassen(k)
+    ' Types a time as the user does: a click on the hours, their digits, Right, the minutes' digits.
+    Private Shared Sub Tippen(zeit As DevExpress.XtraEditors.TimeEdit, text As String)
+        Dim feld = zeit.Controls(0)
+        Application.DoEvents() ' shown, before the user clicks it
+        Eingeben(feld, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 3, feld.Height \ 2, 0))
+        For Each z In text
+            If z = ":"c Then Eingeben(feld, "OnKeyDown", New KeyEventArgs(Keys.Right)) Else Eingeben(feld, "OnKeyPress", New KeyPressEventArgs(z))
         Next
     End Sub
 
@@ -47,7 +47,7 @@ Public Class EinstellungenTests
             uk.ComboBoxIntervall.SelectedIndex = 2
             Assert.Equal(TimeSpan.FromMinutes(15), haupt.SchedulerControl1.DayView.TimeScale)
             Assert.True(uk.ButtonSpeichern.Visible)
-            uk.TimeStart.EditValue = New Date(1899, 12, 30, 6, 0, 0)
+            Tippen(uk.TimeStart, "06:00")
             Assert.Equal(8, CDate(uk.TimeArbeit.EditValue).Hour)
             Assert.Equal(16, CDate(uk.TimeFeierabend.EditValue).Hour)
             Assert.Equal(18, CDate(uk.TimeEnde.EditValue).Hour)
@@ -56,6 +56,10 @@ Public Class EinstellungenTests
             Assert.Equal(TimeSpan.FromHours(18), ansicht.VisibleTime.End)
             Assert.Equal(TimeSpan.FromHours(8), ansicht.WorkTime.Start)
             Assert.Equal(TimeSpan.FromHours(16), ansicht.WorkTime.End)
+            Tippen(uk.TimeArbeit, "07:30")
+            Tippen(uk.TimeFeierabend, "18:00")
+            Assert.Equal(New TimeSpan(7, 30, 0), ansicht.WorkTime.Start)
+            Assert.Equal(TimeSpan.FromHours(18), ansicht.WorkTime.End)
             Tag(uk, "chkFri").Checked = False
             Tag(uk, "chkSun").Checked = True
             uk.ComboBoxSyn.SelectedIndex = 2
@@ -75,7 +79,8 @@ Public Class EinstellungenTests
             Assert.Equal(120, zeile.synctime)
             Assert.Equal(6, zeile.AnzeigeStart.Hour)
             Assert.Equal(TimeSpan.FromMinutes(15), haupt.SchedulerControl1.DayView.TimeScale)
-            Assert.Equal(TimeSpan.FromHours(16), haupt.SchedulerControl1.DayView.WorkTime.End)
+            Assert.Equal(TimeSpan.FromHours(18), haupt.SchedulerControl1.DayView.WorkTime.End)
+            Assert.Equal(30, zeile.Arbeitstart.Minute)
             haupt.BarButtonKalender.PerformClick()
             Dim uk = Panel(Of UserKalender)(haupt)
             Assert.Equal("15 Minuten", uk.ComboBoxIntervall.Text)
@@ -99,10 +104,24 @@ Public Class EinstellungenTests
             ut.txtEmailAddress.SelectedIndex = 0
             ut.chkVisible.Checked = True
             ut.chkLocked.Checked = True
-            ut.UltraColorFarbe1.EditValue = Color.Red
+            ' a click on the colour box opens the colour dialog: the red field of its palette, OK
+            Antworten.Enqueue(Function(f)
+                                  Dim palette = f.Controls.Cast(Of Control)().Single(Function(k) k.GetType().Name = "BaseColorControl")
+                                  Eingeben(palette.Controls.Cast(Of Control)().Where(Function(k) k.Left = 0).OrderBy(Function(k) k.Top).ElementAt(1), "OnClick", EventArgs.Empty)
+                                  Return DialogResult.OK
+                              End Function)
+            Eingeben(ut.UltraColorFarbe1.Controls(0), "OnClick", EventArgs.Empty)
             Assert.Equal(CStr(Color.Red.ToArgb()), ut.TextFarbe.Text)
+            ' "Bild": a picture chosen in the file dialog
+            Dim bild = Path.Combine(Ordner, "anna.png")
+            Using b As New Bitmap(4, 4) : b.Save(bild, Imaging.ImageFormat.Png) : End Using
+            Antworten.Enqueue(Function(f)
+                                  f.Controls.OfType(Of ComboBox)().Single(Function(k) k.GetType() Is GetType(ComboBox) AndAlso k.DropDownStyle = ComboBoxStyle.DropDown).Text = bild
+                                  f.Controls.OfType(Of Button)().Single(Function(k) k.Text = "Open").PerformClick()
+                                  Return DialogResult.OK
+                              End Function)
+            ut.ButtonBild.PerformClick()
             Assert.True(ut.Buttonspeichern.Visible)
-            Verlassen(ut)
             ut.Buttonspeichern.PerformClick()
             Assert.False(ut.Buttonspeichern.Visible)
 
@@ -113,11 +132,14 @@ Public Class EinstellungenTests
             Dim p = Assert.Single(gelesen.Personen.Rows.Cast(Of TerminplanerDataSet.PersonenRow)())
             Assert.Equal("Anna", p.Person)
             Assert.Equal("-65536", p.Farbe)
+            Assert.False(p.IsNull("Foto"))
             Assert.Equal(1, p.Kategorie)
             Assert.True(p.sichtbar And CBool(p("gesperrt")))
             Assert.NotNull(haupt.TreeListTeilnehmer.FindNodeByFieldValue("Person", "Anna"))
             Dim r = haupt.SchedulerDataStorage1.Resources.GetResourceById(p.ID)
             Assert.Equal("Anna", r.Caption)
+            ut.ButtonneuenTeilnehmer.PerformClick()
+            Assert.Null(ut.PictureEdit1.Image) ' the next one starts without Anna's picture
         Finally
             Beenden(haupt)
         End Try

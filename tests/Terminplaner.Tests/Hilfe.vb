@@ -105,6 +105,11 @@ Module Hilfe
         Return personen.Rows.Cast(Of TerminplanerDataSet.PersonenRow)().First(Function(p) p.Person = name).ID
     End Function
 
+    ''' <summary>Hands a WinForms control the user's mouse or key input (OnMouseDown, OnKeyPress, OnClick...) as its window does.</summary>
+    Public Sub Eingeben(c As Control, methode As String, args As EventArgs)
+        GetType(Control).GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {args})
+    End Sub
+
     ''' <summary>Raises a stand-in control's event as the control does on the user's action (for a right-click or a repaint).</summary>
     Public Sub Ausloesen(quelle As Object, ereignis As String, args As EventArgs)
         Dim typ = quelle.GetType()
