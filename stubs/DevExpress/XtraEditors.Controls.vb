@@ -162,8 +162,19 @@ Namespace DevExpress.XtraEditors.Controls
     Public Class CheckedListBoxItem
         Public Property Value As Object
         Public Property Description As String
-        Public Property CheckState As CheckState
+        Friend Zustand As CheckState
+        Friend Owner As CheckedListBoxControl
         Public Property Enabled As Boolean = True
+        ''' <summary>A state set by the code shows in the item's list.</summary>
+        Public Property CheckState As CheckState
+            Get
+                Return Zustand
+            End Get
+            Set(value As CheckState)
+                Zustand = value
+                If Owner IsNot Nothing Then Owner.Zeigen(Me)
+            End Set
+        End Property
         Public Sub New()
         End Sub
         Public Sub New(value As Object)

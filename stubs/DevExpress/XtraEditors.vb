@@ -286,7 +286,7 @@ Namespace DevExpress.XtraEditors
                 Return Combo.SelectedIndex
             End Get
             Set(value As Integer)
-                Combo.SelectedIndex = value
+                Combo.SelectedIndex = If(value >= 0 AndAlso value < Combo.Items.Count, value, -1) ' an index out of range is no selection
             End Set
         End Property
         Public Property SelectedItem As Object
@@ -622,8 +622,13 @@ Namespace DevExpress.XtraEditors
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             For i = 0 To Items.Count - 1
                 Dim it = TryCast(Items(i), CheckedListBoxItem)
-                If it IsNot Nothing Then SetItemCheckState(i, it.CheckState)
+                If it IsNot Nothing Then it.Owner = Me : SetItemCheckState(i, it.CheckState)
             Next
+        End Sub
+        ''' <summary>Shows a check state the code gives an item.</summary>
+        Friend Sub Zeigen(it As CheckedListBoxItem)
+            Dim i = Items.IndexOf(it)
+            If i >= 0 Then SetItemCheckState(i, it.CheckState)
         End Sub
         Protected Overrides Sub OnItemCheck(ice As ItemCheckEventArgs)
             If CheckMode = CheckMode.Single AndAlso ice.NewValue = CheckState.Checked Then
@@ -632,7 +637,7 @@ Namespace DevExpress.XtraEditors
                 Next
             End If
             Dim it = TryCast(Items(ice.Index), CheckedListBoxItem)
-            If it IsNot Nothing Then it.CheckState = ice.NewValue
+            If it IsNot Nothing Then it.Zustand = ice.NewValue
             MyBase.OnItemCheck(ice)
         End Sub
     End Class

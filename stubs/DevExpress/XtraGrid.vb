@@ -31,10 +31,15 @@ Namespace DevExpress.XtraGrid
     Public Class GridControl
         Inherits Control
         Implements ISupportInitialize
-        Friend ReadOnly Grid As New DataGridView With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
+        Friend ReadOnly Grid As New Tabelle With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .RowHeadersVisible = False, .BackgroundColor = SystemColors.Window,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill}
         Friend ReadOnly CaptionLabel As New Label With {.Dock = DockStyle.Top, .Visible = False, .TextAlign = ContentAlignment.MiddleCenter}
+        ''' <summary>The new-item row (Mono's own new row of a bound DataGridView is faulty): a click adds a row.</summary>
+        Friend ReadOnly NewItemRow As New Button With {.Dock = DockStyle.Bottom, .Visible = False, .Height = 22, .FlatStyle = FlatStyle.Flat,
+            .TextAlign = ContentAlignment.MiddleLeft, .BackColor = SystemColors.Window, .ForeColor = SystemColors.GrayText}
+        ''' <summary>The find panel: the typed text filters the view's rows.</summary>
+        Friend ReadOnly FindBox As New TextBox With {.Dock = DockStyle.Top, .Visible = False}
         Private _dataSource As Object
         Private _dataMember As String = ""
         Private _mainView As BaseView
@@ -47,6 +52,8 @@ Namespace DevExpress.XtraGrid
         Public Sub New()
             Controls.Add(Grid)
             Controls.Add(CaptionLabel)
+            Controls.Add(NewItemRow)
+            Controls.Add(FindBox)
             AddHandler Grid.DataError, Sub(s, e) e.ThrowException = False
         End Sub
 
@@ -82,8 +89,11 @@ Namespace DevExpress.XtraGrid
             If _initializing Then Return
             Dim gv = TryCast(_mainView, GridView)
             If gv IsNot Nothing Then gv.BuildColumns()
-            Grid.DataMember = _dataMember
-            Grid.DataSource = _dataSource
+            ' Mono's DataGridView shows no rows of a DataSet with a DataMember: it is bound to the member's table.
+            Dim ds = TryCast(_dataSource, DataSet)
+            Dim tabelle = If(ds Is Nothing OrElse Not ds.Tables.Contains(_dataMember), Nothing, ds.Tables(_dataMember))
+            Grid.DataMember = If(tabelle Is Nothing, _dataMember, "")
+            Grid.DataSource = If(tabelle, _dataSource)
             If gv IsNot Nothing Then gv.ApplySort()
             If _quelle IsNot Nothing Then RemoveHandler _quelle.ListChanged, AddressOf QuelleGeaendert
             _quelle = TryCast(_dataSource, BindingSource)
@@ -97,6 +107,28 @@ Namespace DevExpress.XtraGrid
             Dim neu = TryCast(_quelle(e.NewIndex), DataRowView)
             If neu IsNot Nothing AndAlso neu.IsNew Then gv.NeueZeile(_quelle, e.NewIndex)
         End Sub
+
+        ''' <summary>The hosted DataGridView: Enter ends the edit of the current row, as in a grid view.</summary>
+        Friend Class Tabelle
+            Inherits DataGridView
+            Private _liste As CurrencyManager
+            Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+                Dim erledigt = MyBase.ProcessDataGridViewKey(e)
+                If e.KeyCode = Keys.Enter AndAlso _liste IsNot Nothing Then _liste.EndCurrentEdit()
+                Return erledigt
+            End Function
+            ''' <summary>Listens to the bound list after the grid itself (each binding puts the grid's handler last).</summary>
+            Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
+                MyBase.OnDataBindingComplete(e)
+                If _liste IsNot Nothing Then RemoveHandler _liste.ListChanged, AddressOf ListeGeaendert
+                _liste = If(DataSource Is Nothing, Nothing, TryCast(BindingContext(DataSource, DataMember), CurrencyManager))
+                If _liste IsNot Nothing Then AddHandler _liste.ListChanged, AddressOf ListeGeaendert
+            End Sub
+            ''' <summary>Mono's DataView raises ItemAdded again when a new row is committed, and the grid adds a second row for it: a reset takes it away.</summary>
+            Private Sub ListeGeaendert(sender As Object, e As ListChangedEventArgs)
+                If e.ListChangedType = ListChangedType.ItemAdded AndAlso Rows.Count > _liste.Count Then _liste.Refresh()
+            End Sub
+        End Class
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _initializing = True
@@ -476,7 +508,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
                                                If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
                                                RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(e.RowIndex, ColumnOf(e.ColumnIndex), g.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))
                                            End Sub
-            AddHandler g.UserAddedRow, Sub(s, e) RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(Math.Max(0, e.Row.Index - 1)))
+            AddHandler g.Leave, AddressOf GridVerlassen
+            AddHandler grid.NewItemRow.Click, AddressOf NewItemRowClick
+            AddHandler grid.FindBox.TextChanged, AddressOf Finden
             AddHandler g.CellBeginEdit, Sub(s, e)
                                             Dim col = ColumnOf(e.ColumnIndex)
                                             RaiseEvent CustomRowCellEditForEditing(Me, New CustomRowCellEditEventArgs(e.RowIndex, col, If(col Is Nothing, Nothing, col.ColumnEdit)))
@@ -530,7 +564,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If c.OptionsColumn.AllowSort = DefaultBoolean.False Then dc.SortMode = DataGridViewColumnSortMode.NotSortable
                 g.Columns.Add(dc)
             Next
-            g.AllowUserToAddRows = OptionsView.NewItemRowPosition <> NewItemRowPosition.None
+            GridControl.NewItemRow.Visible = OptionsView.NewItemRowPosition <> NewItemRowPosition.None
+            GridControl.NewItemRow.Dock = If(OptionsView.NewItemRowPosition = NewItemRowPosition.Top, DockStyle.Top, DockStyle.Bottom)
+            GridControl.NewItemRow.Text = If(NewItemRowText = "", "Hier klicken, um eine neue Zeile hinzuzufügen", NewItemRowText)
+            GridControl.FindBox.Visible = OptionsFind.AlwaysVisible
             g.MultiSelect = OptionsSelection.MultiSelect
             g.RowHeadersVisible = OptionsView.ShowIndicator AndAlso False
             g.ColumnHeadersVisible = True
@@ -604,7 +641,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private ReadOnly Property Manager As CurrencyManager
             Get
                 If GridControl Is Nothing OrElse GridControl.DataSource Is Nothing Then Return Nothing
-                Return TryCast(GridControl.BindingContext(GridControl.DataSource, GridControl.DataMember), CurrencyManager)
+                Return TryCast(GridControl.BindingContext(Grid.DataSource, Grid.DataMember), CurrencyManager)
             End Get
         End Property
 
@@ -623,7 +660,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Function GetSelectedRows() As Integer()
             Dim g = Grid
             If g Is Nothing Then Return New Integer() {}
-            Return g.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Index).OrderBy(Function(i) i).ToArray()
+            ' A row being removed has no item left.
+            Return g.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) r.DataBoundItem IsNot Nothing).Select(Function(r) r.Index).OrderBy(Function(i) i).ToArray()
         End Function
 
         Public Property FocusedRowHandle As Integer
@@ -647,14 +685,14 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property RowCount As Integer
             Get
                 Dim g = Grid
-                Return If(g Is Nothing, 0, g.Rows.Count - If(g.AllowUserToAddRows, 1, 0))
+                Return If(g Is Nothing, 0, g.Rows.Count)
             End Get
         End Property
 
         Private _fuegtHinzu As Boolean
 
         Friend Sub NeueZeile(quelle As BindingSource, handle As Integer)
-            If _fuegtHinzu OrElse Grid Is Nothing OrElse Grid.AllowUserToAddRows Then Return
+            If _fuegtHinzu OrElse Grid Is Nothing Then Return
             quelle.Position = handle
             RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(handle))
         End Sub
@@ -663,19 +701,46 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub AddNewRow()
             Dim cm = Manager
             If cm Is Nothing Then Return
-            ' Mono's DataGridView takes a row added while its new-item row shows for the user's own and throws in CancelEdit; it shows again after.
-            Dim zeigtNeue = Grid IsNot Nothing AndAlso Grid.AllowUserToAddRows
             _fuegtHinzu = True
             Try
-                If zeigtNeue Then Grid.AllowUserToAddRows = False
                 cm.AddNew()
             Finally
                 _fuegtHinzu = False
-                If zeigtNeue Then Grid.AllowUserToAddRows = True
             End Try
             Dim handle = cm.Position
             FocusedRowHandle = handle
             RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(handle))
+        End Sub
+
+        ''' <summary>The user's click into the new-item row adds a row and opens its first editable cell.</summary>
+        Private Sub NewItemRowClick(sender As Object, e As EventArgs)
+            AddNewRow()
+            Dim g = Grid
+            Dim spalte = g.Columns.Cast(Of DataGridViewColumn)().FirstOrDefault(Function(c) c.Visible AndAlso Not c.ReadOnly)
+            If g.CurrentRow Is Nothing OrElse spalte Is Nothing Then Return
+            g.Focus()
+            g.CurrentCell = g.CurrentRow.Cells(spalte.Index)
+            g.BeginEdit(True)
+        End Sub
+
+        ''' <summary>Leaving the grid ends the edit: a new row holding a typed value is added, one without is dropped.</summary>
+        Private Sub GridVerlassen(sender As Object, e As EventArgs)
+            Dim g = Grid
+            g.EndEdit()
+            Dim cm = Manager
+            Dim neu = If(cm Is Nothing OrElse cm.Position < 0 OrElse cm.Position >= g.Rows.Count, Nothing, TryCast(cm.Current, DataRowView))
+            If neu Is Nothing OrElse Not neu.IsNew Then Return
+            If g.Rows(cm.Position).Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "") <> "") Then cm.EndCurrentEdit() Else cm.CancelCurrentEdit()
+        End Sub
+
+        ''' <summary>The find panel shows only the rows holding the typed text in one of their cells; the bound list stays as it is.</summary>
+        Private Sub Finden(sender As Object, e As EventArgs)
+            Dim g = Grid
+            Dim text = GridControl.FindBox.Text.Trim()
+            g.CurrentCell = Nothing ' the current row can't be hidden
+            For Each r As DataGridViewRow In g.Rows
+                r.Visible = text = "" OrElse r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "").IndexOf(text, StringComparison.CurrentCultureIgnoreCase) >= 0)
+            Next
         End Sub
 
         Public Sub DeleteRow(rowHandle As Integer)

@@ -92,6 +92,7 @@ Namespace DevExpress.XtraTreeList
         Inherits TreeView
         Implements ISupportInitialize
         Private _dataSource As Object
+        Private _liste As IBindingList
         Public ReadOnly Property Columns As New TreeListColumnCollection
         Public ReadOnly Property Bands As New List(Of TreeListBand)
         Public ReadOnly Property Appearance As New TreeListAppearances
@@ -151,10 +152,18 @@ Namespace DevExpress.XtraTreeList
                 Return _dataSource
             End Get
             Set(value As Object)
+                If _liste IsNot Nothing Then RemoveHandler _liste.ListChanged, AddressOf ListeGeaendert
                 _dataSource = value
+                _liste = TryCast(ListBindingHelper.GetList(value), IBindingList)
+                If _liste IsNot Nothing Then AddHandler _liste.ListChanged, AddressOf ListeGeaendert
                 LoadFromDataSource()
             End Set
         End Property
+
+        ''' <summary>The nodes follow the bound list: rebuilt when rows come or go, redrawn when a row changes.</summary>
+        Private Sub ListeGeaendert(sender As Object, e As ListChangedEventArgs)
+            If e.ListChangedType = ListChangedType.ItemChanged Then Invalidate() Else LoadFromDataSource()
+        End Sub
 
         ''' <summary>One node per row of the data source (under its parent where KeyFieldName/ParentFieldName are set).</summary>
         Private Sub LoadFromDataSource()
