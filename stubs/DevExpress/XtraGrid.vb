@@ -733,14 +733,19 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If g.Rows(cm.Position).Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "") <> "") Then cm.EndCurrentEdit() Else cm.CancelCurrentEdit()
         End Sub
 
-        ''' <summary>The find panel shows only the rows holding the typed text in one of their cells; the bound list stays as it is.</summary>
+        ''' <summary>The find panel shows the rows holding the typed text in a shown column, in a view of the grid's own; the bound list stays as it is.</summary>
         Private Sub Finden(sender As Object, e As EventArgs)
-            Dim g = Grid
-            Dim text = GridControl.FindBox.Text.Trim()
-            g.CurrentCell = Nothing ' the current row can't be hidden
-            For Each r As DataGridViewRow In g.Rows
-                r.Visible = text = "" OrElse r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "").IndexOf(text, StringComparison.CurrentCultureIgnoreCase) >= 0)
-            Next
+            Dim gesucht = GridControl.FindBox.Text.Trim()
+            Dim liste = ListBindingHelper.GetList(GridControl.DataSource, GridControl.DataMember)
+            Dim quelle = TryCast(If(TryCast(liste, BindingSource)?.List, liste), DataView)
+            If gesucht = "" OrElse quelle Is Nothing Then
+                GridControl.Rebind()
+                Return
+            End If
+            Dim muster = "'%" & System.Text.RegularExpressions.Regex.Replace(gesucht.Replace("'", "''"), "[\[\]*%]", "[$0]") & "%'"
+            Dim bedingung = String.Join(" OR ", Columns.Where(Function(c) c.Visible).Select(Function(c) "Convert([" & c.FieldName & "], 'System.String') LIKE " & muster))
+            If quelle.RowFilter <> "" Then bedingung = "(" & quelle.RowFilter & ") AND (" & bedingung & ")"
+            Grid.DataSource = New DataView(quelle.Table, bedingung, quelle.Sort, quelle.RowStateFilter)
         End Sub
 
         Public Sub DeleteRow(rowHandle As Integer)
