@@ -164,8 +164,18 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property FieldName As String = ""
         Public Property Caption As String = ""
         Public Property Width As Integer = 75
-        Public Property ColumnEdit As RepositoryItem
+        Private _columnEdit As RepositoryItem
         Public Property View As GridView
+        ''' <summary>An editor given after the grid was built (a combo filled in Load) rebuilds the grid's columns.</summary>
+        Public Property ColumnEdit As RepositoryItem
+            Get
+                Return _columnEdit
+            End Get
+            Set(value As RepositoryItem)
+                _columnEdit = value
+                If View IsNot Nothing AndAlso View.GridControl IsNot Nothing Then View.GridControl.Rebind()
+            End Set
+        End Property
         Public ReadOnly Property AppearanceCell As New AppearanceObject
         Public ReadOnly Property AppearanceHeader As New AppearanceObject
         Public ReadOnly Property OptionsColumn As New OptionsColumn
@@ -660,8 +670,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Function GetSelectedRows() As Integer()
             Dim g = Grid
             If g Is Nothing Then Return New Integer() {}
-            ' A row being removed has no item left.
-            Return g.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) r.DataBoundItem IsNot Nothing).Select(Function(r) r.Index).OrderBy(Function(i) i).ToArray()
+            Return g.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Index).OrderBy(Function(i) i).ToArray()
         End Function
 
         Public Property FocusedRowHandle As Integer

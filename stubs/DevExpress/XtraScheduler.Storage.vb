@@ -206,7 +206,7 @@ Namespace DevExpress.XtraScheduler
                 Values.TryGetValue(prop, v)
                 Return v
             End If
-            If Row.RowState = DataRowState.Deleted OrElse Row.RowState = DataRowState.Detached AndAlso Row.Table Is Nothing Then Return Nothing
+            If Row.RowState = DataRowState.Deleted OrElse Not Row.HasVersion(DataRowVersion.Default) Then Return Nothing ' deleted, or removed from its table
             Dim o = Row(col)
             Return If(TypeOf o Is DBNull, Nothing, o)
         End Function

@@ -269,7 +269,8 @@ Public Class AdressenTests
     End Sub
 
     ' Job 8: frmSQL with MySQL lists databases and tables, reads the table into 18 field combos and saves MySQLPfade.res;
-    ' the next start loads the addresses from MariaDB, hides add/delete/save and reloads with "Aktualisieren".
+    ' the next start loads the addresses from MariaDB, hides add/delete/save and reloads with "Aktualisieren"; frmSQL opened again
+    ' shows MySQL ticked.
     <Fact>
     Public Sub MySqlAdressenVerbindenUndBeimStartLaden()
         MariaDB("DELETE FROM kunden WHERE Kundennummer = 'K-102'")
@@ -320,6 +321,9 @@ Public Class AdressenTests
             haupt.AdressenAktualisieren.PerformClick()
             Assert.Equal(3, t.Count)
             Assert.Equal("Neu KG", CType(t.Rows(2), TerminplanerDataSet.AdressenRow).Firma)
+            Dim haken = CheckState.Unchecked
+            SqlFormular(haupt, Sub(sq) haken = sq.CheckSQL.GetItemCheckState(1)) ' opened again, the saved choice is ticked
+            Assert.Equal(CheckState.Checked, haken)
         Finally
             MariaDB("DELETE FROM kunden WHERE Kundennummer = 'K-102'")
             Deklar.SQLJa = False

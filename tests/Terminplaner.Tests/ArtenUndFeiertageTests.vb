@@ -23,20 +23,32 @@ Public Class ArtenUndFeiertageTests
         End Using
     End Sub
 
-    ' Adds a row in the grid's new-item row and fills it.
-    Private Shared Sub Neu(v As GridView, ParamArray werte As Object())
-        v.AddNewRow()
-        Dim r = v.GetDataRow(v.FocusedRowHandle)
+    Private Const Geschuetzt = BindingFlags.Instance Or BindingFlags.NonPublic
+
+    ' Fills the grid's new-item row as the user does: a click into it, each value typed into its cell's editor
+    ' ("Color": a double-click into the cell, which also clicks the row, and the colour dialog's OK), Enter.
+    Private Shared Sub Neu(v As GridView, ParamArray werte As String())
+        Dim g = v.GridControl.Controls.OfType(Of DataGridView)().Single()
+        v.GridControl.Controls.OfType(Of Button)().Single().PerformClick()
         For i = 0 To werte.Length - 1 Step 2
-            r(CStr(werte(i))) = werte(i + 1)
+            Dim spalte = g.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.DataPropertyName = werte(i))
+            If werte(i) = "Color" Then
+                GetType(DataGridView).GetMethod("OnCellMouseClick", Geschuetzt).Invoke(g, {New DataGridViewCellMouseEventArgs(spalte.Index, g.CurrentRow.Index, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+                GetType(DataGridView).GetMethod("OnCellDoubleClick", Geschuetzt).Invoke(g, {New DataGridViewCellEventArgs(spalte.Index, g.CurrentRow.Index)})
+                Continue For
+            End If
+            g.CurrentCell = g.CurrentRow.Cells(spalte.Index)
+            g.BeginEdit(True)
+            g.EditingControl.Text = werte(i + 1)
         Next
-        CType(v.GridControl.BindingContext(v.GridControl.DataSource, v.GridControl.DataMember), CurrencyManager).EndCurrentEdit()
+        GetType(DataGridView).GetMethod("ProcessDialogKey", Geschuetzt).Invoke(g, {Keys.Enter})
     End Sub
 
-    ' The Delete key in the grid, as the user presses it on the focused row.
+    ' The Delete key in the grid, as the user presses it on the row of that type.
     Private Shared Sub Entf(v As GridView, art As String)
-        v.FocusedRowHandle = Enumerable.Range(0, v.RowCount).First(Function(h) Equals(v.GetRowCellValue(h, "Art"), art))
-        Ausloesen(v, "KeyDown", New KeyEventArgs(Keys.Delete))
+        Dim g = v.GridControl.Controls.OfType(Of DataGridView)().Single()
+        g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Equals(CType(r.DataBoundItem, DataRowView)("Art"), art)).Cells(0)
+        GetType(DataGridView).GetMethod("OnKeyDown", Geschuetzt).Invoke(g, {New KeyEventArgs(Keys.Delete)})
     End Sub
 
     ' Job 13: a new type is saved and becomes a label; Delete asks, No keeps the row, Yes removes it.
@@ -44,24 +56,27 @@ Public Class ArtenUndFeiertageTests
     Public Sub TerminartenBearbeitenLoeschenUndSpeichern()
         Dim haupt = Starten()
         Try
-            Dim zahl As Integer
+            Dim zahl As Integer, legende = ""
             Antworten.Enqueue(Function(f)
                                   Dim v = CType(f, frmTerminart).GridView1
                                   ImDialog(f, Sub()
-                                                  Neu(v, "Art", "Massage", "Dauer", "60 Minuten", "Color", "Red")
-                                                  Neu(v, "Art", "Fehlt", "Dauer", "30 Minuten", "Color", "Blue")
+                                                  Neu(v, "Art", "Massage", "Color", "", "Dauer", "60 Minuten")
+                                                  legende = String.Join(",", haupt.TreeListTerminarten.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                                                  Neu(v, "Art", "Fehlt", "Color", "")
                                                   Entf(v, "Fehlt")
                                                   zahl = haupt.TerminplanerDataSet.Terminarten.Count
                                                   Entf(v, "Fehlt")
-                                              End Sub, DialogResult.No, DialogResult.Yes)
+                                              End Sub, DialogResult.OK, DialogResult.OK, DialogResult.No, DialogResult.Yes)
                                   CType(f, frmTerminart).OK_Button.PerformClick()
                                   Return DialogResult.OK
                               End Function)
             haupt.BarButtonTerminarten.PerformClick()
             Assert.Equal(2, zahl)
+            Assert.Equal("Massage", legende) ' the legend follows the table the dialog refilled
             Assert.Equal(2, Meldungen.Where(Function(m) m = Termin_und_Aufgabenplaner.My.Resources.Terminloeschen1).Count())
             Dim arten = haupt.TerminplanerDataSet.Terminarten.Select().Select(Function(r) CStr(r("Art"))).ToArray()
             Assert.Equal({"keine Terminart", "Massage"}, arten)
+            Assert.Equal("60 Minuten", haupt.TerminplanerDataSet.Terminarten.Select("Art = 'Massage'").Single()("Dauer"))
             Assert.Contains(haupt.SchedulerDataStorage1.Labels.Items.Cast(Of DevExpress.XtraScheduler.AppointmentLabel)(), Function(l) l.DisplayName = "Massage")
             Assert.Empty(Fehler)
         Finally
@@ -76,7 +91,7 @@ Public Class ArtenUndFeiertageTests
         Try
             Antworten.Enqueue(Function(f)
                                   Dim v = CType(f, frmgebucht).GridView1
-                                  Neu(v, "gebucht", "vorläufig", "farbe", Color.Orange.ToArgb())
+                                  Neu(v, "gebucht", "vorläufig")
                                   CType(f, frmgebucht).OK_Button.PerformClick()
                                   Return DialogResult.OK
                               End Function)
@@ -141,7 +156,7 @@ Public Class ArtenUndFeiertageTests
             Dim tag = New Date(2026, 12, 25)
             Antworten.Enqueue(Function(f)
                                   Dim ff = CType(f, frmFeiertage)
-                                  Neu(ff.GridView1, "Datum", tag.AddHours(10), "Feiertag", "Weihnachten")
+                                  Neu(ff.GridView1, "Datum", tag.ToShortDateString(), "Feiertag", "Weihnachten")
                                   ff.BarSpeichern.PerformClick()
                                   Return DialogResult.OK
                               End Function)

@@ -203,7 +203,8 @@ Public Class TermineTests
         End Try
     End Sub
 
-    ' Job 17: "Termine suchen" shows the search grid; its selected rows select their appointments in the scheduler.
+    ' Job 17: "Termine suchen" shows the search grid; its selected rows select their appointments in the scheduler; the find
+    ' box keeps the grid's rows holding the typed text, the scheduler's stay; deleting the selected appointment removes its row.
     <Fact>
     Public Sub SuchgitterWaehltDieTermineImKalenderAus()
         Dim haupt = Starten()
@@ -225,6 +226,16 @@ Public Class TermineTests
             Assert.Equal("Arzt", gewaehlt())
             tabelle.ClearSelection()
             Assert.Equal("Arzt", gewaehlt()) ' an empty selection leaves the scheduler's
+            Dim finden = suche.Controls.OfType(Of TextBox)().Single()
+            finden.Text = "ban"
+            Assert.Equal({"Bank"}, tabelle.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)("Betreff")).ToArray())
+            Assert.Equal(2, haupt.TermineBindingSource.Count)
+            finden.Text = ""
+            tabelle.CurrentCell = tabelle.Rows.Cast(Of DataGridViewRow)().Last().Cells(0) ' the user's click on the last row
+            Antworte(DialogResult.Yes)
+            haupt.SchedulerControl1.DeleteSelectedAppointments()
+            Assert.Equal({"Arzt"}, tabelle.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)("Betreff")).ToArray())
+            Assert.Empty(Fehler)
             haupt.BarCheckSuchen.PerformClick()
             Assert.False(suche.Visible)
         Finally
