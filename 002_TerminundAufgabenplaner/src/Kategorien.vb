@@ -2,6 +2,12 @@ Public Class Kategorien
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        ' Rows left without a category (the grid's new-item row entered, nothing typed) are not saved; the
+        ' new-item row goes first, so that no row is added when the current one goes.
+        DataGridView1.AllowUserToAddRows = False
+        For Each leer In MDIForm.TerminplanerDataSet.Kategorie.Select("Kategorie IS NULL")
+            leer.Delete()
+        Next
         ' Writes the pending changes before Synchron runs, so the main window resynchronises
         ' against saved data.
         MDIForm.KategorieTableAdapter.Update(MDIForm.TerminplanerDataSet.Kategorie)
@@ -29,6 +35,30 @@ Public Class Kategorien
     ''' </summary>
     Private Sub DataGridView1_DataError(sender As System.Object, e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError
         MessageBox.Show("Sie haben nicht alle wichtigen Felder ausgefüllt!", "Eingabe-Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
+    Private Sub DataGridView1_CurrentCellChanged(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellChanged
+        ' Mono's DataGridView adds the row for its new-item row twice (the first stays empty) and loses the
+        ' entry after: the row is added to the table here, while the new-item row is off.
+        Dim zeile = DataGridView1.CurrentRow
+        If zeile Is Nothing OrElse Not zeile.IsNewRow OrElse zeile.DataBoundItem IsNot Nothing Then Exit Sub
+        Dim spalte = DataGridView1.CurrentCell.ColumnIndex
+        DataGridView1.AllowUserToAddRows = False
+        MDIForm.TerminplanerDataSet.Kategorie.Rows.Add(MDIForm.TerminplanerDataSet.Kategorie.NewRow())
+        DataGridView1.AllowUserToAddRows = True
+        DataGridView1.CurrentCell = DataGridView1.Rows(DataGridView1.NewRowIndex - 1).Cells(spalte)
+    End Sub
+
+    Private Sub Kategorien_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        ' Mono's DataGridView deletes the selected rows on the Delete key without raising UserDeletingRow: the
+        ' form (KeyPreview) takes the key, and each row goes only when that handler lets it.
+        If e.KeyCode <> Keys.Delete OrElse Not DataGridView1.Focused Then Exit Sub
+        e.Handled = True
+        For Each zeile In DataGridView1.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(z) Not z.IsNewRow).ToList()
+            Dim frage As New DataGridViewRowCancelEventArgs(zeile)
+            DataGridView1_UserDeletingRow(DataGridView1, frage)
+            If Not frage.Cancel Then CType(zeile.DataBoundItem, DataRowView).Delete()
+        Next
     End Sub
 
     Private Sub DataGridView1_UserDeletingRow(sender As System.Object, e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles DataGridView1.UserDeletingRow

@@ -135,6 +135,7 @@ Partial Public Class MDIForm
         Dim myadapter = New SchedulerControlPrintAdapter(SchedulerControl1)
         Dim MyDruckVorschau As New Kalender.Drucken.MyDrucken(myadapter)
         MyDruckVorschau.Dock = System.Windows.Forms.DockStyle.Fill
+        BackstageViewDrucken.Controls.Clear()
         BackstageViewDrucken.Controls.Add(MyDruckVorschau)
     End Sub
 

@@ -2232,7 +2232,7 @@ Partial Class MDIForm
         Me.GroupControl2.Controls.Add(EMailLabel)
         Me.GroupControl2.Location = New System.Drawing.Point(348, 3)
         Me.GroupControl2.Name = "GroupControl2"
-        Me.GroupControl2.Size = New System.Drawing.Size(336, 134)
+        Me.GroupControl2.Size = New System.Drawing.Size(336, 239)
         Me.GroupControl2.TabIndex = 37
         Me.GroupControl2.Text = "Kontakt-Daten"
         'LinkMail

@@ -1,4 +1,4 @@
-Imports DevExpress.XtraScheduler
+﻿Imports DevExpress.XtraScheduler
 
 ''' <summary>
 ''' The appointment dialog that the calendar opens for new and existing appointments. The fields are read from
@@ -211,7 +211,11 @@ Public Class OutlookAppointmentForm
         End If
 
         If Not _termin.IsRecurring OrElse _termin.Type = AppointmentType.Pattern Then
-            If Not _storage.Appointments.Contains(_termin) Then _storage.Appointments.Add(_termin)
+            If Not _storage.Appointments.Contains(_termin) Then
+                ' A new appointment made on the Urlaubsplaner page is a vacation entry (TerminTyp 1, its Gantt view).
+                _termin.CustomFields("TerminTyp") = If(MDIForm.RibbonControl.SelectedPage Is MDIForm.RibbonUrlaub, 1, 0)
+                _storage.Appointments.Add(_termin)
+            End If
         End If
         Me.DialogResult = DialogResult.OK
         Me.Close()

@@ -223,8 +223,10 @@ Partial Public Class TerminplanerDataSet
             End Set
         End Property
 
+        ''' <summary>Empty for an appointment without a series (the column's null value is "(Empty)"), as the repair reads every row.</summary>
         Public Property RecurrenceInfo As String
             Get
+                If IsNull("RecurrenceInfo") Then Return ""
                 Return Wert(Of String)("RecurrenceInfo")
             End Get
             Set(value As String)
