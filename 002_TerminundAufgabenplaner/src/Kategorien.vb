@@ -2,12 +2,8 @@ Public Class Kategorien
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        ' Rows left without a category (the grid's new-item row entered, nothing typed) are not saved; the
-        ' new-item row goes first, so that no row is added when the current one goes.
         DataGridView1.AllowUserToAddRows = False
-        For Each leer In MDIForm.TerminplanerDataSet.Kategorie.Select("Kategorie IS NULL")
-            leer.Delete()
-        Next
+        Leere_entfernen()
         ' Writes the pending changes before Synchron runs, so the main window resynchronises
         ' against saved data.
         MDIForm.KategorieTableAdapter.Update(MDIForm.TerminplanerDataSet.Kategorie)
@@ -49,16 +45,29 @@ Public Class Kategorien
         DataGridView1.CurrentCell = DataGridView1.Rows(DataGridView1.NewRowIndex - 1).Cells(spalte)
     End Sub
 
+    ''' <summary>
+    ''' Drops the rows added for the new-item row and left without a category, so that they are neither saved
+    ''' nor counted as categories. The new-item row must be off, or the grid moves onto it and a row is added again.
+    ''' </summary>
+    Private Sub Leere_entfernen()
+        For Each leer In MDIForm.TerminplanerDataSet.Kategorie.Select("Kategorie IS NULL")
+            leer.Delete()
+        Next
+    End Sub
+
     Private Sub Kategorien_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Mono's DataGridView deletes the selected rows on the Delete key without raising UserDeletingRow: the
         ' form (KeyPreview) takes the key, and each row goes only when that handler lets it.
         If e.KeyCode <> Keys.Delete OrElse Not DataGridView1.Focused Then Exit Sub
         e.Handled = True
-        For Each zeile In DataGridView1.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(z) Not z.IsNewRow).ToList()
+        DataGridView1.AllowUserToAddRows = False
+        Leere_entfernen()
+        For Each zeile In DataGridView1.SelectedRows.Cast(Of DataGridViewRow)().ToList()
             Dim frage As New DataGridViewRowCancelEventArgs(zeile)
             DataGridView1_UserDeletingRow(DataGridView1, frage)
             If Not frage.Cancel Then CType(zeile.DataBoundItem, DataRowView).Delete()
         Next
+        DataGridView1.AllowUserToAddRows = True
     End Sub
 
     Private Sub DataGridView1_UserDeletingRow(sender As System.Object, e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles DataGridView1.UserDeletingRow

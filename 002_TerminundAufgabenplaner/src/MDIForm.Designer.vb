@@ -2145,7 +2145,7 @@ Partial Class MDIForm
         'TableLayoutPanelADR
         Me.TableLayoutPanelADR.ColumnCount = 3
         Me.TableLayoutPanelADR.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 345.0!))
-        Me.TableLayoutPanelADR.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 345.0!))
+        Me.TableLayoutPanelADR.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 400.0!))
         Me.TableLayoutPanelADR.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.TableLayoutPanelADR.Controls.Add(Me.GroupControl1, 2, 0)
         Me.TableLayoutPanelADR.Controls.Add(Me.GroupControlAdresse, 0, 0)

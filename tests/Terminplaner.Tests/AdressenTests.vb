@@ -69,7 +69,8 @@ Public Class AdressenTests
             Beenden(haupt)
         End Try
     End Sub
-    ' Job 6, the links: their button switches them to editing, leaving switches back; the mail link opens with "MailTo:".
+    ' Job 6, the links: their button (inside the group "Kontakt-Daten", where the user can click it) switches them to
+    ' editing, leaving switches back; the mail link opens with "MailTo:".
     <Fact>
     Public Sub WebUndMailLinks()
         Dim haupt = Starten()
@@ -78,6 +79,11 @@ Public Class AdressenTests
             Dim r = CType(haupt.TerminplanerDataSet.Adressen.NewRow(), TerminplanerDataSet.AdressenRow)
             r.Firma = "Stein AG" : r.EMail = "eva@stein.example" : r.WWWAdresse = "www.stein.example"
             haupt.TerminplanerDataSet.Adressen.Rows.Add(r)
+            Dim gruppe = haupt.GroupControl2
+            For Each link In {haupt.LinkMail, haupt.Linkwww}
+                Dim b = link.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).OfType(Of Button)().Single()
+                Assert.True(gruppe.ClientRectangle.Contains(gruppe.RectangleToClient(b.RectangleToScreen(b.ClientRectangle))), link.Name)
+            Next
             Dim knopf = haupt.Linkwww.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).OfType(Of Button)().Single()
             knopf.PerformClick()
             Assert.Equal(DevExpress.XtraEditors.Controls.TextEditStyles.Standard, haupt.Linkwww.Properties.TextEditStyle)

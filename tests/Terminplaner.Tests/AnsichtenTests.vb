@@ -15,6 +15,16 @@ Public Class AnsichtenTests
             haupt.RibbonControl.SelectedPage = haupt.RibbonUrlaub
             Assert.Equal({"TerminTyp = 1", "Gantt", "TabTermine", "NavbarUrlaub"},
                          {haupt.TermineBindingSource.Filter, haupt.SchedulerControl1.ActiveViewType.ToString(), haupt.TabControlKalender.SelectedTabPage.Name, haupt.NavBarControl.ActiveGroup.Name})
+            ' an entry made on this page (logged in: no password is set) is a vacation entry, shown here and not in the Terminplaner
+            haupt.BarButtonAnmelden.PerformClick()
+            Antworten.Enqueue(Function(f)
+                                  CType(f, OutlookAppointmentForm).TextBetreff.Text = "Urlaub"
+                                  CType(f, OutlookAppointmentForm).ButtonOK.PerformClick()
+                                  Return DialogResult.OK
+                              End Function)
+            haupt.NewAppointmentItem1.PerformClick()
+            Assert.Equal(1, haupt.TerminplanerDataSet.Termine.Rows(0)("TerminTyp"))
+            Assert.Equal({"Urlaub"}, Betreffe(haupt))
             haupt.RibbonControl.SelectedPage = haupt.RibbonAufgaben
             Assert.Same(haupt.TabAufgaben, haupt.TabControlKalender.SelectedTabPage)
             haupt.RibbonControl.SelectedPage = haupt.RibbonAdressen
@@ -29,12 +39,21 @@ Public Class AnsichtenTests
             Assert.Same(haupt.RibbonTermin, haupt.RibbonControl.SelectedPage)
             Assert.Equal({"TerminTyp = 0", "Day", "TabTermine"},
                          {haupt.TermineBindingSource.Filter, haupt.SchedulerControl1.ActiveViewType.ToString(), haupt.TabControlKalender.SelectedTabPage.Name})
+            Assert.Empty(Betreffe(haupt))
             Assert.Empty(haupt.TabTermine.Controls.OfType(Of UserKalender)())
             Assert.Equal(DockStyle.Fill, haupt.SchedulerControl1.Dock)
         Finally
+            Deklar._ichbinAngemeldet = False
             Beenden(haupt)
         End Try
     End Sub
+
+    ''' <summary>The subjects of the appointments the scheduler shows.</summary>
+    Private Shared Function Betreffe(haupt As MDIForm) As String()
+        haupt.SchedulerControl1.Refresh()
+        Dim grid = haupt.SchedulerControl1.Controls.OfType(Of DataGridView)().Single()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) TryCast(r.Tag, Appointment)).Where(Function(a) a IsNot Nothing).Select(Function(a) a.Subject).ToArray()
+    End Function
 
     ''' <summary>Checks or unchecks a node as the user does with the space key.</summary>
     Private Shared Sub Umschalten(baum As TreeList, knoten As TreeListNode)

@@ -90,34 +90,63 @@ Public Class ArtenUndFeiertageTests
         End Try
     End Sub
 
-    ' Job 13: the last category can't be deleted; with two, No keeps the row and Yes deletes it.
+    ' A key as the message loop hands it to the focused control (the grid, or its editing control while a cell is
+    ' edited): WM_KEYDOWN after PreProcessMessage, WM_CHAR for a character, WM_KEYUP.
+    Private Shared Sub Taste(g As DataGridView, taste As Keys, Optional zeichen As Char = Nothing)
+        Dim fenster = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim senden = Sub(nachricht As Integer, w As Integer)
+                         Dim c = If(g.EditingControl, g)
+                         Dim m = Message.Create(c.Handle, nachricht, New IntPtr(w), IntPtr.Zero)
+                         If nachricht <> &H100 OrElse Not c.PreProcessMessage(m) Then fenster.Invoke(c, {m})
+                     End Sub
+        senden(&H100, taste)
+        If zeichen <> Nothing Then senden(&H102, AscW(zeichen))
+        senden(&H101, taste)
+    End Sub
+
+    Private Shared Sub Tippen(g As DataGridView, text As String)
+        For Each z In text
+            Taste(g, CType(AscW(Char.ToUpper(z)), Keys), z)
+        Next
+        Taste(g, Keys.Enter)
+    End Sub
+
+    ' Job 13: two categories typed into the grid's new-item row are saved once each; the Delete key on a selected
+    ' row asks (No keeps it, Yes deletes it), and the last category can't be deleted.
     <Fact>
-    Public Sub KategorieLoeschenFragtUndLetzteBleibt()
+    Public Sub KategorienEingebenUndLoeschen()
         Dim haupt = Starten()
         Try
             Dim zahlen As New List(Of Integer)
             Antworten.Enqueue(Function(f)
                                   Dim k = CType(f, Kategorien)
+                                  Dim g = k.DataGridView1
                                   Dim tabelle = haupt.TerminplanerDataSet.Kategorie
-                                  Dim loeschen = Sub()
-                                                     Dim g = k.DataGridView1
-                                                     Dim e As New DataGridViewRowCancelEventArgs(g.Rows(tabelle.Count - 1))
-                                                     GetType(DataGridView).GetMethod("OnUserDeletingRow", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {e})
-                                                     If Not e.Cancel Then CType(e.Row.DataBoundItem, DataRowView).Delete()
-                                                     zahlen.Add(tabelle.Count)
+                                  Dim loeschen = Sub(name As String)
+                                                     g.Focus()
+                                                     g.ClearSelection()
+                                                     g.Rows.Cast(Of DataGridViewRow)().Single(Function(z) Equals(z.Cells(1).Value, name)).Selected = True
+                                                     Taste(g, Keys.Delete)
+                                                     zahlen.Add(tabelle.Select().Length)
                                                  End Sub
                                   ImDialog(f, Sub()
-                                                  loeschen()
-                                                  Dim neu = tabelle.NewRow() : neu("Kategorie") = "Privat" : tabelle.Rows.Add(neu)
-                                                  loeschen()
-                                                  loeschen()
-                                              End Sub, DialogResult.OK, DialogResult.No, DialogResult.Yes)
+                                                  g.Focus()
+                                                  g.CurrentCell = g.Rows(g.NewRowIndex).Cells(1)
+                                                  Tippen(g, "Vertrieb")
+                                                  Tippen(g, "Technik")
+                                                  zahlen.Add(tabelle.Select("Kategorie IS NOT NULL").Length)
+                                                  loeschen("Technik")
+                                                  loeschen("Technik")
+                                                  loeschen("Vertrieb")
+                                                  loeschen("Allgemein")
+                                              End Sub, DialogResult.No, DialogResult.Yes, DialogResult.Yes, DialogResult.OK)
                                   k.OK_Button.PerformClick()
                                   Return DialogResult.OK
                               End Function)
             haupt.BarButtonKategorie.PerformClick()
-            Assert.Equal({1, 2, 1}, zahlen.ToArray())
-            Assert.Equal({"Löschen nicht möglich", Termin_und_Aufgabenplaner.My.Resources.Kateloeschen1, Termin_und_Aufgabenplaner.My.Resources.Kateloeschen1}, Meldungen.Skip(1).ToArray())
+            Assert.Equal({3, 3, 2, 1, 1}, zahlen.ToArray())
+            Dim frage = Termin_und_Aufgabenplaner.My.Resources.Kateloeschen1
+            Assert.Equal({frage, frage, frage, "Löschen nicht möglich"}, Meldungen.Skip(1).ToArray())
             haupt.KategorieTableAdapter.Fill(haupt.TerminplanerDataSet.Kategorie)
             Assert.Equal("Allgemein", Assert.Single(haupt.TerminplanerDataSet.Kategorie.Rows.Cast(Of TerminplanerDataSet.KategorieRow)()).Kategorie)
             Assert.Empty(Fehler)

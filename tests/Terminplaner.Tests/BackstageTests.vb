@@ -107,6 +107,11 @@ Public Class BackstageTests
             Assert.Same(vorschau.PrintDocument1, vorschau.PrintPreviewControl1.Document)
             Dim erster = New Date(Date.Today.Year, Date.Today.Month, 1)
             Assert.Equal("Termine vom " & erster.ToShortDateString & " bis " & erster.AddMonths(1).AddDays(-1).ToShortDateString & " (1)", vorschau.LabelZeitraum.Text)
+            ' the next press shows its own preview, with the appointment added meanwhile
+            NeuerTermin(haupt.TerminplanerDataSet, "Friseur", Date.Today.AddHours(15))
+            Waehlen(haupt, haupt.BackstageViewTabDrucken)
+            Application.DoEvents() ' it paints: Mono's preview tells "No printers are installed." (answered)
+            Assert.EndsWith(" (2)", haupt.BackstageViewDrucken.Controls.OfType(Of Kalender.Drucken.MyDrucken).Single().LabelZeitraum.Text)
 
             Waehlen(haupt, haupt.BackstageViewTabInfo)
             Dim info = haupt.BackstageViewInfo.Controls.OfType(Of MyInfo).Single()

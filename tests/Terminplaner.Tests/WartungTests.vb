@@ -43,6 +43,7 @@ Public Class WartungTests
         NeuerTermin(ds, "geändert", Date.Today.AddDays(1).AddHours(9), art:=3).RecurrenceInfo = "<RecurrenceInfo Id=""" & g1.ToString() & """ Index=""1"" />"
         NeuerTermin(ds, "verwaist", Date.Today.AddHours(9), art:=4).RecurrenceInfo = "<RecurrenceInfo Id=""" & g2.ToString() & """ Index=""2"" />"
         NeuerTermin(ds, "gespeichertes Vorkommen", Date.Today.AddDays(2).AddHours(8), art:=2).RecurrenceInfo = "<RecurrenceInfo Id=""" & g1.ToString() & """ Index=""2"" />"
+        NeuerTermin(ds, "einzeln", Date.Today.AddHours(12)) ' a normal appointment: no RecurrenceInfo
         Adapter(Of TermineTableAdapter)(datei).Update(ds.Termine)
 
         ' Closing the notice (no OK) ends the branch: the start goes on with the rows as they are.
@@ -51,7 +52,7 @@ Public Class WartungTests
         Try
             Assert.Equal("Fehler in Termin-Datenbank: ", Meldungen(0).Substring(0, 28))
             Assert.True(haupt.Visible)
-            Assert.Equal(4, Adapter(Of TermineTableAdapter)(datei).Anzahl())
+            Assert.Equal(5, Adapter(Of TermineTableAdapter)(datei).Anzahl())
 
             Assert.Null(Assembly.GetEntryAssembly()) ' so Application.Restart throws here and restarts nothing
             Antworte(DialogResult.OK)
@@ -59,7 +60,7 @@ Public Class WartungTests
             Dim neu As New TerminplanerDataSet
             Adapter(Of TermineTableAdapter)(datei).Fill(neu.Termine)
             Dim arten = neu.Termine.Rows.Cast(Of TerminplanerDataSet.TermineRow).ToDictionary(Function(r) CStr(r("Betreff")), Function(r) r.EventType)
-            Assert.Equal(New Dictionary(Of String, Integer) From {{"Serie", 1}, {"geändert", 3}, {"gespeichertes Vorkommen", 3}}, arten)
+            Assert.Equal(New Dictionary(Of String, Integer) From {{"Serie", 1}, {"geändert", 3}, {"gespeichertes Vorkommen", 3}, {"einzeln", 0}}, arten)
             Assert.False(Deklar.formschliessen)
         Finally
             Application.OpenForms.OfType(Of Meldung).ToList().ForEach(Sub(m) m.Close())
