@@ -1,4 +1,4 @@
-﻿Imports DevExpress.XtraScheduler
+Imports DevExpress.XtraScheduler
 
 ''' <summary>
 ''' The appointment dialog that the calendar opens for new and existing appointments. The fields are read from
