@@ -2145,7 +2145,7 @@ Partial Class MDIForm
         'TableLayoutPanelADR
         Me.TableLayoutPanelADR.ColumnCount = 3
         Me.TableLayoutPanelADR.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 345.0!))
-        Me.TableLayoutPanelADR.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 345.0!))
+        Me.TableLayoutPanelADR.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 400.0!))
         Me.TableLayoutPanelADR.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.TableLayoutPanelADR.Controls.Add(Me.GroupControl1, 2, 0)
         Me.TableLayoutPanelADR.Controls.Add(Me.GroupControlAdresse, 0, 0)
@@ -2232,7 +2232,7 @@ Partial Class MDIForm
         Me.GroupControl2.Controls.Add(EMailLabel)
         Me.GroupControl2.Location = New System.Drawing.Point(348, 3)
         Me.GroupControl2.Name = "GroupControl2"
-        Me.GroupControl2.Size = New System.Drawing.Size(336, 134)
+        Me.GroupControl2.Size = New System.Drawing.Size(336, 239)
         Me.GroupControl2.TabIndex = 37
         Me.GroupControl2.Text = "Kontakt-Daten"
         'LinkMail
