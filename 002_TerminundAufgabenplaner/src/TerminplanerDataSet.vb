@@ -368,7 +368,7 @@ Partial Public Class TerminplanerDataSet
 
         Public Sub New()
             MyBase.New("Terminarten", "ID")
-            Spalten("Art", "Dauer", "Color")
+            Spalten("Art", "Dauer", "Color:String=White")
         End Sub
     End Class
 
