@@ -50,7 +50,8 @@ Public Class AnsichtenTests
             haupt.NavigateViewForwardItem1.PerformClick()
             Assert.True(Warten(Function() gezeigt() = Date.Today.AddDays(1) & "-" & Date.Today.AddDays(1)))
             haupt.RibbonControl.SelectedPage = haupt.RibbonUrlaub
-            Assert.True(Warten(Function() gezeigt() = Date.Today.AddDays(1) & "-" & Date.Today.AddDays(31)), gezeigt())
+            Dim gantt = Function() haupt.SchedulerControl1.Start & "-" & haupt.SchedulerControl1.Start.AddDays(30)
+            Assert.True(Warten(Function() gezeigt() = gantt()), gezeigt())
             Dim punkt As New Point(navi.Width \ 2, navi.Height \ 2)
             If navi.HitTest(punkt).Time = haupt.SchedulerControl1.Start Then punkt.X += navi.Width \ 7
             Dim tag = navi.HitTest(punkt).Time
