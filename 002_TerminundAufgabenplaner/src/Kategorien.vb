@@ -2,7 +2,6 @@ Public Class Kategorien
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        DataGridView1.AllowUserToAddRows = False
         Leere_entfernen()
         ' Writes the pending changes before Synchron runs, so the main window resynchronises
         ' against saved data.
@@ -47,9 +46,10 @@ Public Class Kategorien
 
     ''' <summary>
     ''' Drops the rows added for the new-item row and left without a category, so that they are neither saved
-    ''' nor counted as categories. The new-item row must be off, or the grid moves onto it and a row is added again.
+    ''' nor counted as categories. The new-item row goes off first, or the grid moves onto it and a row is added again.
     ''' </summary>
     Private Sub Leere_entfernen()
+        DataGridView1.AllowUserToAddRows = False
         For Each leer In MDIForm.TerminplanerDataSet.Kategorie.Select("Kategorie IS NULL")
             leer.Delete()
         Next
@@ -60,7 +60,6 @@ Public Class Kategorien
         ' form (KeyPreview) takes the key, and each row goes only when that handler lets it.
         If e.KeyCode <> Keys.Delete OrElse Not DataGridView1.Focused Then Exit Sub
         e.Handled = True
-        DataGridView1.AllowUserToAddRows = False
         Leere_entfernen()
         For Each zeile In DataGridView1.SelectedRows.Cast(Of DataGridViewRow)().ToList()
             Dim frage As New DataGridViewRowCancelEventArgs(zeile)

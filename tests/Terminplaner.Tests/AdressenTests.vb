@@ -29,7 +29,7 @@ Public Class AdressenTests
     Private Shared Sub Klicken(item As ToolStripItem)
         Dim e As New MouseEventArgs(MouseButtons.Left, 1, item.Bounds.X + item.Bounds.Width \ 2, item.Bounds.Y + item.Bounds.Height \ 2, 0)
         For Each name In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
-            GetType(ToolStrip).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(item.Owner, {e})
+            Eingeben(item.Owner, name, e)
         Next
     End Sub
 
@@ -271,7 +271,7 @@ Public Class AdressenTests
 
     ''' <summary>Opens the combo's list as the user's click does (its DropDown handler fills it).</summary>
     Private Shared Sub Aufklappen(c As ComboBox)
-        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+        Eingeben(c, "OnDropDown", EventArgs.Empty)
     End Sub
 
     ' Job 8: frmSQL with MySQL lists databases and tables, reads the table into 18 field combos and saves MySQLPfade.res;

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports DevExpress.XtraScheduler
 Imports DevExpress.XtraTreeList
 Imports DevExpress.XtraTreeList.Nodes
@@ -74,7 +73,7 @@ Public Class AnsichtenTests
     ''' <summary>Checks or unchecks a node as the user does with the space key.</summary>
     Private Shared Sub Umschalten(baum As TreeList, knoten As TreeListNode)
         baum.SelectedNode = knoten
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(baum, {New KeyEventArgs(Keys.Space)})
+        Eingeben(baum, "OnKeyDown", New KeyEventArgs(Keys.Space))
     End Sub
 
     <Fact>

@@ -9,22 +9,6 @@ Imports Xunit
 ' Jobs 13 and 14: types, categories and statuses edited in their dialogs, and the holidays.
 Public Class ArtenUndFeiertageTests
 
-    ' Runs aktion inside an open dialog; the message boxes it opens get the answers in turn (the harness's watcher waits meanwhile).
-    Private Shared Sub ImDialog(dialog As Form, aktion As Action, ParamArray antworten As DialogResult())
-        Dim rest As New Queue(Of DialogResult)(antworten)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot dialog AndAlso x.Modal AndAlso x.Visible).ToList()
-                                       Meldungen.Add(f.Text) : f.DialogResult = If(rest.Count > 0, rest.Dequeue(), DialogResult.OK)
-                                   Next
-                               End Sub
-            t.Start()
-            aktion()
-        End Using
-    End Sub
-
-    Private Const Geschuetzt = BindingFlags.Instance Or BindingFlags.NonPublic
-
     ' Fills the grid's new-item row as the user does: a click into it, each value typed into its cell's editor
     ' ("Color": a double-click into the cell, which also clicks the row, and the colour dialog's OK), Enter.
     Private Shared Sub Neu(v As GridView, ParamArray werte As String())
@@ -33,22 +17,22 @@ Public Class ArtenUndFeiertageTests
         For i = 0 To werte.Length - 1 Step 2
             Dim spalte = g.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.DataPropertyName = werte(i))
             If werte(i) = "Color" Then
-                GetType(DataGridView).GetMethod("OnCellMouseClick", Geschuetzt).Invoke(g, {New DataGridViewCellMouseEventArgs(spalte.Index, g.CurrentRow.Index, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
-                GetType(DataGridView).GetMethod("OnCellDoubleClick", Geschuetzt).Invoke(g, {New DataGridViewCellEventArgs(spalte.Index, g.CurrentRow.Index)})
+                Eingeben(g, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(spalte.Index, g.CurrentRow.Index, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                Eingeben(g, "OnCellDoubleClick", New DataGridViewCellEventArgs(spalte.Index, g.CurrentRow.Index))
                 Continue For
             End If
             g.CurrentCell = g.CurrentRow.Cells(spalte.Index)
             g.BeginEdit(True)
             g.EditingControl.Text = werte(i + 1)
         Next
-        GetType(DataGridView).GetMethod("ProcessDialogKey", Geschuetzt).Invoke(g, {Keys.Enter})
+        Eingeben(g, "ProcessDialogKey", Keys.Enter)
     End Sub
 
     ' The Delete key in the grid, as the user presses it on the row of that type.
     Private Shared Sub Entf(v As GridView, art As String)
         Dim g = v.GridControl.Controls.OfType(Of DataGridView)().Single()
         g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Equals(CType(r.DataBoundItem, DataRowView)("Art"), art)).Cells(0)
-        GetType(DataGridView).GetMethod("OnKeyDown", Geschuetzt).Invoke(g, {New KeyEventArgs(Keys.Delete)})
+        Eingeben(g, "OnKeyDown", New KeyEventArgs(Keys.Delete))
     End Sub
 
     ' Job 13: a new type is saved and becomes a label; Delete asks, No keeps the row, Yes removes it.

@@ -68,7 +68,6 @@ Public Class BackstageTests
             Assert.Equal("neue Aufgabe", Assert.Single(live.Aufgaben.Rows.Cast(Of DataRow))("Notiz"))
             Assert.False(File.Exists(Path.Combine(Path.GetDirectoryName(datei), "tempdb.ri11")))
         Finally
-            Application.OpenForms.OfType(Of Meldung).ToList().ForEach(Sub(m) m.Close())
             Beenden(haupt)
         End Try
     End Sub
@@ -91,7 +90,6 @@ Public Class BackstageTests
             Assert.False(Deklar.formschliessen)
             Assert.Equal(Res.Meldung2, haupt.StatusBar1.Panels("Meldung").Text)
         Finally
-            Application.OpenForms.OfType(Of Meldung).ToList().ForEach(Sub(m) m.Close())
             Beenden(haupt)
         End Try
     End Sub
@@ -165,7 +163,7 @@ Public Class BackstageTests
 
             zweiter.WindowState = FormWindowState.Minimized
             Dim symbol = CType(GetType(MDIForm).GetField("_NotIcon", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(zweiter), NotifyIcon)
-            GetType(NotifyIcon).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(symbol, {EventArgs.Empty})
+            Eingeben(symbol, "OnClick", EventArgs.Empty)
             Assert.Equal(FormWindowState.Normal, zweiter.WindowState)
         Finally
             Beenden(If(zweiter, haupt))

@@ -265,19 +265,6 @@ Public Class EinstellungenTests
         End Try
     End Sub
 
-    ' Runs aktion inside an open dialog, answering the message boxes it opens (the harness's watcher waits meanwhile).
-    Private Shared Sub MitAntwort(dialog As Form, aktion As Action)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot dialog AndAlso x.Modal AndAlso x.Visible).ToList()
-                                       Meldungen.Add(f.Text) : f.DialogResult = DialogResult.OK
-                                   Next
-                               End Sub
-            t.Start()
-            aktion()
-        End Using
-    End Sub
-
     ' Job 15: different passwords are refused and cleared, equal ones are stored in Einstellungen.login; after a restart
     ' with login required, only both values log in, and logging out clears them.
     <Fact>
@@ -288,7 +275,7 @@ Public Class EinstellungenTests
             Dim geleert As Boolean
             Antworten.Enqueue(Function(f)
                                   Dim s = CType(f, frmSicherheit)
-                                  MitAntwort(f, Sub()
+                                  ImDialog(f, Sub()
                                                     s.TextBoxBenutzer.Text = "max"
                                                     s.CheckBoxAnmeldung.Checked = True
                                                     s.Pass1.Text = "geheim" : s.Pass2.Text = "anders"

@@ -86,6 +86,7 @@ Module Hilfe
     ''' <summary>Closes the main window as the user does (the demo notice is answered).</summary>
     Public Sub Beenden(haupt As MDIForm)
         haupt.MeldStart = Nothing ' a later splash's shared Geladen event must not reach this window
+        Application.OpenForms.OfType(Of Meldung).ToList().ForEach(Sub(m) m.Close()) ' a restart's notice
         If Not haupt.IsDisposed Then haupt.Close()
         If Not haupt.IsDisposed Then haupt.Dispose()
         Waechter.Stop()
@@ -105,9 +106,23 @@ Module Hilfe
         Return personen.Rows.Cast(Of TerminplanerDataSet.PersonenRow)().First(Function(p) p.Person = name).ID
     End Function
 
-    ''' <summary>Hands a WinForms control the user's mouse or key input (OnMouseDown, OnKeyPress, OnClick...) as its window does.</summary>
-    Public Sub Eingeben(c As Control, methode As String, args As EventArgs)
-        GetType(Control).GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {args})
+    ''' <summary>Hands a control (or a tray icon) the user's mouse or key input through its protected handler (OnMouseDown, OnKeyPress, OnClick, ProcessDialogKey...) as its window does.</summary>
+    Public Sub Eingeben(ziel As Object, methode As String, args As Object)
+        ziel.GetType().GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(ziel, {args})
+    End Sub
+
+    ''' <summary>Runs aktion inside an open dialog; the message boxes it opens get the answers in turn, then OK (the watcher waits meanwhile).</summary>
+    Public Sub ImDialog(dialog As Form, aktion As Action, ParamArray antworten As DialogResult())
+        Dim rest As New Queue(Of DialogResult)(antworten)
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot dialog AndAlso x.Modal AndAlso x.Visible).ToList()
+                                       Meldungen.Add(f.Text) : f.DialogResult = If(rest.Count > 0, rest.Dequeue(), DialogResult.OK)
+                                   Next
+                               End Sub
+            t.Start()
+            aktion()
+        End Using
     End Sub
 
     ''' <summary>Raises a stand-in control's event as the control does on the user's action (for a right-click or a repaint).</summary>

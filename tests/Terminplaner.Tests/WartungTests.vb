@@ -52,7 +52,6 @@ Public Class WartungTests
         Finally
             mono_runtime_set_main_args(argumente.Length, argumente)
             RemoveHandler Application.ThreadException, handler
-            Application.OpenForms.OfType(Of Meldung).ToList().ForEach(Sub(m) m.Close())
             If haupt.MeldStart IsNot Nothing Then haupt.MeldStart.Close()
             Beenden(haupt)
         End Try
@@ -88,7 +87,6 @@ Public Class WartungTests
             Assert.Equal(New Dictionary(Of String, Integer) From {{"Serie", 1}, {"geändert", 3}, {"gespeichertes Vorkommen", 3}, {"einzeln", 0}}, arten)
             Assert.False(Deklar.formschliessen)
         Finally
-            Application.OpenForms.OfType(Of Meldung).ToList().ForEach(Sub(m) m.Close())
             Beenden(haupt)
         End Try
     End Sub
