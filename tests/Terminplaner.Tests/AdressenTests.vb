@@ -276,16 +276,18 @@ Public Class AdressenTests
 
     ' Job 8: frmSQL with MySQL lists databases and tables, reads the table into 18 field combos and saves MySQLPfade.res;
     ' the next start loads the addresses from MariaDB, hides add/delete/save and reloads with "Aktualisieren"; frmSQL opened again
-    ' shows MySQL ticked.
+    ' shows MySQL ticked. The password box shows "*" for each character.
     <Fact>
     Public Sub MySqlAdressenVerbindenUndBeimStartLaden()
         MariaDB("DELETE FROM kunden WHERE Kundennummer = 'K-102'")
         Dim haupt = Starten()
         Dim datei = Deklar.DatenbankPfad
+        Dim verdeckt As Char
         Try
             SqlFormular(haupt, Sub(sq)
                                    sq.CheckSQL.SetItemChecked(1, True)
                                    sq.ComboSQL.Text = Server : sq.UsernameTextBox.Text = Benutzer : sq.PasswordTextBox.Text = Passwort
+                                   verdeckt = sq.PasswordTextBox.PasswordChar
                                    Aufklappen(sq.ComboDatenbank)
                                    sq.ComboDatenbank.SelectedIndex = sq.ComboDatenbank.FindStringExact(Datenbank)
                                    Aufklappen(sq.ComboAdressen)
@@ -300,6 +302,7 @@ Public Class AdressenTests
                                    sq.ButtonSQLSave.PerformClick()
                                End Sub)
             Assert.Equal({"Adressen mit SQL-Datenbank verbinden: "}, Meldungen)
+            Assert.Equal("*"c, verdeckt)
             Dim res As New Dictionary(Of String, String)
             Using leser As New Resources.ResourceReader(Path.Combine(Path.GetDirectoryName(datei), "MySQLPfade.res"))
                 For Each e As DictionaryEntry In leser
