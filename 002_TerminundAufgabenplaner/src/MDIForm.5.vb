@@ -103,9 +103,9 @@ Partial Public Class MDIForm
     '-------------------------GoogleKalenderSync----------------------------
     Public Sub GoogleSync()
         Dim calendarList As IList(Of CalendarListEntry) = service.CalendarList.List().Execute().Items
-        Dim G_ID As String = Nothing
 
         For Each PersonRow As TerminplanerDataSet.PersonenRow In TerminplanerDataSet.Personen.Rows
+            Dim G_ID As String = Nothing
             If PersonRow.GoogleSyn Then
                 For Each calendarListEntry As CalendarListEntry In calendarList
                     ' The calendar is matched by its title against the person's name, and the

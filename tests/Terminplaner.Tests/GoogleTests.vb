@@ -85,7 +85,9 @@ Public Class GoogleTests
             Dim kalenderId = Assert.Single(kalender).Id
 
             NeuerTermin(haupt.TerminplanerDataSet, "Zahnarzt", Date.Today.AddHours(10), id)
-            NeuerTermin(haupt.TerminplanerDataSet, "fremd", Date.Today.AddHours(12), id + 1)
+            Dim ohneKalender = TeilnehmerAnlegen(haupt, name.Replace("Anna", "Bernd")) ' Google sync on, his calendar gone at Google
+            haupt.TerminplanerDataSet.Personen.FindByID(ohneKalender).GoogleSyn = True
+            NeuerTermin(haupt.TerminplanerDataSet, "fremd", Date.Today.AddHours(12), ohneKalender)
             haupt.service.Events.Insert(New [Event] With {.Summary = "aus Google",
                 .Start = New EventDateTime With {.DateTime = Date.Today.AddHours(14)},
                 .End = New EventDateTime With {.DateTime = Date.Today.AddHours(15)}}, kalenderId).Execute()
