@@ -441,6 +441,7 @@ Partial Public Class MDIForm
     End Sub
 
     Private Sub AdressenBindingNavigator_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles AdressenBindingNavigator.ItemClicked
+        For Each b As Binding In Me.AdressenBindingSource.CurrencyManager.Bindings : b.WriteValue() : Next ' before the navigator adds or moves: Mono's EndCurrentEdit leaves this out
         If e.ClickedItem Is Me.BindingNavigatorDeleteItem Then
             If MessageBox.Show("Wollen Sie die aktuelle Adresse wirklich löschen?", "Adresse löschen", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' The deletion is saved immediately, with no separate save step.
@@ -462,6 +463,7 @@ Partial Public Class MDIForm
     Private Sub GridView1_InitNewRow(sender As Object, e As DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs) Handles GridView1.InitNewRow
         ' A new address gets today's date as its creation date.
         AnlagedatumDateTimePicker.Text = Date.Now.ToShortDateString
+        AnlagedatumDateTimePicker.DataBindings(0).WriteValue() ' at once: on Mono a move to another row writes only the boxes the user left
         TextBoxKDID.Focus()
     End Sub
 

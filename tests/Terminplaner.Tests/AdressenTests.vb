@@ -69,6 +69,34 @@ Public Class AdressenTests
             Beenden(haupt)
         End Try
     End Sub
+
+    ' Job 6: "Neue Adresse" again before saving, a move away and back, then one "Daten speichern": each address keeps what
+    ' was typed (the field typed last too, the user's click on the navigator leaves the focus in it) and today's date.
+    <Fact>
+    Public Sub MehrereAdressenErstZumSchlussSpeichern()
+        Dim haupt = Starten()
+        Try
+            haupt.RibbonControl.SelectedPage = haupt.RibbonAdressen
+            Klicken(haupt.BindingNavigatorAddNewItem)
+            haupt.TextBoxKDID.Text = "K-801" : haupt.TextBoxFirma.Text = "Holz GmbH" : haupt.BemerkungTextBox.Text = "erste"
+            Klicken(haupt.BindingNavigatorAddNewItem)
+            haupt.TextBoxKDID.Text = "K-802" : haupt.BemerkungTextBox.Text = "zweite"
+            Klicken(haupt.BindingNavigatorMovePreviousItem)
+            haupt.TextBoxOrt.Text = "Basel"
+            Klicken(haupt.BindingNavigatorMoveNextItem)
+            Klicken(haupt.BindingNavigatorMovePreviousItem)
+            Assert.Equal("Basel", haupt.TextBoxOrt.Text)
+            Klicken(haupt.AdressenBindingNavigatorSaveItem)
+            Dim t = Gespeichert()
+            Assert.Equal({"K-801", "K-802"}, t.Select(Function(r) r.KDNR))
+            Assert.Equal({"erste", "zweite"}, t.Select(Function(r) r.Bemerkung))
+            Assert.Equal("Basel", t(0).Ort)
+            Assert.All(t, Sub(r) Assert.Equal(Date.Today, r.Anlagedatum))
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
     ' Job 6, the links: their button (inside the group "Kontakt-Daten", where the user can click it) switches them to
     ' editing, leaving switches back; the mail link opens with "MailTo:".
     <Fact>
