@@ -700,37 +700,8 @@ Namespace DevExpress.XtraBars.Ribbon
             If _updating Then Return
             _item.EditValue = _editor.Text
             Dim search As RepositoryItemSearchControl = TryCast(_item.Edit, RepositoryItemSearchControl)
-            If search IsNot Nothing Then SearchClient(search.Client, _editor.Text)
-        End Sub
-
-        Private _baseFilter As String
-        Private _searched As BindingSource
-
-        ''' <summary>A search editor keeps to the rows of its client grid whose text columns hold the typed text.</summary>
-        Private Sub SearchClient(client As Object, text As String)
-            Dim grid As DevExpress.XtraGrid.GridControl = TryCast(client, DevExpress.XtraGrid.GridControl)
-            Dim bs As BindingSource = If(grid Is Nothing, Nothing, TryCast(grid.DataSource, BindingSource))
-            Dim view As DataView = If(bs Is Nothing, Nothing, TryCast(bs.List, DataView))
-            If view Is Nothing Then Return
-            If bs IsNot _searched Then
-                _searched = bs
-                _baseFilter = bs.Filter
-            End If
-            Dim parts As New List(Of String)
-            If text.Trim() <> "" Then
-                Dim pattern As String = text.Trim().Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
-                For Each col As DataColumn In view.Table.Columns
-                    If col.DataType Is GetType(String) Then parts.Add("[" & col.ColumnName.Replace("]", "\]") & "] LIKE '%" & pattern & "%'")
-                Next
-            End If
-            Dim searchFilter As String = String.Join(" OR ", parts)
-            If String.IsNullOrEmpty(_baseFilter) Then
-                bs.Filter = If(searchFilter = "", Nothing, searchFilter)
-            ElseIf searchFilter = "" Then
-                bs.Filter = _baseFilter
-            Else
-                bs.Filter = "(" & _baseFilter & ") AND (" & searchFilter & ")"
-            End If
+            ' A search editor filters its client grid as the grid's find panel does.
+            If search IsNot Nothing Then TryCast(TryCast(search.Client, DevExpress.XtraGrid.GridControl)?.MainView, DevExpress.XtraGrid.Views.Grid.GridView)?.ApplyFindFilter(_editor.Text)
         End Sub
     End Class
 

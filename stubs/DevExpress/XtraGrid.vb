@@ -520,7 +520,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
                                            End Sub
             AddHandler g.Leave, AddressOf GridVerlassen
             AddHandler grid.NewItemRow.Click, AddressOf NewItemRowClick
-            AddHandler grid.FindBox.TextChanged, AddressOf Finden
+            AddHandler grid.FindBox.TextChanged, Sub() ApplyFindFilter(grid.FindBox.Text)
+            AddHandler g.CurrentCellChanged, AddressOf Gefunden
             AddHandler g.CellBeginEdit, Sub(s, e)
                                             Dim col = ColumnOf(e.ColumnIndex)
                                             RaiseEvent CustomRowCellEditForEditing(Me, New CustomRowCellEditEventArgs(e.RowIndex, col, If(col Is Nothing, Nothing, col.ColumnEdit)))
@@ -742,9 +743,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If g.Rows(cm.Position).Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "") <> "") Then cm.EndCurrentEdit() Else cm.CancelCurrentEdit()
         End Sub
 
-        ''' <summary>The find panel shows the rows holding the typed text in a shown column, in a view of the grid's own; the bound list stays as it is.</summary>
-        Private Sub Finden(sender As Object, e As EventArgs)
-            Dim gesucht = GridControl.FindBox.Text.Trim()
+        ''' <summary>The find panel (or a search control with the grid as its client) shows the rows holding the typed text in a shown column, in a view of the grid's own; the bound list stays as it is.</summary>
+        Friend Sub ApplyFindFilter(text As String)
+            Dim gesucht = text.Trim()
             Dim liste = ListBindingHelper.GetList(GridControl.DataSource, GridControl.DataMember)
             Dim quelle = TryCast(If(TryCast(liste, BindingSource)?.List, liste), DataView)
             If gesucht = "" OrElse quelle Is Nothing Then
@@ -754,7 +755,20 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim muster = "'%" & System.Text.RegularExpressions.Regex.Replace(gesucht.Replace("'", "''"), "[\[\]*%]", "[$0]") & "%'"
             Dim bedingung = String.Join(" OR ", Columns.Where(Function(c) c.Visible).Select(Function(c) "Convert([" & c.FieldName & "], 'System.String') LIKE " & muster))
             If quelle.RowFilter <> "" Then bedingung = "(" & quelle.RowFilter & ") AND (" & bedingung & ")"
+            Dim vorher = If(Manager Is Nothing OrElse Manager.Position < 0, Nothing, TryCast(Manager.Current, DataRowView)?.Row)
             Grid.DataSource = New DataView(quelle.Table, bedingung, quelle.Sort, quelle.RowStateFilter)
+            Dim bleibt = Grid.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) TryCast(r.DataBoundItem, DataRowView)?.Row Is vorher)
+            If bleibt IsNot Nothing Then FocusedRowHandle = bleibt.Index ' the focused row stays when it is found
+        End Sub
+
+        ''' <summary>A found row the user focuses becomes the current row of the bound list, as without the find filter.</summary>
+        Private Sub Gefunden(sender As Object, e As EventArgs)
+            Dim zeile = TryCast(Grid.CurrentRow?.DataBoundItem, DataRowView)
+            Dim liste = TryCast(GridControl.BindingContext(GridControl.DataSource, GridControl.DataMember), CurrencyManager)
+            If zeile Is Nothing OrElse liste Is Nothing OrElse Not TypeOf Grid.DataSource Is DataView OrElse liste Is Manager Then Return
+            For i = 0 To liste.Count - 1
+                If TryCast(liste.List(i), DataRowView)?.Row Is zeile.Row Then liste.Position = i : Return
+            Next
         End Sub
 
         Public Sub DeleteRow(rowHandle As Integer)

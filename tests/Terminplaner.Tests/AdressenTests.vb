@@ -97,6 +97,39 @@ Public Class AdressenTests
         End Try
     End Sub
 
+    ' Job 6: "in Adressen suchen" after adding, the new address current and further down than the matches: the grid keeps the
+    ' matching rows, a found row clicked shows its address in the fields; the new one keeps today's date.
+    <Fact>
+    Public Sub AdressenSuchenNachDemAnlegen()
+        Dim haupt = Starten()
+        Try
+            haupt.RibbonControl.SelectedPage = haupt.RibbonAdressen
+            NeueAdresse(haupt, "Holz GmbH", "Karl")
+            NeueAdresse(haupt, "Stein AG", "Eva")
+            Klicken(haupt.BindingNavigatorAddNewItem)
+            haupt.TextBoxFirma.Focus()
+            haupt.TextBoxFirma.Text = "Holzbau KG"
+            Dim suche = Alle(haupt.RibbonControl).OfType(Of TextBox)().Single(Function(c) c.Parent.Tag Is haupt.BarEditItem2)
+            suche.Focus()
+            Dim g = haupt.GridAdressen.Controls.OfType(Of DataGridView)().Single()
+            Dim firmen = Function() g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)("Firma")).ToArray()
+            suche.Text = "Stein"
+            Assert.Equal({"Stein AG"}, firmen())
+            suche.Text = "holz"
+            Assert.Equal({"Holz GmbH", "Holzbau KG"}, firmen())
+            g.CurrentCell = g.Rows(0).Cells(0) ' the user's click on the first found row
+            Assert.Equal({"Holz GmbH", "Karl"}, {haupt.TextBoxFirma.Text, haupt.TextBoxVorname.Text})
+            suche.Text = ""
+            Assert.Equal(3, firmen().Length)
+            Assert.Equal("Holz GmbH", haupt.TextBoxFirma.Text)
+            Klicken(haupt.AdressenBindingNavigatorSaveItem)
+            Assert.Equal("Holzbau KG", Gespeichert()(2).Firma)
+            Assert.All(Gespeichert(), Sub(r) Assert.Equal(Date.Today, r.Anlagedatum))
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
     ' Job 6, the links: their button (inside the group "Kontakt-Daten", where the user can click it) switches them to
     ' editing, leaving switches back; the mail link opens with "MailTo:".
     <Fact>
@@ -150,15 +183,20 @@ Public Class AdressenTests
         Return pfad
     End Function
 
+    ''' <summary>The control and all controls inside it.</summary>
+    Private Shared Function Alle(c As Control) As List(Of Control)
+        Dim liste As New List(Of Control) From {c}
+        For i = 0 To Integer.MaxValue
+            If i >= liste.Count Then Exit For
+            liste.AddRange(liste(i).Controls.Cast(Of Control)())
+        Next
+        Return liste
+    End Function
+
     ''' <summary>Answers the next file dialog with its "Open" button (Mono's dialog returns Cancel when only its DialogResult is set).</summary>
     Private Shared Sub OeffnenKlicken()
         Antworten.Enqueue(Function(f)
-                              Dim alle As New List(Of Control) From {f}
-                              For i = 0 To Integer.MaxValue
-                                  If i >= alle.Count Then Exit For
-                                  alle.AddRange(alle(i).Controls.Cast(Of Control)())
-                              Next
-                              alle.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                              Alle(f).OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                               Return DialogResult.OK
                           End Function)
     End Sub
