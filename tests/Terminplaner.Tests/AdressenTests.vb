@@ -69,6 +69,67 @@ Public Class AdressenTests
             Beenden(haupt)
         End Try
     End Sub
+
+    ' Job 6: "Neue Adresse" again before saving, a move away and back, then one "Daten speichern": each address keeps what
+    ' was typed (the field typed last too, the user's click on the navigator leaves the focus in it) and today's date.
+    <Fact>
+    Public Sub MehrereAdressenErstZumSchlussSpeichern()
+        Dim haupt = Starten()
+        Try
+            haupt.RibbonControl.SelectedPage = haupt.RibbonAdressen
+            Klicken(haupt.BindingNavigatorAddNewItem)
+            haupt.TextBoxKDID.Text = "K-801" : haupt.TextBoxFirma.Text = "Holz GmbH" : haupt.BemerkungTextBox.Text = "erste"
+            Klicken(haupt.BindingNavigatorAddNewItem)
+            haupt.TextBoxKDID.Text = "K-802" : haupt.BemerkungTextBox.Text = "zweite"
+            Klicken(haupt.BindingNavigatorMovePreviousItem)
+            haupt.TextBoxOrt.Text = "Basel"
+            Klicken(haupt.BindingNavigatorMoveNextItem)
+            Klicken(haupt.BindingNavigatorMovePreviousItem)
+            Assert.Equal("Basel", haupt.TextBoxOrt.Text)
+            Klicken(haupt.AdressenBindingNavigatorSaveItem)
+            Dim t = Gespeichert()
+            Assert.Equal({"K-801", "K-802"}, t.Select(Function(r) r.KDNR))
+            Assert.Equal({"erste", "zweite"}, t.Select(Function(r) r.Bemerkung))
+            Assert.Equal("Basel", t(0).Ort)
+            Assert.All(t, Sub(r) Assert.Equal(Date.Today, r.Anlagedatum))
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    ' Job 6: "in Adressen suchen" after adding, the new address current and further down than the matches: the grid keeps the
+    ' matching rows, a found row clicked shows its address in the fields; the new one keeps today's date.
+    <Fact>
+    Public Sub AdressenSuchenNachDemAnlegen()
+        Dim haupt = Starten()
+        Try
+            haupt.RibbonControl.SelectedPage = haupt.RibbonAdressen
+            NeueAdresse(haupt, "Holz GmbH", "Karl")
+            NeueAdresse(haupt, "Stein AG", "Eva")
+            Klicken(haupt.BindingNavigatorAddNewItem)
+            haupt.TextBoxFirma.Focus()
+            haupt.TextBoxFirma.Text = "Holzbau KG"
+            Dim suche = Alle(haupt.RibbonControl).OfType(Of TextBox)().Single(Function(c) c.Parent.Tag Is haupt.BarEditItem2)
+            suche.Focus()
+            Dim g = haupt.GridAdressen.Controls.OfType(Of DataGridView)().Single()
+            Dim firmen = Function() g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)("Firma")).ToArray()
+            suche.Text = "Stein"
+            Assert.Equal({"Stein AG"}, firmen())
+            suche.Text = "holz"
+            Assert.Equal({"Holz GmbH", "Holzbau KG"}, firmen())
+            g.CurrentCell = g.Rows(0).Cells(0) ' the user's click on the first found row
+            Assert.Equal({"Holz GmbH", "Karl"}, {haupt.TextBoxFirma.Text, haupt.TextBoxVorname.Text})
+            suche.Text = ""
+            Assert.Equal(3, firmen().Length)
+            Assert.Equal("Holz GmbH", haupt.TextBoxFirma.Text)
+            Klicken(haupt.AdressenBindingNavigatorSaveItem)
+            Assert.Equal("Holzbau KG", Gespeichert()(2).Firma)
+            Assert.All(Gespeichert(), Sub(r) Assert.Equal(Date.Today, r.Anlagedatum))
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
     ' Job 6, the links: their button (inside the group "Kontakt-Daten", where the user can click it) switches them to
     ' editing, leaving switches back; the mail link opens with "MailTo:".
     <Fact>
@@ -122,15 +183,20 @@ Public Class AdressenTests
         Return pfad
     End Function
 
+    ''' <summary>The control and all controls inside it.</summary>
+    Private Shared Function Alle(c As Control) As List(Of Control)
+        Dim liste As New List(Of Control) From {c}
+        For i = 0 To Integer.MaxValue
+            If i >= liste.Count Then Exit For
+            liste.AddRange(liste(i).Controls.Cast(Of Control)())
+        Next
+        Return liste
+    End Function
+
     ''' <summary>Answers the next file dialog with its "Open" button (Mono's dialog returns Cancel when only its DialogResult is set).</summary>
     Private Shared Sub OeffnenKlicken()
         Antworten.Enqueue(Function(f)
-                              Dim alle As New List(Of Control) From {f}
-                              For i = 0 To Integer.MaxValue
-                                  If i >= alle.Count Then Exit For
-                                  alle.AddRange(alle(i).Controls.Cast(Of Control)())
-                              Next
-                              alle.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                              Alle(f).OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                               Return DialogResult.OK
                           End Function)
     End Sub
@@ -276,16 +342,18 @@ Public Class AdressenTests
 
     ' Job 8: frmSQL with MySQL lists databases and tables, reads the table into 18 field combos and saves MySQLPfade.res;
     ' the next start loads the addresses from MariaDB, hides add/delete/save and reloads with "Aktualisieren"; frmSQL opened again
-    ' shows MySQL ticked.
+    ' shows MySQL ticked. The password box shows "*" for each character.
     <Fact>
     Public Sub MySqlAdressenVerbindenUndBeimStartLaden()
         MariaDB("DELETE FROM kunden WHERE Kundennummer = 'K-102'")
         Dim haupt = Starten()
         Dim datei = Deklar.DatenbankPfad
+        Dim verdeckt As Char
         Try
             SqlFormular(haupt, Sub(sq)
                                    sq.CheckSQL.SetItemChecked(1, True)
                                    sq.ComboSQL.Text = Server : sq.UsernameTextBox.Text = Benutzer : sq.PasswordTextBox.Text = Passwort
+                                   verdeckt = sq.PasswordTextBox.PasswordChar
                                    Aufklappen(sq.ComboDatenbank)
                                    sq.ComboDatenbank.SelectedIndex = sq.ComboDatenbank.FindStringExact(Datenbank)
                                    Aufklappen(sq.ComboAdressen)
@@ -300,6 +368,7 @@ Public Class AdressenTests
                                    sq.ButtonSQLSave.PerformClick()
                                End Sub)
             Assert.Equal({"Adressen mit SQL-Datenbank verbinden: "}, Meldungen)
+            Assert.Equal("*"c, verdeckt)
             Dim res As New Dictionary(Of String, String)
             Using leser As New Resources.ResourceReader(Path.Combine(Path.GetDirectoryName(datei), "MySQLPfade.res"))
                 For Each e As DictionaryEntry In leser
