@@ -1,4 +1,4 @@
-' Stand-in for DevExpress.Utils.Layout.StackPanel (DevExpress WinForms, not to be had here): a FlowLayoutPanel stacking its controls.
+' Stand-in for DevExpress.Utils.Layout.StackPanel (DevExpress WinForms, not to be had here): a FlowLayoutPanel laying out its controls left to right (StackPanel's default direction).
 Imports System.ComponentModel
 Imports System.Windows.Forms
 Namespace DevExpress.Utils.Layout
@@ -7,7 +7,7 @@ Namespace DevExpress.Utils.Layout
         Implements ISupportInitialize
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Sub New()
-            FlowDirection = FlowDirection.TopDown
+            FlowDirection = FlowDirection.LeftToRight
             WrapContents = False
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub

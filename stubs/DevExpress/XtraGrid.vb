@@ -113,9 +113,22 @@ Namespace DevExpress.XtraGrid
             Inherits DataGridView
             Private _liste As CurrencyManager
             Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+                If e.KeyCode = Keys.Enter AndAlso IsCurrentCellInEditMode AndAlso Not CommitEdit(DataGridViewDataErrorContexts.Commit) Then Return True
                 Dim erledigt = MyBase.ProcessDataGridViewKey(e)
                 If e.KeyCode = Keys.Enter AndAlso _liste IsNot Nothing Then _liste.EndCurrentEdit()
                 Return erledigt
+            End Function
+            ''' <summary>A value the cell refuses keeps its editor (Mono would end the row and lose the cell); a move to another row ends a pending new row first, as Enter does.</summary>
+            Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+                If IsCurrentCellInEditMode AndAlso Not CommitEdit(DataGridViewDataErrorContexts.CurrentCellChange) Then Return False
+                Dim neu = If(_liste Is Nothing OrElse _liste.Position < 0 OrElse _liste.Position <> CurrentCellAddress.Y OrElse rowIndex < 0 OrElse rowIndex = CurrentCellAddress.Y, Nothing, TryCast(_liste.Current, DataRowView))
+                If neu IsNot Nothing AndAlso neu.IsNew Then
+                    Dim ziel = TryCast(Rows(rowIndex).DataBoundItem, DataRowView)?.Row
+                    EndEdit()
+                    _liste.EndCurrentEdit()
+                    rowIndex = Rows.Cast(Of DataGridViewRow)().First(Function(r) TryCast(r.DataBoundItem, DataRowView)?.Row Is ziel).Index
+                End If
+                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             End Function
             ''' <summary>Listens to the bound list after the grid itself (each binding puts the grid's handler last).</summary>
             Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
@@ -513,7 +526,16 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler g.CellMouseClick, Sub(s, e) If e.RowIndex >= 0 Then RaiseEvent RowClick(Me, New RowClickEventArgs(e, e.RowIndex))
             AddHandler g.Click, Sub(s, e) RaiseClick(e)
             AddHandler g.KeyDown, Sub(s, e) RaiseKeyDown(e)
-            AddHandler g.SelectionChanged, Sub() RaiseEvent SelectionChanged(Me, New DevExpress.Data.SelectionChangedEventArgs(DevExpress.Data.CollectionChangeAction.Refresh, FocusedRowHandle))
+            ' While a row is removed the grid still shows it and its indexes point past the list: the change is told once it is gone.
+            AddHandler g.SelectionChanged, Sub()
+                                               _auswahlOffen = Manager IsNot Nothing AndAlso g.Rows.Count > Manager.Count
+                                               If Not _auswahlOffen Then RaiseEvent SelectionChanged(Me, New DevExpress.Data.SelectionChangedEventArgs(DevExpress.Data.CollectionChangeAction.Refresh, FocusedRowHandle))
+                                           End Sub
+            AddHandler g.RowsRemoved, Sub()
+                                          If Not _auswahlOffen Then Return
+                                          _auswahlOffen = False
+                                          RaiseEvent SelectionChanged(Me, New DevExpress.Data.SelectionChangedEventArgs(DevExpress.Data.CollectionChangeAction.Refresh, FocusedRowHandle))
+                                      End Sub
             AddHandler g.CellValueChanged, Sub(s, e)
                                                If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
                                                RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(e.RowIndex, ColumnOf(e.ColumnIndex), g.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))
@@ -531,6 +553,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             ShowCaption()
             grid.Rebind()
         End Sub
+
+        Private _auswahlOffen As Boolean
 
         Private Function ColumnOf(index As Integer) As GridColumn
             If index < 0 OrElse Grid Is Nothing Then Return Nothing

@@ -103,11 +103,11 @@ Public Class ArtenUndFeiertageTests
         senden(&H101, taste)
     End Sub
 
-    Private Shared Sub Tippen(g As DataGridView, text As String)
+    Private Shared Sub Tippen(g As DataGridView, text As String, Optional ende As Keys = Keys.Enter)
         For Each z In text
             Taste(g, CType(AscW(Char.ToUpper(z)), Keys), z)
         Next
-        Taste(g, Keys.Enter)
+        If ende <> Keys.None Then Taste(g, ende)
     End Sub
 
     ' Job 13: two categories typed into the grid's new-item row are saved once each; the Delete key on a selected
@@ -170,13 +170,24 @@ Public Class ArtenUndFeiertageTests
             Antworten.Enqueue(Function(f)
                                   Dim ff = CType(f, frmFeiertage)
                                   Neu(ff.GridView1, "Datum", tag.ToShortDateString(), "Feiertag", "Weihnachten")
+                                  ' a date the culture refuses stays in its cell; corrected, Tab takes it and goes on
+                                  Dim g = ff.GridControl1.Controls.OfType(Of DataGridView)().Single()
+                                  ff.GridControl1.Controls.OfType(Of Button)().Single().PerformClick()
+                                  Tippen(g, "31.31.2026", Keys.Tab)
+                                  Assert.Equal("31.31.2026", g.EditingControl.Text)
+                                  g.EditingControl.Text = tag.AddDays(-1).ToShortDateString()
+                                  Taste(g, Keys.Tab)
+                                  Tippen(g, "Heiligabend", Keys.None)
+                                  ' a click on another row before Enter ends the new row
+                                  Klicken(g, g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Equals(CType(r.DataBoundItem, DataRowView)("Feiertag"), "Weihnachten")))
+                                  Assert.Equal("Weihnachten", CType(g.CurrentRow.DataBoundItem, DataRowView)("Feiertag"))
                                   ff.BarSpeichern.PerformClick()
                                   Return DialogResult.OK
                               End Function)
             haupt.BarButtonFeiertageNeu.PerformClick()
             haupt.BarCheckFeiertage.Checked = True
-            Dim fest = Assert.Single(haupt.SchedulerControl1.WorkDays.OfType(Of Holiday)())
-            Assert.Equal(tag, fest.Date)
+            Assert.Equal({tag.AddDays(-1), tag}, haupt.SchedulerControl1.WorkDays.OfType(Of Holiday)().Select(Function(f) f.Date).OrderBy(Function(d) d))
+            Assert.Equal("Heiligabend (" & tag.AddDays(-1).ToShortDateString() & ")", Kopf(haupt, tag.AddDays(-1)).Caption)
             Dim h = Kopf(haupt, tag)
             Assert.Equal("Weihnachten (" & tag.ToShortDateString() & ")", h.Caption)
             Assert.Equal(Color.Red, h.Appearance.HeaderCaption.ForeColor)

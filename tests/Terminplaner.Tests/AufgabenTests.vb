@@ -22,6 +22,9 @@ Public Class AufgabenTests
             haupt.RibbonControl.SelectedPage = haupt.RibbonAufgaben
             Assert.Equal({CStr(anna), CStr(ben)}, haupt.StackPanelAufgaben.Controls.Cast(Of Control)().Select(Function(c) c.Name))
             Assert.False(haupt.RibbonPageGroupAufgaben.Enabled)
+            ' the lists stand side by side, each the panel's height
+            Assert.Equal(Liste(haupt, anna).Top, Liste(haupt, ben).Top)
+            Assert.True(Liste(haupt, ben).Left >= Liste(haupt, anna).Right)
 
             Ausloesen(Liste(haupt, ben).GridAufgaben, "Click", EventArgs.Empty)
             Assert.True(haupt.RibbonPageGroupAufgaben.Enabled And haupt.RibbonPageGroupAufgL.Enabled)

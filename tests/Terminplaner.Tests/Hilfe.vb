@@ -111,6 +111,14 @@ Module Hilfe
         ziel.GetType().GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(ziel, {args})
     End Sub
 
+    ''' <summary>The user's click on a row's first cell of a grid.</summary>
+    Public Sub Klicken(g As DataGridView, zeile As DataGridViewRow)
+        Dim r = g.GetCellDisplayRectangle(0, zeile.Index, False)
+        For Each m In {"OnMouseDown", "OnMouseUp"}
+            Eingeben(g, m, New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + r.Height \ 2, 0))
+        Next
+    End Sub
+
     ''' <summary>Runs aktion inside an open dialog; the message boxes it opens get the answers in turn, then OK (the watcher waits meanwhile).</summary>
     Public Sub ImDialog(dialog As Form, aktion As Action, ParamArray antworten As DialogResult())
         Dim rest As New Queue(Of DialogResult)(antworten)

@@ -211,6 +211,7 @@ Public Class TermineTests
         Try
             Anlegen(haupt, "Arzt")
             Anlegen(haupt, "Bank")
+            Anlegen(haupt, "Chor")
             Dim suche = CType(haupt.TabTermine.Controls("gridsuch"), DevExpress.XtraGrid.GridControl)
             haupt.BarCheckSuchen.PerformClick()
             Assert.True(suche.Visible)
@@ -222,20 +223,25 @@ Public Class TermineTests
             bank.Selected = True
             Assert.Equal("Bank", gewaehlt())
             tabelle.ClearSelection()
-            zeilen.Single(Function(r) r IsNot bank).Selected = True
+            zeilen.Single(Function(r) CType(r.DataBoundItem, DataRowView)("Betreff").Equals("Arzt")).Selected = True
             Assert.Equal("Arzt", gewaehlt())
             tabelle.ClearSelection()
             Assert.Equal("Arzt", gewaehlt()) ' an empty selection leaves the scheduler's
             Dim finden = suche.Controls.OfType(Of TextBox)().Single()
             finden.Text = "ban"
             Assert.Equal({"Bank"}, tabelle.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)("Betreff")).ToArray())
-            Assert.Equal(2, haupt.TermineBindingSource.Count)
+            Assert.Equal(3, haupt.TermineBindingSource.Count)
             finden.Text = ""
-            tabelle.CurrentCell = tabelle.Rows.Cast(Of DataGridViewRow)().Last().Cells(0) ' the user's click on the last row
+            Dim betreffe = Function() tabelle.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Betreff"))).ToArray()
+            Dim vorletzter = betreffe()(1)
+            Klicken(tabelle, tabelle.Rows(1))
+            Assert.Equal(vorletzter, gewaehlt())
             Antworte(DialogResult.Yes)
             haupt.SchedulerControl1.DeleteSelectedAppointments()
-            Assert.Equal({"Arzt"}, tabelle.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)("Betreff")).ToArray())
             Assert.Empty(Fehler)
+            Assert.Equal(2, betreffe().Length)
+            Assert.DoesNotContain(vorletzter, betreffe())
+            Assert.Equal(String.Join(",", tabelle.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Betreff"))).OrderBy(Function(t) t)), gewaehlt())
             haupt.BarCheckSuchen.PerformClick()
             Assert.False(suche.Visible)
         Finally
