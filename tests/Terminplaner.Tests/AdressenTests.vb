@@ -117,7 +117,7 @@ Public Class AdressenTests
             Assert.Equal({"Stein AG"}, firmen())
             suche.Text = "holz"
             Assert.Equal({"Holz GmbH", "Holzbau KG"}, firmen())
-            g.CurrentCell = g.Rows(0).Cells(0) ' the user's click on the first found row
+            Hilfe.Klicken(g, g.Rows(0)) ' the first found row
             Assert.Equal({"Holz GmbH", "Karl"}, {haupt.TextBoxFirma.Text, haupt.TextBoxVorname.Text})
             suche.Text = ""
             Assert.Equal(3, firmen().Length)
