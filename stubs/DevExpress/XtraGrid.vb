@@ -126,9 +126,13 @@ Namespace DevExpress.XtraGrid
                     Dim ziel = TryCast(Rows(rowIndex).DataBoundItem, DataRowView)?.Row
                     EndEdit()
                     _liste.EndCurrentEdit()
-                    rowIndex = Rows.Cast(Of DataGridViewRow)().First(Function(r) TryCast(r.DataBoundItem, DataRowView)?.Row Is ziel).Index
+                    rowIndex = ZeileMit(ziel).Index
                 End If
                 Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            End Function
+            ''' <summary>The grid row showing that data row, or Nothing.</summary>
+            Friend Function ZeileMit(daten As DataRow) As DataGridViewRow
+                Return Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) TryCast(r.DataBoundItem, DataRowView)?.Row Is daten)
             End Function
             ''' <summary>Listens to the bound list after the grid itself (each binding puts the grid's handler last).</summary>
             Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
@@ -529,12 +533,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             ' While a row is removed the grid still shows it and its indexes point past the list: the change is told once it is gone.
             AddHandler g.SelectionChanged, Sub()
                                                _auswahlOffen = Manager IsNot Nothing AndAlso g.Rows.Count > Manager.Count
-                                               If Not _auswahlOffen Then RaiseEvent SelectionChanged(Me, New DevExpress.Data.SelectionChangedEventArgs(DevExpress.Data.CollectionChangeAction.Refresh, FocusedRowHandle))
+                                               If Not _auswahlOffen Then AuswahlMelden()
                                            End Sub
             AddHandler g.RowsRemoved, Sub()
                                           If Not _auswahlOffen Then Return
                                           _auswahlOffen = False
-                                          RaiseEvent SelectionChanged(Me, New DevExpress.Data.SelectionChangedEventArgs(DevExpress.Data.CollectionChangeAction.Refresh, FocusedRowHandle))
+                                          AuswahlMelden()
                                       End Sub
             AddHandler g.CellValueChanged, Sub(s, e)
                                                If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
@@ -555,6 +559,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private _auswahlOffen As Boolean
+
+        Private Sub AuswahlMelden()
+            RaiseEvent SelectionChanged(Me, New DevExpress.Data.SelectionChangedEventArgs(DevExpress.Data.CollectionChangeAction.Refresh, FocusedRowHandle))
+        End Sub
 
         Private Function ColumnOf(index As Integer) As GridColumn
             If index < 0 OrElse Grid Is Nothing Then Return Nothing
@@ -781,7 +789,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If quelle.RowFilter <> "" Then bedingung = "(" & quelle.RowFilter & ") AND (" & bedingung & ")"
             Dim vorher = If(Manager Is Nothing OrElse Manager.Position < 0, Nothing, TryCast(Manager.Current, DataRowView)?.Row)
             Grid.DataSource = New DataView(quelle.Table, bedingung, quelle.Sort, quelle.RowStateFilter)
-            Dim bleibt = Grid.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) TryCast(r.DataBoundItem, DataRowView)?.Row Is vorher)
+            Dim bleibt = GridControl.Grid.ZeileMit(vorher)
             If bleibt IsNot Nothing Then FocusedRowHandle = bleibt.Index ' the focused row stays when it is found
         End Sub
 
