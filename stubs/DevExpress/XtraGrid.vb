@@ -112,6 +112,12 @@ Namespace DevExpress.XtraGrid
         Friend Class Tabelle
             Inherits DataGridView
             Private _liste As CurrencyManager
+            ''' <summary>The row opened by the new-item row and the values it was opened with.</summary>
+            Friend NeueZeile As DataRow, NeueZeileWerte As Object()
+            ''' <summary>A pending row of the new-item row in which the user changed no cell: it is dropped, not added.</summary>
+            Friend Function Unberuehrt(neu As DataRowView) As Boolean
+                Return neu.Row Is NeueZeile AndAlso neu.Row.ItemArray.SequenceEqual(NeueZeileWerte)
+            End Function
             Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
                 If e.KeyCode = Keys.Enter AndAlso IsCurrentCellInEditMode AndAlso Not CommitEdit(DataGridViewDataErrorContexts.Commit) Then Return True
                 Dim erledigt = MyBase.ProcessDataGridViewKey(e)
@@ -125,7 +131,7 @@ Namespace DevExpress.XtraGrid
                 If neu IsNot Nothing AndAlso neu.IsNew Then
                     Dim ziel = TryCast(Rows(rowIndex).DataBoundItem, DataRowView)?.Row
                     EndEdit()
-                    _liste.EndCurrentEdit()
+                    If Unberuehrt(neu) Then _liste.CancelCurrentEdit() Else _liste.EndCurrentEdit()
                     rowIndex = ZeileMit(ziel).Index
                 End If
                 Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
@@ -145,6 +151,15 @@ Namespace DevExpress.XtraGrid
             Private Sub ListeGeaendert(sender As Object, e As ListChangedEventArgs)
                 If e.ListChangedType = ListChangedType.ItemAdded AndAlso Rows.Count > _liste.Count Then _liste.Refresh()
             End Sub
+        End Class
+
+        ''' <summary>A text cell whose emptied text stores no value, as in .NET (Mono's parse makes the date 0001-01-01 of it).</summary>
+        Friend Class Textzelle
+            Inherits DataGridViewTextBoxCell
+            Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+                If CStr(formattedValue & "") = "" Then Return cellStyle.DataSourceNullValue
+                Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+            End Function
         End Class
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -560,7 +575,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private _auswahlOffen As Boolean
 
+        ''' <summary>A grid not shown (hidden itself or on a hidden page) tells no selection change, as DevExpress's grid is not set up before it is shown.</summary>
         Private Sub AuswahlMelden()
+            If Not Grid.Visible Then Return
             RaiseEvent SelectionChanged(Me, New DevExpress.Data.SelectionChangedEventArgs(DevExpress.Data.CollectionChangeAction.Refresh, FocusedRowHandle))
         End Sub
 
@@ -593,7 +610,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 ElseIf pd IsNot Nothing AndAlso pd.PropertyType Is GetType(Boolean) Then
                     dc = New DataGridViewCheckBoxColumn
                 Else
-                    dc = New DataGridViewTextBoxColumn
+                    dc = New DataGridViewTextBoxColumn With {.CellTemplate = New GridControl.Textzelle}
                 End If
                 dc.Name = If(String.IsNullOrEmpty(c.Name), c.FieldName, c.Name)
                 dc.DataPropertyName = c.FieldName
@@ -757,6 +774,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' <summary>The user's click into the new-item row adds a row and opens its first editable cell.</summary>
         Private Sub NewItemRowClick(sender As Object, e As EventArgs)
             AddNewRow()
+            Dim neu = TryCast(Manager?.Current, DataRowView)?.Row
+            GridControl.Grid.NeueZeile = neu
+            GridControl.Grid.NeueZeileWerte = neu?.ItemArray
             Dim g = Grid
             Dim spalte = g.Columns.Cast(Of DataGridViewColumn)().FirstOrDefault(Function(c) c.Visible AndAlso Not c.ReadOnly)
             If g.CurrentRow Is Nothing OrElse spalte Is Nothing Then Return
@@ -772,7 +792,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim cm = Manager
             Dim neu = If(cm Is Nothing OrElse cm.Position < 0 OrElse cm.Position >= g.Rows.Count, Nothing, TryCast(cm.Current, DataRowView))
             If neu Is Nothing OrElse Not neu.IsNew Then Return
-            If g.Rows(cm.Position).Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "") <> "") Then cm.EndCurrentEdit() Else cm.CancelCurrentEdit()
+            If Not GridControl.Grid.Unberuehrt(neu) AndAlso g.Rows(cm.Position).Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "") <> "") Then cm.EndCurrentEdit() Else cm.CancelCurrentEdit()
         End Sub
 
         ''' <summary>The find panel (or a search control with the grid as its client) shows the rows holding the typed text in a shown column, in a view of the grid's own; the bound list stays as it is.</summary>

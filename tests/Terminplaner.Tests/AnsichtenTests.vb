@@ -2,6 +2,7 @@ Imports DevExpress.XtraScheduler
 Imports DevExpress.XtraTreeList
 Imports DevExpress.XtraTreeList.Nodes
 Imports Termin_und_Aufgabenplaner
+Imports Termin_und_Aufgabenplaner.TerminplanerDataSetTableAdapters
 Imports Xunit
 
 ' Job 4: the ribbon pages and nav bar groups through Ansichten, the participant tree and the resource box.
@@ -74,6 +75,27 @@ Public Class AnsichtenTests
     Private Shared Sub Umschalten(baum As TreeList, knoten As TreeListNode)
         baum.SelectedNode = knoten
         Eingeben(baum, "OnKeyDown", New KeyEventArgs(Keys.Space))
+    End Sub
+
+    ' Jobs 1 and 4: the program opens on today and a page change keeps the scheduler's day (the hidden search grid selects nothing).
+    <Fact>
+    Public Sub StartUndSeitenwechselBleibenAmTag()
+        Dim datei = Kopie()
+        Dim ds As New TerminplanerDataSet
+        NeuerTermin(ds, "vorher", Date.Today.AddDays(-10).AddHours(9))
+        NeuerTermin(ds, "nachher", Date.Today.AddDays(10).AddHours(9))
+        Adapter(Of TermineTableAdapter)(datei).Update(ds.Termine)
+        Dim haupt = Starten(datei)
+        Try
+            Assert.Equal(Date.Today, haupt.SchedulerControl1.Start.Date)
+            haupt.NavigateViewForwardItem1.PerformClick()
+            haupt.RibbonControl.SelectedPage = haupt.RibbonAufgaben
+            haupt.RibbonControl.SelectedPage = haupt.RibbonTermin
+            Assert.Equal(Date.Today.AddDays(1), haupt.SchedulerControl1.Start.Date)
+            Assert.Empty(haupt.SchedulerControl1.SelectedAppointments)
+        Finally
+            Beenden(haupt)
+        End Try
     End Sub
 
     <Fact>

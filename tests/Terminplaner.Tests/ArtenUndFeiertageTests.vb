@@ -181,6 +181,11 @@ Public Class ArtenUndFeiertageTests
                                   ' a click on another row before Enter ends the new row
                                   Klicken(g, g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Equals(CType(r.DataBoundItem, DataRowView)("Feiertag"), "Weihnachten")))
                                   Assert.Equal("Weihnachten", CType(g.CurrentRow.DataBoundItem, DataRowView)("Feiertag"))
+                                  ' a new-item row left untouched adds nothing: left with Up, or still open at the save
+                                  ff.GridControl1.Controls.OfType(Of Button)().Single().PerformClick()
+                                  Taste(g, Keys.Up)
+                                  Assert.Equal(2, g.Rows.Count)
+                                  ff.GridControl1.Controls.OfType(Of Button)().Single().PerformClick()
                                   ff.BarSpeichern.PerformClick()
                                   Return DialogResult.OK
                               End Function)
