@@ -894,13 +894,17 @@ Namespace DevExpress.XtraScheduler
             End Get
         End Property
 
-        ''' <summary>Deletes the appointment after the storage's AppointmentDeleting; an occurrence becomes a deleted occurrence.</summary>
+        ''' <summary>Deletes the appointment after the storage's AppointmentDeleting; an occurrence, changed or not, becomes a deleted occurrence.</summary>
         Public Sub Delete() Implements IPersistentObject.Delete
             Dim st = Storage
             If st Is Nothing Then Return
             If st.OwnerStorage IsNot Nothing AndAlso Not st.OwnerStorage.RaiseAppointmentDeleting(Me) Then Return
             If Type = AppointmentType.Occurrence AndAlso _pattern IsNot Nothing Then
                 MakeException(AppointmentType.DeletedOccurrence)
+                Return
+            End If
+            If Type = AppointmentType.ChangedOccurrence Then
+                Type = AppointmentType.DeletedOccurrence
                 Return
             End If
             If Type = AppointmentType.Pattern Then

@@ -149,6 +149,38 @@ Public Class TermineTests
     End Sub
 
     <Fact>
+    Public Sub GeaenderterSerienterminWirdBeimLoeschenZumGeloeschtenTerminDerSerie()
+        Dim datei = Kopie()
+        Dim haupt = Starten(datei)
+        Try
+            Anlegen(haupt, "Jour fixe", serie:=True)
+            Dim grid = haupt.SchedulerControl1.Controls.OfType(Of DataGridView)().Single()
+            Dim heute = Function() grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) TypeOf r.Tag Is Appointment).ToList()
+            Antworte(DialogResult.No) ' only this appointment
+            Antworten.Enqueue(Function(f)
+                                  Dim t = CType(f, OutlookAppointmentForm)
+                                  t.TextBetreff.Text = "Jour fixe heute"
+                                  t.ButtonOK.PerformClick()
+                                  Return DialogResult.OK
+                              End Function)
+            Eingeben(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(3, heute().Single().Index))
+            Assert.Equal("Jour fixe heute", CType(heute().Single().Tag, Appointment).Subject)
+            Klicken(grid, heute().Single())
+            Antworte(DialogResult.Yes)
+            Eingeben(grid, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+            haupt.SchedulerControl1.Refresh()
+            Assert.Empty(heute())
+            Deklar.Lizenz = True ' closing saves
+            Beenden(haupt)
+            Dim termine As New TerminplanerDataSet.TermineDataTable
+            Adapter(Of TerminplanerDataSetTableAdapters.TermineTableAdapter)(datei).Fill(termine)
+            Assert.Equal({1, 4}, termine.Rows.Cast(Of TerminplanerDataSet.TermineRow)().Select(Function(z) z.EventType).OrderBy(Function(t) t))
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OhneAnmeldungWerdenBearbeitenUndLoeschenAbgelehnt()
         Dim haupt = Starten()
         Try
