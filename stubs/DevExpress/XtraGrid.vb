@@ -108,14 +108,16 @@ Namespace DevExpress.XtraGrid
             If neu IsNot Nothing AndAlso neu.IsNew Then gv.NeueZeile(_quelle, e.NewIndex)
         End Sub
 
-        ''' <summary>The hosted DataGridView: Enter ends the edit of the current row, as in a grid view.</summary>
+        ''' <summary>The hosted DataGridView: Enter ends the edit of the current row, as in a grid view; Escape closing the editor raises CellEndEdit once (Mono's grid raises none then).</summary>
         Friend Class Tabelle
             Inherits DataGridView
             Private _liste As CurrencyManager
             Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
                 If e.KeyCode = Keys.Enter AndAlso IsCurrentCellInEditMode AndAlso Not CommitEdit(DataGridViewDataErrorContexts.Commit) Then Return True
+                Dim zelle = CurrentCellAddress, offen = IsCurrentCellInEditMode
                 Dim erledigt = MyBase.ProcessDataGridViewKey(e)
                 If e.KeyCode = Keys.Enter AndAlso _liste IsNot Nothing Then _liste.EndCurrentEdit()
+                If e.KeyCode = Keys.Escape AndAlso offen AndAlso Not IsCurrentCellInEditMode Then OnCellEndEdit(New DataGridViewCellEventArgs(zelle.X, zelle.Y))
                 Return erledigt
             End Function
             ''' <summary>A value the cell refuses keeps its editor (Mono would end the row and lose the cell); a move to another row ends a pending new row first, as Enter does.</summary>
@@ -130,6 +132,11 @@ Namespace DevExpress.XtraGrid
                 End If
                 Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             End Function
+            ''' <summary>A click on a check box ticks it in the cell only (Mono tells no dirty state): the value goes to the row at once, as a check editor does.</summary>
+            Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
+                MyBase.OnCellContentClick(e)
+                If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode AndAlso EndEdit() AndAlso _liste IsNot Nothing Then _liste.EndCurrentEdit()
+            End Sub
             ''' <summary>The grid row showing that data row, or Nothing.</summary>
             Friend Function ZeileMit(daten As DataRow) As DataGridViewRow
                 Return Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) TryCast(r.DataBoundItem, DataRowView)?.Row Is daten)
@@ -575,8 +582,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If g Is Nothing Then Return
             g.Columns.Clear()
             Dim props As PropertyDescriptorCollection = Nothing
-            Try
-                If GridControl.DataSource IsNot Nothing Then props = ListBindingHelper.GetListItemProperties(GridControl.DataSource, GridControl.DataMember, Nothing)
+            Try ' the bound list's own fields (Mono's ListBindingHelper.GetListItemProperties with a member throws NotImplementedException)
+                props = TryCast(ListBindingHelper.GetList(GridControl.DataSource, GridControl.DataMember), ITypedList)?.GetItemProperties(Nothing)
             Catch
             End Try
             Dim visible = Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.VisibleIndex).ToList()

@@ -91,7 +91,7 @@ Public Class ArtenUndFeiertageTests
 
     ' A key as the message loop hands it to the focused control (the grid, or its editing control while a cell is
     ' edited): WM_KEYDOWN after PreProcessMessage, WM_CHAR for a character, WM_KEYUP.
-    Private Shared Sub Taste(g As DataGridView, taste As Keys, Optional zeichen As Char = Nothing)
+    Friend Shared Sub Taste(g As DataGridView, taste As Keys, Optional zeichen As Char = Nothing)
         Dim fenster = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
         Dim senden = Sub(nachricht As Integer, w As Integer)
                          Dim c = If(g.EditingControl, g)

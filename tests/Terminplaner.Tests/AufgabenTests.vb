@@ -9,6 +9,15 @@ Public Class AufgabenTests
         Return CType(haupt.StackPanelAufgaben.Controls(CStr(id)), MyAufgaben)
     End Function
 
+    ''' <summary>The grid the list shows its tasks in, with the tasks of notizen added to the table for that participant (today and on).</summary>
+    Private Shared Function Raster(haupt As MDIForm, id As Integer, ParamArray notizen As String()) As DataGridView
+        For i = 0 To notizen.Length - 1
+            haupt.TerminplanerDataSet.Aufgaben.Rows.Add(Nothing, Date.Today.AddDays(i), notizen(i), False, 0, id)
+        Next
+        haupt.RibbonControl.SelectedPage = haupt.RibbonAufgaben
+        Return Liste(haupt, id).AufgabenGridControl.Controls.OfType(Of DataGridView)().Single()
+    End Function
+
     Private Shared Function Aufgaben(haupt As MDIForm) As DataRow()
         Return haupt.TerminplanerDataSet.Aufgaben.Rows.Cast(Of DataRow)().ToArray()
     End Function
@@ -73,6 +82,48 @@ Public Class AufgabenTests
                 gezeichnet.Add(e.Appearance.ForeColor.Name & If(e.Appearance.FontStyleDelta = FontStyle.Strikeout, " durch", ""))
             Next
             Assert.Equal({"Black", "Red", "DarkGreen", "Red", "Black durch"}, gezeichnet)
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    ' Job 5: a click on a task's "Erledigt" box ticks that task in its row at once, and the program's save at the end writes it.
+    <Fact>
+    Public Sub KlickAufErledigtHaktDieAufgabeAbUndSieWirdGespeichert()
+        Dim datei = Kopie()
+        Dim haupt = Starten(datei)
+        Try
+            Dim anna = TeilnehmerAnlegen(haupt, "Anna")
+            Dim g = Raster(haupt, anna, "Bericht", "Angebot")
+            Dim zeile = g.Rows.Cast(Of DataGridViewRow)().Single(Function(r) Equals(CType(r.DataBoundItem, DataRowView)("Notiz"), "Bericht"))
+            Klicken(g, zeile, g.Columns("colErledigt").Index)
+            Dim bericht = CType(zeile.DataBoundItem, DataRowView).Row
+            Assert.Equal({True, False}, Aufgaben(haupt).Select(Function(r) r("Erledigt")))
+            Assert.False(bericht.HasVersion(DataRowVersion.Proposed))
+            Deklar.Lizenz = True
+            BackstageTests.Waehlen(haupt, haupt.BackstageViewButtonEnde)
+            Dim gespeichert As New TerminplanerDataSet.AufgabenDataTable
+            Adapter(Of TerminplanerDataSetTableAdapters.AufgabenTableAdapter)(datei).Fill(gespeichert)
+            Assert.Equal({"Bericht True", "Angebot False"}, gespeichert.Select("", "Datum").Select(Function(r) r("Notiz") & " " & r("Erledigt")))
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
+
+    ' Jobs 5 and 22: F2 on a task's note opens its editor and pauses the sync; Escape closes it unchanged and the sync runs again.
+    <Fact>
+    Public Sub EscapeImNotizEditorSetztDieSynchronisierungFort()
+        Dim haupt = Starten()
+        Try
+            Dim anna = TeilnehmerAnlegen(haupt, "Anna")
+            Dim g = Raster(haupt, anna, "Bericht", "Angebot")
+            Klicken(g, g.Rows(1), g.Columns("colNotiz").Index)
+            ArtenUndFeiertageTests.Taste(g, Keys.F2)
+            Dim status = haupt.StatusBar1.Panels("Meldung")
+            Assert.Equal(Termin_und_Aufgabenplaner.My.Resources.Meldung2, status.Text)
+            ArtenUndFeiertageTests.Taste(g, Keys.Escape)
+            Assert.False(g.IsCurrentCellInEditMode)
+            Assert.Equal(Termin_und_Aufgabenplaner.My.Resources.Meldung1, status.Text)
         Finally
             Beenden(haupt)
         End Try

@@ -111,11 +111,11 @@ Module Hilfe
         ziel.GetType().GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(ziel, {args})
     End Sub
 
-    ''' <summary>The user's click on a row's first cell of a grid.</summary>
-    Public Sub Klicken(g As DataGridView, zeile As DataGridViewRow)
-        Dim r = g.GetCellDisplayRectangle(0, zeile.Index, False)
-        For Each m In {"OnMouseDown", "OnMouseUp"}
-            Eingeben(g, m, New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + r.Height \ 2, 0))
+    ''' <summary>The user's click into the middle of a row's cell of a grid (the first unless told), handed on as the window does.</summary>
+    Public Sub Klicken(g As DataGridView, zeile As DataGridViewRow, Optional spalte As Integer = 0)
+        Dim r = g.GetCellDisplayRectangle(spalte, zeile.Index, False)
+        For Each m In {"OnMouseDown", "OnClick", "OnMouseClick", "OnMouseUp"}
+            Eingeben(g, m, New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0))
         Next
     End Sub
 
