@@ -143,6 +143,18 @@ Namespace DevExpress.XtraGrid
                 MyBase.OnCellContentClick(e)
                 If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode AndAlso EndEdit() AndAlso _liste IsNot Nothing Then _liste.EndCurrentEdit()
             End Sub
+            ''' <summary>Mono draws a cell's text without its font's strike-out: the line is drawn through the painted text.</summary>
+            Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
+                MyBase.OnCellPainting(e)
+                If e.Handled OrElse e.RowIndex < 0 OrElse e.CellStyle.Font Is Nothing OrElse Not e.CellStyle.Font.Strikeout Then Return
+                e.Paint(e.ClipBounds, DataGridViewPaintParts.All)
+                Dim breite = TextRenderer.MeasureText(e.Graphics, CStr(e.FormattedValue & ""), e.CellStyle.Font, Size.Empty, TextFormatFlags.NoPadding).Width
+                Dim mitte = e.CellBounds.Top + e.CellBounds.Height \ 2
+                Using stift As New Pen(If(e.State.HasFlag(DataGridViewElementStates.Selected), e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor))
+                    e.Graphics.DrawLine(stift, e.CellBounds.Left + 2, mitte, e.CellBounds.Left + 2 + breite, mitte)
+                End Using
+                e.Handled = True
+            End Sub
             ''' <summary>The grid row showing that data row, or Nothing.</summary>
             Friend Function ZeileMit(daten As DataRow) As DataGridViewRow
                 Return Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) TryCast(r.DataBoundItem, DataRowView)?.Row Is daten)
