@@ -148,6 +148,7 @@ Public Class TermineTests
         End Try
     End Sub
 
+    ' Job 3: an occurrence changed on its own and then deleted becomes a deleted occurrence of its series; its day stays free.
     <Fact>
     Public Sub GeaenderterSerienterminWirdBeimLoeschenZumGeloeschtenTerminDerSerie()
         Dim datei = Kopie()
