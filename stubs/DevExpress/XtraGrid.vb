@@ -543,7 +543,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Set
         End Property
 
-        Private ReadOnly Property Grid As DataGridView
+        Private ReadOnly Property Grid As GridControl.Tabelle
             Get
                 Return If(GridControl Is Nothing, Nothing, GridControl.Grid)
             End Get
@@ -793,10 +793,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' <summary>The user's click into the new-item row adds a row and opens its first editable cell.</summary>
         Private Sub NewItemRowClick(sender As Object, e As EventArgs)
             AddNewRow()
-            Dim neu = TryCast(Manager?.Current, DataRowView)?.Row
-            GridControl.Grid.NeueZeile = neu
-            GridControl.Grid.NeueZeileWerte = neu?.ItemArray
             Dim g = Grid
+            g.NeueZeile = TryCast(Manager?.Current, DataRowView)?.Row
+            g.NeueZeileWerte = g.NeueZeile?.ItemArray
             Dim spalte = g.Columns.Cast(Of DataGridViewColumn)().FirstOrDefault(Function(c) c.Visible AndAlso Not c.ReadOnly)
             If g.CurrentRow Is Nothing OrElse spalte Is Nothing Then Return
             g.Focus()
@@ -811,7 +810,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim cm = Manager
             Dim neu = If(cm Is Nothing OrElse cm.Position < 0 OrElse cm.Position >= g.Rows.Count, Nothing, TryCast(cm.Current, DataRowView))
             If neu Is Nothing OrElse Not neu.IsNew Then Return
-            If Not GridControl.Grid.Unberuehrt(neu) AndAlso g.Rows(cm.Position).Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "") <> "") Then cm.EndCurrentEdit() Else cm.CancelCurrentEdit()
+            If Not g.Unberuehrt(neu) AndAlso g.Rows(cm.Position).Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "") <> "") Then cm.EndCurrentEdit() Else cm.CancelCurrentEdit()
         End Sub
 
         ''' <summary>The find panel (or a search control with the grid as its client) shows the rows holding the typed text in a shown column, in a view of the grid's own; the bound list stays as it is.</summary>
@@ -828,7 +827,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If quelle.RowFilter <> "" Then bedingung = "(" & quelle.RowFilter & ") AND (" & bedingung & ")"
             Dim vorher = If(Manager Is Nothing OrElse Manager.Position < 0, Nothing, TryCast(Manager.Current, DataRowView)?.Row)
             Grid.DataSource = New DataView(quelle.Table, bedingung, quelle.Sort, quelle.RowStateFilter)
-            Dim bleibt = GridControl.Grid.ZeileMit(vorher)
+            Dim bleibt = Grid.ZeileMit(vorher)
             If bleibt IsNot Nothing Then FocusedRowHandle = bleibt.Index ' the focused row stays when it is found
         End Sub
 
