@@ -94,7 +94,6 @@ Namespace DevExpress.XtraGrid
             Dim tabelle = If(ds Is Nothing OrElse Not ds.Tables.Contains(_dataMember), Nothing, ds.Tables(_dataMember))
             Grid.DataMember = If(tabelle Is Nothing, _dataMember, "")
             Grid.DataSource = If(tabelle, _dataSource)
-            If gv IsNot Nothing Then gv.ApplySort()
             If _quelle IsNot Nothing Then RemoveHandler _quelle.ListChanged, AddressOf QuelleGeaendert
             _quelle = TryCast(_dataSource, BindingSource)
             If _quelle IsNot Nothing Then AddHandler _quelle.ListChanged, AddressOf QuelleGeaendert
@@ -588,6 +587,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                                         End Sub
             AddHandler g.CellEndEdit, Sub() RaiseEvent HiddenEditor(Me, EventArgs.Empty)
             AddHandler g.CellDoubleClick, AddressOf OnCellDoubleClick
+            AddHandler g.DataBindingComplete, Sub() ApplySort()
             ShowCaption()
             grid.Rebind()
         End Sub
@@ -657,21 +657,22 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If OptionsView.EnableAppearanceOddRow Then Appearance.OddRow.ApplyTo(g.AlternatingRowsDefaultCellStyle)
             If Appearance.SelectedRow.Options.UseBackColor Then g.DefaultCellStyle.SelectionBackColor = Appearance.SelectedRow.BackColor
             If Appearance.SelectedRow.Options.UseForeColor Then g.DefaultCellStyle.SelectionForeColor = Appearance.SelectedRow.ForeColor
+            If Appearance.FocusedRow.Options.UseBackColor Then g.DefaultCellStyle.SelectionBackColor = Appearance.FocusedRow.BackColor ' the one selected row is the focused row
+            If Appearance.FocusedRow.Options.UseForeColor Then g.DefaultCellStyle.SelectionForeColor = Appearance.FocusedRow.ForeColor
             If Appearance.Empty.Options.UseBackColor Then g.BackgroundColor = Appearance.Empty.BackColor
             g.EnableHeadersVisualStyles = Not Appearance.HeaderPanel.Options.UseBackColor
             ShowCaption()
         End Sub
 
-        Friend Sub ApplySort()
-            Dim g = Grid
-            If g Is Nothing OrElse _sortInfo.Count = 0 Then Return
-            Dim si = _sortInfo(0)
-            For Each dc As DataGridViewColumn In g.Columns
-                If dc.Tag Is si.Column AndAlso g.DataSource IsNot Nothing Then
-                    Try
-                        g.Sort(dc, If(si.SortOrder = DevExpress.Data.ColumnSortOrder.Descending, ListSortDirection.Descending, ListSortDirection.Ascending))
-                    Catch
-                    End Try
+        ''' <summary>Sorts the bound list as SortInfo says once the grid is bound (Mono's Sort does nothing on a grid without rows); the list keeps the order for rows that come later, and a sort the user picked stays.</summary>
+        Private Sub ApplySort()
+            Dim liste = If(_sortInfo.Count = 0, Nothing, TryCast(Manager?.List, IBindingList))
+            If liste Is Nothing OrElse liste.IsSorted Then Return
+            Dim ab = _sortInfo(0).SortOrder = DevExpress.Data.ColumnSortOrder.Descending
+            For Each dc As DataGridViewColumn In Grid.Columns
+                If dc.Tag Is _sortInfo(0).Column Then
+                    liste.ApplySort(Manager.GetItemProperties()(dc.DataPropertyName), If(ab, ListSortDirection.Descending, ListSortDirection.Ascending))
+                    dc.HeaderCell.SortGlyphDirection = If(ab, SortOrder.Descending, SortOrder.Ascending)
                 End If
             Next
         End Sub

@@ -69,7 +69,7 @@ Public Class AufgabenTests
         Try
             Dim anna = TeilnehmerAnlegen(haupt, "Anna")
             Dim morgen = Date.Today.AddDays(1)
-            Dim faelle = {({morgen, 0, False}), ({morgen, 1, False}), ({morgen, 2, False}), ({Date.Today.AddDays(-1), 2, False}), ({morgen, 1, True})}
+            Dim faelle = {({morgen, 0, False}), ({morgen, 1, False}), ({morgen, 2, False}), ({morgen, 1, True}), ({Date.Today.AddDays(-1), 2, False})}
             For Each f In faelle
                 haupt.TerminplanerDataSet.Aufgaben.Rows.Add(Nothing, f(0), "Aufgabe", f(2), f(1), anna)
             Next
@@ -81,7 +81,7 @@ Public Class AufgabenTests
                 Ausloesen(grid, "CustomDrawCell", e)
                 gezeichnet.Add(e.Appearance.ForeColor.Name & If(e.Appearance.FontStyleDelta = FontStyle.Strikeout, " durch", ""))
             Next
-            Assert.Equal({"Black", "Red", "DarkGreen", "Red", "Black durch"}, gezeichnet)
+            Assert.Equal({"Black", "Red", "DarkGreen", "Black durch", "Red"}, gezeichnet)
         Finally
             Beenden(haupt)
         End Try
@@ -129,19 +129,26 @@ Public Class AufgabenTests
         End Try
     End Sub
 
+    ' Job 5: each list shows its tasks newest first, also the ones that come in later ("auch erledigte" on and off); the clicked row reads black on light cyan.
     <Fact>
-    Public Sub AuchErledigteZeigtAlleSonstNurOffeneAufgaben()
+    Public Sub AuchErledigteZeigtAlleSonstNurOffeneAufgabenNeuesteZuerst()
         Dim haupt = Starten()
         Try
             Dim anna = TeilnehmerAnlegen(haupt, "Anna")
             Dim tabelle = haupt.TerminplanerDataSet.Aufgaben
-            tabelle.Rows.Add(Nothing, Date.Today, "offen", False, 0, anna)
-            tabelle.Rows.Add(Nothing, Date.Today, "fertig", True, 0, anna)
+            For Each a In {({1, "morgen", False}), ({3, "fertig", True}), ({0, "heute", False}), ({2, "bald", False})}
+                tabelle.Rows.Add(Nothing, Date.Today.AddDays(a(0)), a(1), a(2), 0, anna)
+            Next
             haupt.AufgabenTableAdapter.Update(tabelle)
+            Dim g = Raster(haupt, anna)
+            Dim gezeigt = Function() g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)("Notiz")).ToArray()
+            Assert.Equal({"fertig", "bald", "morgen", "heute"}, gezeigt())
             haupt.BarCheckItem1.PerformClick()
-            Assert.Equal({"offen", "fertig"}, Aufgaben(haupt).Select(Function(r) r("Notiz")).OrderByDescending(Function(n) n))
+            Assert.Equal({"fertig", "bald", "morgen", "heute"}, gezeigt())
             haupt.BarCheckItem1.PerformClick()
-            Assert.Equal({"offen"}, Aufgaben(haupt).Select(Function(r) r("Notiz")))
+            Assert.Equal({"bald", "morgen", "heute"}, gezeigt())
+            Klicken(g, g.Rows(1))
+            Assert.Equal({Color.Black, Color.FromArgb(192, 255, 255)}, {g.Rows(1).Cells(0).InheritedStyle.SelectionForeColor, g.Rows(1).Cells(0).InheritedStyle.SelectionBackColor})
         Finally
             Beenden(haupt)
         End Try
