@@ -666,12 +666,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' <summary>Sorts the bound list as SortInfo says once the grid is bound (Mono's Sort does nothing on a grid without rows); the list keeps the order for rows that come later, and a sort the user picked stays.</summary>
         Private Sub ApplySort()
-            Dim liste = If(_sortInfo.Count = 0, Nothing, TryCast(Manager?.List, IBindingList))
+            Dim cm = If(_sortInfo.Count = 0, Nothing, Manager)
+            Dim liste = TryCast(cm?.List, IBindingList)
             If liste Is Nothing OrElse liste.IsSorted Then Return
             Dim ab = _sortInfo(0).SortOrder = DevExpress.Data.ColumnSortOrder.Descending
             For Each dc As DataGridViewColumn In Grid.Columns
                 If dc.Tag Is _sortInfo(0).Column Then
-                    liste.ApplySort(Manager.GetItemProperties()(dc.DataPropertyName), If(ab, ListSortDirection.Descending, ListSortDirection.Ascending))
+                    liste.ApplySort(cm.GetItemProperties()(dc.DataPropertyName), If(ab, ListSortDirection.Descending, ListSortDirection.Ascending))
                     dc.HeaderCell.SortGlyphDirection = If(ab, SortOrder.Descending, SortOrder.Ascending)
                 End If
             Next
