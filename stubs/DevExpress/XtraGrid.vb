@@ -107,7 +107,7 @@ Namespace DevExpress.XtraGrid
             If neu IsNot Nothing AndAlso neu.IsNew Then gv.NeueZeile(_quelle, e.NewIndex)
         End Sub
 
-        ''' <summary>The hosted DataGridView: Enter ends the edit of the current row, as in a grid view; Escape closing the editor raises CellEndEdit once (Mono's grid raises none then).</summary>
+        ''' <summary>The hosted DataGridView: Enter ends the edit of the current row and keeps it focused, as in a grid view; Escape closing the editor raises CellEndEdit once (Mono's grid raises none then).</summary>
         Friend Class Tabelle
             Inherits DataGridView
             Private _liste As CurrencyManager
@@ -118,18 +118,22 @@ Namespace DevExpress.XtraGrid
                 Return neu.Row Is NeueZeile AndAlso neu.Row.ItemArray.SequenceEqual(NeueZeileWerte)
             End Function
             Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
-                If e.KeyCode = Keys.Enter AndAlso IsCurrentCellInEditMode AndAlso Not CommitEdit(DataGridViewDataErrorContexts.Commit) Then Return True
+                If e.KeyCode = Keys.Enter AndAlso IsCurrentCellInEditMode Then
+                    If CommitEdit(DataGridViewDataErrorContexts.Commit) Then ZeileBeenden()
+                    Return True
+                End If
                 Dim zelle = CurrentCellAddress, offen = IsCurrentCellInEditMode
                 Dim erledigt = MyBase.ProcessDataGridViewKey(e)
+                AktuelleAuswaehlen()
                 If e.KeyCode = Keys.Enter AndAlso _liste IsNot Nothing Then _liste.EndCurrentEdit()
                 If e.KeyCode = Keys.Escape AndAlso offen AndAlso Not IsCurrentCellInEditMode Then OnCellEndEdit(New DataGridViewCellEventArgs(zelle.X, zelle.Y))
                 Return erledigt
             End Function
-            ''' <summary>A value the cell refuses keeps its editor (Mono would end the row and lose the cell); a move to another row ends a pending new row first, as Enter does.</summary>
+            ''' <summary>A value the cell refuses keeps its editor (Mono would end the row and lose the cell); a move to another row ends a pending new row first, and a move to another cell the edit of an existing row, as Enter does.</summary>
             Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
                 If IsCurrentCellInEditMode AndAlso Not CommitEdit(DataGridViewDataErrorContexts.CurrentCellChange) Then Return False
-                Dim neu = If(_liste Is Nothing OrElse _liste.Position < 0 OrElse _liste.Position <> CurrentCellAddress.Y OrElse rowIndex < 0 OrElse rowIndex = CurrentCellAddress.Y, Nothing, TryCast(_liste.Current, DataRowView))
-                If neu IsNot Nothing AndAlso neu.IsNew Then
+                Dim neu = If(_liste Is Nothing OrElse _liste.Position < 0 OrElse _liste.Position <> CurrentCellAddress.Y OrElse rowIndex < 0, Nothing, TryCast(_liste.Current, DataRowView))
+                If neu IsNot Nothing AndAlso (neu.IsNew AndAlso rowIndex <> CurrentCellAddress.Y OrElse neu.IsEdit AndAlso Not neu.IsNew) Then
                     Dim ziel = TryCast(Rows(rowIndex).DataBoundItem, DataRowView)?.Row
                     EndEdit()
                     If Unberuehrt(neu) Then _liste.CancelCurrentEdit() Else _liste.EndCurrentEdit()
@@ -137,6 +141,30 @@ Namespace DevExpress.XtraGrid
                 End If
                 Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             End Function
+            ''' <summary>Where ending the row left moved the row a click or key went to, Mono selects the row now at the index it asked for: the current row is selected instead.</summary>
+            Private Sub AktuelleAuswaehlen()
+                If MultiSelect OrElse CurrentRow Is Nothing OrElse CurrentRow.Selected Then Return
+                ClearSelection()
+                CurrentRow.Selected = True
+            End Sub
+            Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+                MyBase.OnMouseDown(e)
+                AktuelleAuswaehlen()
+            End Sub
+            ''' <summary>An existing row holds the values typed into it until its edit ends (Enter, a move to another cell, leaving the grid), so a sorted list moves it only then.</summary>
+            Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+                MyBase.OnCellBeginEdit(e)
+                Dim zeile = TryCast(Rows(e.RowIndex).DataBoundItem, DataRowView)
+                If Not e.Cancel AndAlso zeile IsNot Nothing AndAlso Not zeile.IsNew Then zeile.BeginEdit()
+            End Sub
+            ''' <summary>Ends the edit of the current row: it is written once, and the focus stays on it where a sorted list moves it.</summary>
+            Friend Sub ZeileBeenden()
+                Dim zeile = TryCast(CurrentRow?.DataBoundItem, DataRowView)?.Row, spalte = CurrentCellAddress.X
+                EndEdit()
+                If _liste IsNot Nothing Then _liste.EndCurrentEdit()
+                Dim bleibt = ZeileMit(zeile)
+                If bleibt IsNot Nothing AndAlso spalte >= 0 Then CurrentCell = bleibt.Cells(spalte)
+            End Sub
             ''' <summary>A click on a check box ticks it in the cell only (Mono tells no dirty state): the value goes to the row at once, as a check editor does.</summary>
             Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
                 MyBase.OnCellContentClick(e)
@@ -811,8 +839,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             g.EndEdit()
             Dim cm = Manager
             Dim neu = If(cm Is Nothing OrElse cm.Position < 0 OrElse cm.Position >= g.Rows.Count, Nothing, TryCast(cm.Current, DataRowView))
-            If neu Is Nothing OrElse Not neu.IsNew Then Return
-            If Not g.Unberuehrt(neu) AndAlso g.Rows(cm.Position).Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "") <> "") Then cm.EndCurrentEdit() Else cm.CancelCurrentEdit()
+            If neu Is Nothing OrElse Not neu.IsNew AndAlso Not neu.IsEdit Then Return
+            If Not neu.IsNew OrElse Not g.Unberuehrt(neu) AndAlso g.Rows(cm.Position).Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.Value & "") <> "") Then g.ZeileBeenden() Else cm.CancelCurrentEdit()
         End Sub
 
         ''' <summary>The find panel (or a search control with the grid as its client) shows the rows holding the typed text in a shown column, in a view of the grid's own; the bound list stays as it is.</summary>

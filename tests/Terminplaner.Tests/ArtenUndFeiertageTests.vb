@@ -103,7 +103,7 @@ Public Class ArtenUndFeiertageTests
         senden(&H101, taste)
     End Sub
 
-    Private Shared Sub Tippen(g As DataGridView, text As String, Optional ende As Keys = Keys.Enter)
+    Friend Shared Sub Tippen(g As DataGridView, text As String, Optional ende As Keys = Keys.Enter)
         For Each z In text
             Taste(g, CType(AscW(Char.ToUpper(z)), Keys), z)
         Next

@@ -153,4 +153,28 @@ Public Class AufgabenTests
             Beenden(haupt)
         End Try
     End Sub
+
+    ' Job 5: a date typed into a task that moves it in its sorted list (Enter, or a click on another row) changes that task alone; the selection goes with it.
+    <Fact>
+    Public Sub NeuesDatumVerschiebtNurDieseAufgabeUndDieAuswahlFolgt()
+        Dim haupt = Starten()
+        Try
+            Dim anna = TeilnehmerAnlegen(haupt, "Anna")
+            Dim g = Raster(haupt, anna, "heute", "morgen", "bald")
+            Dim gezeigt = Function() g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)("Notiz") & " " & CDate(CType(r.DataBoundItem, DataRowView)("Datum")).Subtract(Date.Today).Days).ToArray()
+            Dim datum = g.Columns("colDatum").Index
+            Klicken(g, g.Rows(1), datum)
+            ArtenUndFeiertageTests.Taste(g, Keys.F2)
+            ArtenUndFeiertageTests.Tippen(g, Date.Today.AddDays(5).ToShortDateString())
+            Assert.Equal({"morgen 5", "bald 2", "heute 0"}, gezeigt())
+            Assert.Equal({0}, Liste(haupt, anna).GridAufgaben.GetSelectedRows())
+            Klicken(g, g.Rows(1), datum)
+            ArtenUndFeiertageTests.Tippen(g, Date.Today.AddDays(9).ToShortDateString(), Keys.None)
+            Klicken(g, g.Rows(0), datum)
+            Assert.Equal({"bald 9", "morgen 5", "heute 0"}, gezeigt())
+            Assert.Equal({1, 1}, {Liste(haupt, anna).GridAufgaben.GetSelectedRows().Single(), g.CurrentCell.RowIndex})
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
 End Class
