@@ -34,11 +34,15 @@ Public Class Kategorien
 
     Private Sub DataGridView1_CurrentCellChanged(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellChanged
         ' Mono's DataGridView adds the row for its new-item row twice (the first stays empty) and loses the
-        ' entry after: the row is added to the table here, while the new-item row is off.
+        ' entry after: the row is added to the table here, in place of blank ones left, while the new-item row is off.
+        ' A row the grid opened itself (on a click with two or more rows; Enter leaves it open) is ended first and
+        ' the grid refilled, as Mono's DataView tells the ended row as added again.
         Dim zeile = DataGridView1.CurrentRow
         If zeile Is Nothing OrElse Not zeile.IsNewRow OrElse zeile.DataBoundItem IsNot Nothing Then Exit Sub
         Dim spalte = DataGridView1.CurrentCell.ColumnIndex
-        DataGridView1.AllowUserToAddRows = False
+        BindingContext(DataGridView1.DataSource).EndCurrentEdit()
+        CType(BindingContext(DataGridView1.DataSource), CurrencyManager).Refresh()
+        Leere_entfernen()
         MDIForm.TerminplanerDataSet.Kategorie.Rows.Add(MDIForm.TerminplanerDataSet.Kategorie.NewRow())
         DataGridView1.AllowUserToAddRows = True
         DataGridView1.CurrentCell = DataGridView1.Rows(DataGridView1.NewRowIndex - 1).Cells(spalte)

@@ -110,8 +110,9 @@ Public Class ArtenUndFeiertageTests
         If ende <> Keys.None Then Taste(g, ende)
     End Sub
 
-    ' Job 13: two categories typed into the grid's new-item row are saved once each; the Delete key on a selected
-    ' row asks (No keeps it, Yes deletes it), and the last category can't be deleted.
+    ' Job 13: the last category can't be deleted; a category typed into the grid's new-item row (a click on it, the
+    ' text, Enter) is kept once, also with two present after a click on another row (Mono's grid then opens the row
+    ' itself); the Delete key on a selected row asks (No keeps it, Yes deletes it); OK saves no blank row.
     <Fact>
     Public Sub KategorienEingebenUndLoeschen()
         Dim haupt = Starten()
@@ -129,25 +130,25 @@ Public Class ArtenUndFeiertageTests
                                                      zahlen.Add(tabelle.Select().Length)
                                                  End Sub
                                   ImDialog(f, Sub()
-                                                  g.Focus()
-                                                  g.CurrentCell = g.Rows(g.NewRowIndex).Cells(1)
-                                                  Tippen(g, "Vertrieb")
-                                                  Tippen(g, "Technik")
-                                                  zahlen.Add(tabelle.Select("Kategorie IS NOT NULL").Length)
-                                                  loeschen("Technik")
-                                                  loeschen("Technik")
-                                                  loeschen("Vertrieb")
                                                   loeschen("Allgemein")
-                                              End Sub, DialogResult.No, DialogResult.Yes, DialogResult.Yes, DialogResult.OK)
+                                                  Klicken(g, g.Rows(g.NewRowIndex), 1)
+                                                  Tippen(g, "Vertrieb")
+                                                  Klicken(g, g.Rows(0), 1)
+                                                  Klicken(g, g.Rows(g.NewRowIndex), 1)
+                                                  Tippen(g, "Einkauf")
+                                                  zahlen.Add(tabelle.Select("Kategorie IS NOT NULL").Length)
+                                                  loeschen("Einkauf")
+                                                  loeschen("Vertrieb")
+                                              End Sub, DialogResult.OK, DialogResult.No, DialogResult.Yes)
                                   k.OK_Button.PerformClick()
                                   Return DialogResult.OK
                               End Function)
             haupt.BarButtonKategorie.PerformClick()
-            Assert.Equal({3, 3, 2, 1, 1}, zahlen.ToArray())
+            Assert.Equal({1, 3, 3, 2}, zahlen.ToArray())
             Dim frage = Termin_und_Aufgabenplaner.My.Resources.Kateloeschen1
-            Assert.Equal({frage, frage, frage, "Löschen nicht möglich"}, Meldungen.Skip(1).ToArray())
+            Assert.Equal({"Löschen nicht möglich", frage, frage}, Meldungen.Skip(1).ToArray())
             haupt.KategorieTableAdapter.Fill(haupt.TerminplanerDataSet.Kategorie)
-            Assert.Equal("Allgemein", Assert.Single(haupt.TerminplanerDataSet.Kategorie.Rows.Cast(Of TerminplanerDataSet.KategorieRow)()).Kategorie)
+            Assert.Equal({"Allgemein", "Einkauf"}, haupt.TerminplanerDataSet.Kategorie.Select().Select(Function(r) r("Kategorie").ToString()).ToArray())
             Assert.Empty(Fehler)
         Finally
             Beenden(haupt)
