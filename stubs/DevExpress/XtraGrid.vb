@@ -168,7 +168,7 @@ Namespace DevExpress.XtraGrid
             ''' <summary>A click on a check box ticks it in the cell only (Mono tells no dirty state): the value goes to the row at once, as a check editor does.</summary>
             Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
                 MyBase.OnCellContentClick(e)
-                If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode AndAlso EndEdit() AndAlso _liste IsNot Nothing Then _liste.EndCurrentEdit()
+                If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode Then ZeileBeenden()
             End Sub
             ''' <summary>Mono draws a cell's text without its font's strike-out: the line is drawn through the painted text.</summary>
             Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
