@@ -20,8 +20,6 @@ Public Class AdressImport
     Private Sub ButtonExcel_Click(sender As Object, e As EventArgs) Handles ButtonExcel.Click
         ButtonAdrLöschen.Enabled = False
         Label1.Visible = False
-        ButtonFeldLaden.Visible = True
-        ButtonFeldspeichern.Visible = True
 
         OpenFileDialog1.Filter = "Excel-Files (*.xls)|*.xls|Excel Worksheets|*.xlsx"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
@@ -49,6 +47,7 @@ Public Class AdressImport
                 ' import all find the combos by these names.
                 Dim Y As Integer = 15
                 For i = 0 To 14
+                    If AdrFelder.Controls.ContainsKey("Combo" & i) Then AdrFelder.Controls("Combo" & i).Dispose()
                     Dim o As New System.Windows.Forms.ComboBox
                     o.Location = New System.Drawing.Point(144, Y)
                     o.Size = New Point(261, 21)
@@ -60,6 +59,8 @@ Public Class AdressImport
                     Y = Y + 20
                 Next
                 GroupAdr.Visible = True
+                ButtonFeldLaden.Visible = True
+                ButtonFeldspeichern.Visible = True
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString, "Fehler")
             End Try
@@ -74,21 +75,29 @@ Public Class AdressImport
         ' The resource keys are the combo indexes "0" to "14", and loading rebuilds "Combo" & key
         ' from them.
         Dim writer As New Resources.ResourceWriter(appData & "Feldzuordnung.res")
-        For i = 0 To 14
-            writer.AddResource(i.ToString, AdrFelder.Controls("Combo" & i).Text)
-        Next
-        writer.Close()
+        Try
+            For i = 0 To 14
+                writer.AddResource(i.ToString, AdrFelder.Controls("Combo" & i).Text)
+            Next
+        Finally
+            writer.Close()
+        End Try
         MessageBox.Show("Zuordnung wurde gespeichert!", "Adressen importieren", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub ButtonFeldLaden_Click(sender As Object, e As EventArgs) Handles ButtonFeldLaden.Click
         If getDatenPfad(appData & "Feldzuordnung.res") = True Then
             Dim reader As New ResourceReader(appData & "Feldzuordnung.res")
-            Dim dict As IDictionaryEnumerator = reader.GetEnumerator()
-            While dict.MoveNext()
-                AdrFelder.Controls("Combo" & dict.Key).Text = dict.Value.ToString
-            End While
-            reader.Close()
+            Try
+                Dim dict As IDictionaryEnumerator = reader.GetEnumerator()
+                While dict.MoveNext()
+                    AdrFelder.Controls("Combo" & dict.Key).Text = dict.Value.ToString
+                End While
+            Catch ex As Exception
+                MessageBox.Show(ex.Message.ToString, "Fehler")
+            Finally
+                reader.Close()
+            End Try
         Else
             MessageBox.Show("Sie haben keine Zuordnung gespeichert!", "Adressen importieren", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
