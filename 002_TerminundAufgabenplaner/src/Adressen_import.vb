@@ -26,18 +26,15 @@ Public Class Adressen_import
         UltraButtonlöschen.Enabled = False
         UltraLabel1.Visible = False
 
-        UltraButton1.Visible = True
-        Ultraspeichern.Visible = True
-
         OpenFileDialog1.Filter = "Excel-Files (*.xls)|*.xls|Excel Worksheets|*.xlsx"
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             Try
                 Dim Excelcommand As OleDbDataAdapter = Nothing
                 Dim Excelconnection As OleDbConnection = Nothing
-                Dim ext As String = Path.GetExtension(OpenFileDialog1.FileName)
+                Dim ext As String = Path.GetExtension(OpenFileDialog1.FileName).ToLowerInvariant()
 
-                ' The comparison is case-sensitive. Any other extension leaves Excelconnection
+                ' The extension is compared in lower case. Any other extension leaves Excelconnection
                 ' Nothing, and Fill ends up in the catch.
                 If ext = ".xls" Then
                     Excelconnection = New OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0; data source=" & OpenFileDialog1.FileName & "; Extended Properties=Excel 8.0;")
@@ -56,6 +53,11 @@ Public Class Adressen_import
                 ' Each ComboBox i is placed beside label i+1, so Combo0 is Anrede and Combo14 is
                 ' Kunden-Nr. The insert order depends on this.
                 For i As Integer = 0 To 14 Step 1
+                    Dim oldCbb As Control = AdrFelder.Controls.Item("Combo" & i)
+                    If oldCbb IsNot Nothing Then
+                        AdrFelder.Controls.Remove(oldCbb)
+                        oldCbb.Dispose()
+                    End If
                     Dim cbb As New ComboBox
                     cbb.Location = New Point(144, nLocY)
                     cbb.Size = New Point(261, 21)
@@ -69,6 +71,8 @@ Public Class Adressen_import
                 Next
 
                 GroupAdr.Visible = True
+                UltraButton1.Visible = True
+                Ultraspeichern.Visible = True
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString, "Fehler")
@@ -85,11 +89,13 @@ Public Class Adressen_import
         Dim resourceWriter As ResourceWriter = New ResourceWriter(appData & "Feldzuordnung.res")
 
         ' Keys "0" to "14" are read back as "Combo" plus the key.
-        For i = 0 To 14
-            resourceWriter.AddResource(i.ToString, AdrFelder.Controls.Item("Combo" & i).Text)
-        Next
-
-        resourceWriter.Close()
+        Try
+            For i = 0 To 14
+                resourceWriter.AddResource(i.ToString, AdrFelder.Controls.Item("Combo" & i).Text)
+            Next
+        Finally
+            resourceWriter.Close()
+        End Try
         MessageBox.Show("Zuordnung wurde gespeichert!", "Adressen importieren", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
 
@@ -100,12 +106,15 @@ Public Class Adressen_import
 
             Dim resourceReader As ResourceReader = New ResourceReader(appData & "Feldzuordnung.res")
 
-            Dim resEnum As System.Collections.IDictionaryEnumerator = resourceReader.GetEnumerator
-            While resEnum.MoveNext
+            Try
+                Dim resEnum As System.Collections.IDictionaryEnumerator = resourceReader.GetEnumerator
+                While resEnum.MoveNext
 
-                AdrFelder.Controls.Item("Combo" & resEnum.Key).Text = resEnum.Value.ToString
-            End While
-            resourceReader.Close()
+                    AdrFelder.Controls.Item("Combo" & resEnum.Key).Text = resEnum.Value.ToString
+                End While
+            Finally
+                resourceReader.Close()
+            End Try
 
         Else
             MessageBox.Show("Sie haben keine Zuordnung gespeichert!", "Adressen importieren", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -132,7 +141,7 @@ Public Class Adressen_import
             Application.DoEvents()
 
 
-            UltraProgressBar1.Maximum = DS.Tables(0).Rows.Count - 1
+            UltraProgressBar1.Maximum = DS.Tables(0).Rows.Count
 
 
             For Each row As DataRow In DS.Tables(0).Rows
