@@ -251,7 +251,7 @@ Public Class AppointmentDialog2007
                     ' shown.
                     Exit Sub
 
-                Case RecurrenceEditTypeDialogResult.Occurrence
+                Case RecurrenceEditTypeDialogResult.Series
 
                     ' Change the appointment from the occurence to the
                     ' series root and initialize the temp copy of the
@@ -260,7 +260,7 @@ Public Class AppointmentDialog2007
                     Me.initialAppointment = Me.initialAppointment.RecurringAppointmentRoot
                     Me.Recurrence = Me.initialAppointment.Recurrence
 
-                Case RecurrenceEditTypeDialogResult.Series
+                Case RecurrenceEditTypeDialogResult.Occurrence
                     Me.Recurrence = Me.initialAppointment.RecurringAppointmentRoot.Recurrence
 
             End Select
@@ -776,7 +776,9 @@ Public Class AppointmentDialog2007
 
             AddHandler Me.UltraToolbarsManager1.ToolValueChanged, AddressOf Me.OnToolValueChanged
 
+            RemoveHandler Me.Closing, AddressOf Me.AppointmentDialog2007_Closing
             AddHandler Me.Closing, AddressOf Me.OnDialogClosing
+            AddHandler Me.Closing, AddressOf Me.AppointmentDialog2007_Closing
 
         Else
 
@@ -1075,14 +1077,14 @@ Public Class AppointmentDialog2007
                     ' is in one central place (see that updateAppointment
                     ' method). 
                     '
-                    Dim modifiedApt As Appointment = Me.Appointment
-
                     ' An empty ID gets a fresh GUID. The TextBoxID text handler copies it into
                     ' ExtendedAppointmentInfo.ID before UpdateAppointment stores that info in Tag.
                     If TextBoxID.Text = Nothing Then
                         Dim newId As String = Guid.NewGuid().ToString()
                         TextBoxID.Text = newId
                     End If
+
+                    Dim modifiedApt As Appointment = Me.Appointment
 
                     If _isExistingAppointment Then
                         Me.initialAppointment.DataKey = Date.Now.ToShortDateString
@@ -1188,12 +1190,13 @@ Public Class AppointmentDialog2007
         '
         Dim currentReminder As Reminder = Me.Reminder
 
-        ' Only an enabled reminder is copied. Switching the reminder off is handled in
-        ' OnToolValueChanged, which clears initialAppointment.Reminder directly.
+        ' An enabled reminder is copied, and a disabled one removes the appointment's reminder.
         If Not (currentReminder Is Nothing) AndAlso currentReminder.Enabled Then
             apt.Reminder.DisplayInterval = currentReminder.DisplayInterval
             apt.Reminder.DisplayIntervalUnits = currentReminder.DisplayIntervalUnits
             apt.Reminder.Enabled = True
+        ElseIf Not (currentReminder Is Nothing) Then
+            apt.Reminder = Nothing
         End If
 
 
@@ -1505,17 +1508,6 @@ Public Class AppointmentDialog2007
                 Dim selectedReminder As Reminder = DirectCast(tool.Value, Reminder)
                 Me.Reminder = selectedReminder
 
-                ' If this is a reminder with enabled == false
-                '
-                If Not Me.Reminder.Enabled Then
-
-                    ' Set the initial's appointment reminder to null. This will
-                    ' remove the reminder indicator attached to the appointment in the
-                    ' calendar ui.
-                    '
-                    Me.initialAppointment.Reminder = Nothing
-                End If
-
                 Me.modified = True
             End If
 
@@ -1650,10 +1642,9 @@ Public Class AppointmentDialog2007
 
                         Case RecurrenceEditTypeDialogResult.Occurrence
 
-                            ' Remove the series root of the initial appointment
-                            ' from the calendar's collection.
+                            ' Flag the occurrence as removed.
                             '
-                            Me.calendarInfo.Appointments.Remove(Me.initialAppointment.RecurringAppointmentRoot)
+                            Me.initialAppointment.IsRemoved = True
 
 
                             ' Mark the dialog as no longer modified so
@@ -1683,9 +1674,10 @@ Public Class AppointmentDialog2007
 
                                 Case DialogResult.Yes
 
-                                    ' Flag the root recurring appointment as removed.
+                                    ' Remove the series root of the initial appointment
+                                    ' from the calendar's collection.
                                     '
-                                    Me.initialAppointment.IsRemoved = True
+                                    Me.calendarInfo.Appointments.Remove(Me.initialAppointment.RecurringAppointmentRoot)
 
                                     ' Mark the dialog as no longer modified so
                                     ' the user isn't prompted to save it when we
@@ -1707,6 +1699,7 @@ Public Class AppointmentDialog2007
                     ' then the delete button just closes the dialog.
                     '
                     If Not Me._isExistingAppointment AndAlso Me.modified Then
+                        Me.modified = False
                         Me.Close()
                         Return
                     End If
@@ -2331,10 +2324,10 @@ Public Class AppointmentDialog2007
         End If
     End Sub
     Private Sub chkAllDayEvent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAllDayEvent.CheckedChanged
-        ' The refusal applies only when the user is not logged in, ModulZaehler is 1, and the
-        ' dialog is not initializing. Loading an existing all-day appointment is therefore never
-        ' blocked.
-        If Deklar._ichbinAngemeldet = False And MDIForm.MeldStart.ModulZaehler = 1 And Me.isInitializing = False Then
+        ' The refusal applies only when the box is ticked, the user is not logged in, ModulZaehler
+        ' is 1, and the dialog is not initializing. Loading an existing all-day appointment is
+        ' therefore never blocked.
+        If Deklar._ichbinAngemeldet = False And MDIForm.MeldStart.ModulZaehler = 1 And Me.isInitializing = False And Me.chkAllDayEvent.Checked Then
             MessageBox.Show("Sie sind nicht berechtigt 'Ganztagstermine' anzulegen!", "Sicherheit", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Me.chkAllDayEvent.Checked = False
         Else
@@ -2385,12 +2378,12 @@ Public Class AppointmentDialog2007
     End Sub
 
     ''' <summary>
-    ''' Wired with Handles, this handler is attached when the form is constructed, before
-    ''' OnDialogClosing is added in InitializeUI. It therefore runs before the save prompt, and also
-    ''' when that prompt later cancels the close.
+    ''' Wired with Handles, this handler is attached when the form is constructed. InitializeUI
+    ''' reattaches it after OnDialogClosing, so it runs after the save prompt and sees whether the
+    ''' close was cancelled.
     ''' </summary>
     Private Sub AppointmentDialog2007_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        If Deklar.komme_aus_Wartung = True Then
+        If Deklar.komme_aus_Wartung = True AndAlso Not e.Cancel Then
             Deklar.komme_aus_Wartung = False
             MDIForm.UltraToolbarsManager1.Ribbon.SelectedTab = MDIForm.UltraToolbarsManager1.Ribbon.Tabs("Wartung")
             MDIForm.UltraExplorerBar1.Groups("Wartung").Selected = True
@@ -2408,11 +2401,13 @@ Public Class AppointmentDialog2007
 
             ' FindByID returns Nothing when no Objekte row has this ID. The following assignments
             ' require the row to exist.
-            Dim ro As TerminplanerDataSet.ObjekteRow = MDIForm.TerminplanerDataSet.Objekte.FindByID(Deklar.WartungsTermin.ID)
-            ro.letzteWartung = Appointment.StartDateTime.ToShortDateString
-            ro.Monteur = Appointment.Owner.Name
-            ro.nächsteWartung = di.ToShortDateString
-            MDIForm.Wartung_Speichern()
+            If Me._isExistingAppointment AndAlso Not Me.modified Then
+                Dim ro As TerminplanerDataSet.ObjekteRow = MDIForm.TerminplanerDataSet.Objekte.FindByID(Deklar.WartungsTermin.ID)
+                ro.letzteWartung = Appointment.StartDateTime.ToShortDateString
+                ro.Monteur = Appointment.Owner.Name
+                ro.nächsteWartung = di.ToShortDateString
+                MDIForm.Wartung_Speichern()
+            End If
             MDIForm.NeuLaden()
             MDIForm.UltraGrid5.Refresh()
             MDIForm.WartungRot()
