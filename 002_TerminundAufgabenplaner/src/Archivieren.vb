@@ -59,7 +59,15 @@ Public Class Archivieren
         End If
 
         ' copy master db to new path
-        File.Copy(Deklar.DatenbankPfad, newMDBfile)
+        Try
+            File.Copy(Deklar.DatenbankPfad, newMDBfile)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Archivieren", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Meldung.Close()
+            MDIForm.Synchron("True")
+            Me.Visible = True
+            Exit Sub
+        End Try
 
         Meldung.LabelMeldung.Text = String.Format(My.Resources.Resources.repa7, _Date.ToShortDateString)
         Application.DoEvents()
@@ -96,7 +104,7 @@ Public Class Archivieren
     ''' <summary>
     ''' Compacts into tempdb.ri11 beside the file, deletes the original, then renames the copy.
     ''' Nothing may hold the file open, and a leftover tempdb.ri11 makes the compaction fail. On any
-    ''' error the original survives unless it was already deleted, and the program restarts.
+    ''' error the original survives unless it was already deleted, and the caller restarts the program.
     ''' </summary>
     Public Shared Sub CompactAccessDB(ByVal filename As String, ByVal _Fehler As String, ByVal _Meldung As String)
         ' to compact files you must import namespace Jro.jetengine
@@ -122,8 +130,6 @@ Public Class Archivieren
 
         Catch ex As Exception
             MessageBox.Show(_Fehler & vbNewLine & ex.Message.ToString, _Meldung, MessageBoxButtons.OK, MessageBoxIcon.Error)
-
-            Application.Restart()
         End Try
 
     End Sub
