@@ -60,6 +60,7 @@ Public Class Einstellungen
                 mNode.CheckedState = CheckState.Checked
             End If
         Next
+        On Error GoTo 0
         Dim key1 As Microsoft.Win32.RegistryKey = Nothing
         key1 = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(APP_REGISTRY_PATH & "\Ansicht")
         If key1.GetValue("Userzahl") = Nothing Then
@@ -96,10 +97,10 @@ Public Class Einstellungen
         CheckBoxAnmeldung.Checked = Einstellungeninfo.Anmeldung
         TextBoxTitel.Text = Einstellungeninfo.Titel
         ComboBoxSyn.Text = Einstellungeninfo.SynTime / 1000
-        If _ichbinAngemeldet And _Passwort.Length > 1 Then
+        If _ichbinAngemeldet And Len(_Passwort) > 1 Then
             UltraGroupAnmeldung.Visible = True
             TextBoxBenutzer.Text = _Benutzer
-        ElseIf _ichbinAngemeldet = False And _Passwort.Length > 1 Then
+        ElseIf _ichbinAngemeldet = False And Len(_Passwort) > 1 Then
             MDIForm.UltraToolbarsManager1.Ribbon.Tabs("Anmelden").Visible = True
             UltraGroupAnmeldung.Visible = False
             LabelerstAnmelden.Visible = True
@@ -452,14 +453,20 @@ Public Class Einstellungen
             dt = New DataTable
             con1 = New MySqlConnection()
             con1.ConnectionString = "server=" & ComboSQL.Text & "; User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & "; Database=" & ComboDatenbank.Text & ";"
-            con1.Open()
-            DS = New DataSet
-            strSQL = "select * from `" & ComboAdressen.Text.Replace("`", "``") & "`;"
-            cmd.Connection = con1
-            cmd.CommandText = strSQL
-            da.SelectCommand = cmd
-            da.Fill(DS)
-            con1.Close()
+            Try
+                con1.Open()
+                DS = New DataSet
+                strSQL = "select * from `" & ComboAdressen.Text.Replace("`", "``") & "`;"
+                cmd.Connection = con1
+                cmd.CommandText = strSQL
+                da.SelectCommand = cmd
+                da.Fill(DS)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message.ToString)
+                Exit Sub
+            Finally
+                con1.Close()
+            End Try
         Else
             If SQLJANEIN Then
                 cn = New OleDb.OleDbConnection
@@ -607,6 +614,8 @@ Public Class Einstellungen
 
             MessageBox.Show(ex.Message.ToString)
 
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
 
 
@@ -641,14 +650,18 @@ Public Class Einstellungen
         Else
             cn = New OleDb.OleDbConnection
             cn.ConnectionString = "Provider=SQLOLEDB;Data Source=" & ComboSQL.Text & ";User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & ";Initial Catalog=" & ComboDatenbank.Text
-            cn.Open()
-            Dim schemaTable As DataTable = cn.GetOleDbSchemaTable(Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
+            Try
+                cn.Open()
+                Dim schemaTable As DataTable = cn.GetOleDbSchemaTable(Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
 
-            For CADD As Integer = 0 To (schemaTable.Rows.Count - 1)
-                ComboAdressen.Items.Add(schemaTable.Rows(CADD).Item("TABLE_NAME").ToString)
-            Next
-
-            cn.Close()
+                For CADD As Integer = 0 To (schemaTable.Rows.Count - 1)
+                    ComboAdressen.Items.Add(schemaTable.Rows(CADD).Item("TABLE_NAME").ToString)
+                Next
+            Catch ex As Exception
+                MessageBox.Show(ex.Message.ToString)
+            Finally
+                cn.Close()
+            End Try
         End If
     End Sub
 
