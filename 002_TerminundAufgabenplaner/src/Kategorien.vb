@@ -75,7 +75,7 @@ Public Class Kategorien
 
     Private Sub DataGridView1_UserDeletingRow(sender As System.Object, e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles DataGridView1.UserDeletingRow
         ' Refuses to delete the last category; the user must rename it or add another first.
-        If MDIForm.TerminplanerDataSet.Kategorie.Count = 1 Then
+        If MDIForm.TerminplanerDataSet.Kategorie.Select("", "", System.Data.DataViewRowState.CurrentRows).Length = 1 Then
             MessageBox.Show("Sie können die letzte Kategorie nicht löschen!" & vbNewLine & "benennen Sie die Katerie um oder legen Sie zuerst eine neue Kategorie an!" & vbNewLine & "Danach müssen Sie alle Teilnehmer bearbeiten und der neuen Kategorie zuordnen.", "Löschen nicht möglich")
             e.Cancel = True
         Else
