@@ -18,7 +18,7 @@ Partial Public Class MDIForm
     Private Sub Fensterstatus()
         Try
             If getDatenpfad(appData + "Teilnehmer_" + KalenderTitel + ".res") Then
-                Dim reader As New ResourceReader(appData + "Teilnehmer_" + KalenderTitel + ".res")
+                Using reader As New ResourceReader(appData + "Teilnehmer_" + KalenderTitel + ".res")
 
                 Dim Eintrag As IDictionaryEnumerator = reader.GetEnumerator
                 While Eintrag.MoveNext
@@ -30,7 +30,7 @@ Partial Public Class MDIForm
                         SchedulerDataStorage1.Resources.GetResourceById(CInt(_Node.GetValue("ID"))).Visible = _Node.Checked
                     End If
                 End While
-                reader.Close()
+                End Using
             End If
         Catch ex As Exception
             ' Any read error deletes the file, so a damaged file cannot break every later start.
@@ -39,7 +39,7 @@ Partial Public Class MDIForm
         End Try
         Try
             If getDatenpfad(appData + "Ansicht.res") Then
-                Dim reader As New ResourceReader(appData + "Ansicht.res")
+                Using reader As New ResourceReader(appData + "Ansicht.res")
                 Dim Eintrag As IDictionaryEnumerator = reader.GetEnumerator
                 While Eintrag.MoveNext
                     Select Case Eintrag.Key
@@ -53,7 +53,7 @@ Partial Public Class MDIForm
                             End If
                     End Select
                 End While
-                reader.Close()
+                End Using
             Else
                 ' Without a saved view the window opens in normal state.
                 Me.WindowState = FormWindowState.Normal
@@ -215,6 +215,7 @@ Partial Public Class MDIForm
         Dim Wartefenster = New Meldung
         Wartefenster.Label1.Text = "Einen Moment noch..., ich lege den Kalender bei Google an!"
         Wartefenster.Show()
+        Try
         Dim calendarList As IList(Of CalendarListEntry) = service.CalendarList.List().Execute().Items
         Dim G_ID As String = String.Empty
 
@@ -233,7 +234,9 @@ Partial Public Class MDIForm
             _calendar.TimeZone = "Europe/Berlin"
             Dim created As Calendar = service.Calendars.Insert(_calendar).Execute()
         End If
-        Wartefenster.Close()
+        Finally
+            Wartefenster.Close()
+        End Try
 
     End Sub
 
@@ -345,6 +348,7 @@ Partial Public Class MDIForm
 
     Private Sub NavBarControl_Click(sender As Object, e As EventArgs) Handles NavBarControl.Click
         Dim NavBar As NavBarControl = CType(sender, NavBarControl)
+        If NavBar.PressedGroup Is Nothing Then Return
         Call Ansichten(NavBar.PressedGroup.Name)
     End Sub
 
@@ -407,6 +411,7 @@ Partial Public Class MDIForm
                 SchedulerControl1.Dock = DockStyle.Right
                 ' Each call creates a new panel. For example, a 900-pixel tab with a 300-pixel
                 ' panel leaves the scheduler 600 pixels wide.
+                If UserK IsNot Nothing Then UserK.Dispose()
                 UserK = New UserKalender
                 TabTermine.Controls.Add(UserK)
                 UserK.Dock = DockStyle.Left
