@@ -151,7 +151,7 @@ Partial Public Class MDIForm
     End Sub
 
     Private Sub SchedulerControl1_EditAppointmentFormShowing(sender As Object, e As AppointmentFormEventArgs) Handles SchedulerControl1.EditAppointmentFormShowing
-        ' Sync timers stop while the dialog is open. They restart only if the dialog returns OK.
+        ' Sync timers stop while the dialog is open. They restart when the handler ends.
         Synchron("False")
         Dim currentAppointmentForm As OutlookAppointmentForm
         Dim MyControl As DevExpress.XtraScheduler.SchedulerControl = CType(sender, DevExpress.XtraScheduler.SchedulerControl)
@@ -184,9 +184,7 @@ Partial Public Class MDIForm
                 e.Handled = True 'always use custome dialog
             End If
         Finally
-            If e.DialogResult = Windows.Forms.DialogResult.OK Then
-                Synchron("True")
-            End If
+            Synchron("True")
             currentAppointmentForm.Dispose()
         End Try
     End Sub
@@ -222,6 +220,7 @@ Partial Public Class MDIForm
         Controls_Anzeigen()
         Dim myTerminarten As New frmTerminart
         myTerminarten.ShowDialog()
+        myTerminarten.Dispose()
         Synchron(True)
     End Sub
 
@@ -230,6 +229,7 @@ Partial Public Class MDIForm
         Controls_Anzeigen()
         Dim myKategorie As New Kategorien
         myKategorie.ShowDialog()
+        myKategorie.Dispose()
         Synchron(True)
     End Sub
 
@@ -238,6 +238,7 @@ Partial Public Class MDIForm
         Controls_Anzeigen()
         Dim myGebucht As New frmgebucht
         myGebucht.ShowDialog()
+        myGebucht.Dispose()
         Synchron(True)
     End Sub
 
@@ -245,6 +246,7 @@ Partial Public Class MDIForm
         Controls_Anzeigen()
         myGoogle = New frmGoogle
         myGoogle.ShowDialog()
+        myGoogle.Dispose()
     End Sub
 
     Private Sub BarButtonTeilnehmer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonTeilnehmer.ItemClick
@@ -266,6 +268,10 @@ Partial Public Class MDIForm
         TabTermine.Controls.Remove(UserT)
         TabTermine.Controls.Remove(UserD)
         TabTermine.Controls.Remove(UserA)
+        If UserK IsNot Nothing Then UserK.Dispose()
+        If UserT IsNot Nothing Then UserT.Dispose()
+        If UserD IsNot Nothing Then UserD.Dispose()
+        If UserA IsNot Nothing Then UserA.Dispose()
         PersonenBindingSource.Filter = "sichtbar = true"
     End Sub
 
@@ -273,6 +279,7 @@ Partial Public Class MDIForm
         Controls_Anzeigen()
         Dim FeiertageForm As New frmFeiertage
         FeiertageForm.ShowDialog()
+        FeiertageForm.Dispose()
     End Sub
 
     Private Sub BarButtonDesign_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonDesign.ItemClick
@@ -295,6 +302,7 @@ Partial Public Class MDIForm
         Controls_Anzeigen()
         Dim mySicherheit As New frmSicherheit
         mySicherheit.ShowDialog()
+        mySicherheit.Dispose()
     End Sub
 
     Private Sub AppointmentResourceSuchen_EditValueChanged(sender As Object, e As EventArgs) Handles AppointmentResourceSuchen.EditValueChanged
