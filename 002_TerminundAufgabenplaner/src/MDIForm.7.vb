@@ -10,6 +10,8 @@ Imports DevExpress.XtraGrid
 Partial Public Class MDIForm
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
+    Private erledigtBild16 As Bitmap
+
     Private Sub SchedulerControl1_InitAppointmentImages(ByVal sender As Object, ByVal e As DevExpress.XtraScheduler.AppointmentImagesEventArgs) Handles SchedulerControl1.InitAppointmentImages
         If e.Appointment.Description IsNot Nothing Then
             If e.Appointment.Description.Length > 0 Then
@@ -22,12 +24,15 @@ Partial Public Class MDIForm
             Dim ai As DevExpress.XtraScheduler.Drawing.AppointmentImageInfo = New DevExpress.XtraScheduler.Drawing.AppointmentImageInfo()
             ' Apply1 is redrawn into a 16×16 bitmap with bicubic interpolation, whatever size the
             ' resource has.
-            Dim bit = New Bitmap(16, 16)
-            Using g As Graphics = Graphics.FromImage(bit)
-                g.InterpolationMode = InterpolationMode.HighQualityBicubic
-                g.DrawImage(My.Resources.apply1, 0, 0, 16, 16)
-            End Using
-            ai.Image = bit
+            If erledigtBild16 Is Nothing Then
+                Dim bit = New Bitmap(16, 16)
+                Using g As Graphics = Graphics.FromImage(bit), quelle As Image = My.Resources.apply1
+                    g.InterpolationMode = InterpolationMode.HighQualityBicubic
+                    g.DrawImage(quelle, 0, 0, 16, 16)
+                End Using
+                erledigtBild16 = bit
+            End If
+            ai.Image = erledigtBild16
             e.ImageInfoList.Add(ai)
         End If
     End Sub
@@ -132,6 +137,9 @@ Partial Public Class MDIForm
 #Region "Drucken"
 
     Private Sub BackstageViewTabDrucken_ItemPressed(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs) Handles BackstageViewTabDrucken.ItemPressed
+        For Each alt As Kalender.Drucken.MyDrucken In BackstageViewDrucken.Controls.OfType(Of Kalender.Drucken.MyDrucken)().ToList()
+            alt.Dispose()
+        Next
         Dim myadapter = New SchedulerControlPrintAdapter(SchedulerControl1)
         Dim MyDruckVorschau As New Kalender.Drucken.MyDrucken(myadapter)
         MyDruckVorschau.Dock = System.Windows.Forms.DockStyle.Fill
@@ -192,12 +200,16 @@ Partial Public Class MDIForm
     Private Sub BarButtonSQL_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonSQL.ItemClick
         Dim sq As New frmSQL
         sq.ShowDialog()
+        sq.Dispose()
     End Sub
 #End Region
 
     Private Sub BackstageViewTabItem3_ItemPressed(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs) Handles BackstageViewTabItem3.ItemPressed
         ' The address import is offered only when addresses are not linked to an SQL database.
         If SQLJa = False Then
+            For Each alt As AdressImport In BackstageViewClientAdrImport.Controls.OfType(Of AdressImport)().ToList()
+                alt.Dispose()
+            Next
             Dim MyImport As New AdressImport()
             BackstageViewClientAdrImport.Controls.Add(MyImport)
         Else
@@ -329,7 +341,7 @@ Partial Public Class MDIForm
             ' The buttons set AufgabenTyp to 0 for Stand, 1 for Wichtig and 2 for Arbeit. New
             ' tasks also start at 0.
             drw.Item("AufgabenTyp") = 0
-        Catch ex As System.ArgumentNullException
+        Catch ex As Exception
         End Try
 
     End Sub
@@ -339,7 +351,7 @@ Partial Public Class MDIForm
             Dim meine As MyAufgaben = ctl
             Dim drw As DataRow = meine.GridAufgaben.GetDataRow(meine.GridAufgaben.GetSelectedRows(0))
             drw.Item("AufgabenTyp") = 1
-        Catch ex As System.ArgumentNullException
+        Catch ex As Exception
         End Try
     End Sub
     Private Sub BarButtonAufgabenArbeit_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonAufgabenArbeit.ItemClick
@@ -348,7 +360,7 @@ Partial Public Class MDIForm
             Dim meine As MyAufgaben = ctl
             Dim drw As DataRow = meine.GridAufgaben.GetDataRow(meine.GridAufgaben.GetSelectedRows(0))
             drw.Item("AufgabenTyp") = 2
-        Catch ex As System.ArgumentNullException
+        Catch ex As Exception
         End Try
     End Sub
     Private Sub BarButtonAufgabenNeu_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonAufgabenNeu.ItemClick
@@ -369,7 +381,7 @@ Partial Public Class MDIForm
             meine.GridAufgaben.RefreshData()
             AufgabenBindingSource.EndEdit()
             Synchron("True")
-        Catch ex As System.ArgumentNullException
+        Catch ex As Exception
             Synchron("True")
         End Try
     End Sub
