@@ -6,7 +6,9 @@ Public Class MyInfo
             Dim lg As String = appData + MDIForm.MeldStart.logoname
             If System.IO.File.Exists(lg) Then
                 ' Image.FromFile keeps the logo file locked until this image is disposed.
-                logo = Image.FromFile(lg)
+                Using tmp As Image = Image.FromFile(lg)
+                    logo = New Bitmap(tmp)
+                End Using
             Else
                 logo = My.Resources.logo_ohne
             End If
