@@ -21,6 +21,7 @@ Public Class Prüfer
     End Sub
 
     Private Sub Tim_Tick(sender As Object, e As EventArgs) Handles Tim.Tick
+        SZaehler = SynTime / 1000
         If Lizenz = True Then
             Try
                 ' The default property below only checks that the database file exists.
