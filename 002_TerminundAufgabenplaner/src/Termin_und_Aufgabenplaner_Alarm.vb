@@ -107,9 +107,11 @@ Public Class frmAlarm
 
     Private Sub schliessen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles schliessen.Click
 
-        ' Errors are ignored, so with no row selected Item(0) fails and nothing is removed. The
+        ' Errors are ignored. With no row selected nothing is reset or removed. The
         ' form closes only when no rows remain.
         On Error Resume Next
+
+        If (Me.ListView1.SelectedItems.Count = 0) Then Exit Sub
 
         'Let the surface know that the reminder has already displayed
         Me.Appointment.Reminder.Reset(True)
