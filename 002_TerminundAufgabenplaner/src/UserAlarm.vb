@@ -14,14 +14,14 @@ Public Class UserAlarm
             If getMsg.Length = 1 Then
                 Dim eintrag As Integer = CInt(getMsg(0))
                 Dim value As DevExpress.XtraTreeList.Nodes.TreeListNode = TreeList1.FindNodeByFieldValue("ID", eintrag)
-                value.Checked = True
+                If value IsNot Nothing Then value.Checked = True
             Else
 
                 Dim i As Integer
                 For i = 0 To getMsg.Length - 1
                     Dim eintrag As Integer = CInt(getMsg(i))
                     Dim value As DevExpress.XtraTreeList.Nodes.TreeListNode = TreeList1.FindNodeByFieldValue("ID", eintrag)
-                    value.Checked = True
+                    If value IsNot Nothing Then value.Checked = True
                 Next
             End If
 
