@@ -89,10 +89,13 @@ Public Class UserKalender
         Dim start As Date = CDate(Me.TimeStart.EditValue)
 
         ' Changing the start shifts the other three times by fixed offsets. Example: 07:00 gives
-        ' 09:00, 17:00 and 19:00. Only hour and minute are used, so 14:00 gives an end of 02:00.
+        ' 09:00, 17:00 and 19:00. The end stops at 23:59 instead of passing midnight, so 14:00 gives
+        ' an end of 23:59.
         Me.TimeArbeit.EditValue = DateAdd(DateInterval.Hour, 2, start)
         Me.TimeFeierabend.EditValue = DateAdd(DateInterval.Hour, 10, start)
-        Me.TimeEnde.EditValue = DateAdd(DateInterval.Hour, 12, start)
+        Dim ende As Date = DateAdd(DateInterval.Hour, 12, start)
+        If ende.Date > start.Date Then ende = start.Date.AddDays(1).AddMinutes(-1)
+        Me.TimeEnde.EditValue = ende
 
         Dim TimeStart As Date = CDate(Me.TimeStart.EditValue)
         Dim TimeEnde As Date = CDate(Me.TimeEnde.EditValue)
