@@ -94,6 +94,7 @@ Public Class frmSQL
             con1.ConnectionString = "server=" & ComboSQL.Text & "; User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & "; Database=" & ComboDatenbank.Text & ";"
 
             con1.Open()
+            Try
             DS = New DataSet()
 
             SQL1 = "select * from `" & ComboAdressen.Text.Replace("`", "``") & "`;"
@@ -103,10 +104,11 @@ Public Class frmSQL
             DataAdapter1.SelectCommand = Command1
             DataAdapter1.Fill(DS)
 
-
+            Finally
             con1.Close()
+            End Try
         Else
-            If SQLJANEIN = True Then
+            If SQLJANEIN = True OrElse cn Is Nothing Then
                 cn = New OleDb.OleDbConnection
                 cn.ConnectionString = "Provider=SQLOLEDB;Data Source=" & ComboSQL.Text & ";User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & ";Initial Catalog=" & ComboDatenbank.Text
             End If
@@ -201,6 +203,7 @@ Public Class frmSQL
 
 
     Private Sub ComboDatenbank_DropDown(sender As Object, e As EventArgs) Handles ComboDatenbank.DropDown
+        ComboDatenbank.DataSource = Nothing
         ComboDatenbank.Items.Add("Sql-Datenbanken werden gesucht....")
         ComboDatenbank.SelectedIndex = 0
         Application.DoEvents()
@@ -253,11 +256,14 @@ Public Class frmSQL
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString)
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
 
     End Sub
 
     Private Sub ComboAdressen_DropDown(sender As Object, e As EventArgs) Handles ComboAdressen.DropDown
+        ComboAdressen.DataSource = Nothing
         ComboAdressen.Items.Add("Tabellen werden geladen....")
         ComboAdressen.SelectedIndex = 0
         Application.DoEvents()
@@ -302,6 +308,7 @@ Public Class frmSQL
                     (System.Data.OleDb.OleDbSchemaGuid.Tables, _
                       New Object() {Nothing, Nothing, Nothing, "TABLE"})
 
+            ComboAdressen.Items.Clear()
             For i = 0 To dt.Rows.Count - 1
                 ComboAdressen.Items.Add(dt.Rows(i).Item("TABLE_NAME").ToString)
             Next
