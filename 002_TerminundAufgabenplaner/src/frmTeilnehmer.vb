@@ -104,7 +104,7 @@ Public Class frmTeilnehmer
 
         Dim Ziele As Control
         For Each Ziele In Ultra4.Controls
-            If Ziele.Name = "von" & Checkbox.Tag OrElse Ziele.Name = "bis" & Checkbox.Tag Then
+            If Ziele.Name = "von" & Mid(Checkbox.Name, 6) OrElse Ziele.Name = "bis" & Mid(Checkbox.Name, 6) Then
                 Ziele.Enabled = Checkbox.Checked
 
                 ' The von/bis editors are enabled or disabled even while loading. Only the
@@ -138,7 +138,7 @@ Public Class frmTeilnehmer
 
             Dim Ziele As Control
             For Each Ziele In Ultra4.Controls
-                If Ziele.Name = "von" & Combobox.Tag() Then
+                If Ziele.Name = Combobox.Name Then
                     Dim day As DayOfWeek = CType(Combobox.Tag, DayOfWeek)
                     Dim settings As Infragistics.Win.UltraWinSchedule.DayOfWeekSettings = owner.DayOfWeekSettings(day)
                     ' Combo values are short-time strings set in InitializeEditPanel, such as
@@ -158,7 +158,7 @@ Public Class frmTeilnehmer
 
             Dim Ziele As Control
             For Each Ziele In Ultra4.Controls
-                If Ziele.Name = "bis" & Combobox.Tag() Then
+                If Ziele.Name = Combobox.Name Then
                     Dim day As DayOfWeek = CType(Combobox.Tag, DayOfWeek)
                     Dim settings As Infragistics.Win.UltraWinSchedule.DayOfWeekSettings = owner.DayOfWeekSettings(day)
                     settings.WorkDayEndTime = CDate(Combobox.Value)
@@ -200,6 +200,7 @@ Public Class frmTeilnehmer
         owner.SelectedTimeSlotAppearance.BackColor = CType(UltraColorFarbe2.Value, Color)
 
         '''''''''''inizialsierter Farbton'''''''''''''
+        If testowner Is Nothing Then Exit Sub
         If Farbe.Name = "UltraColorFarbe1" Then
             testowner.HeaderAppearance.BackColor = CType(UltraColorFarbe1.Value(), Color)
         End If
@@ -334,6 +335,7 @@ Public Class frmTeilnehmer
         ' Boolean is stored as the string "True" or "False".
         Registrierung = Registry.CurrentUser.CreateSubKey(APP_REGISTRY_PATH & "\" & "Teilnehmer" & "\" & MDIForm.DatenbankPfad)
         Registrierung.SetValue(Person.Key.ToString, Person.Visible)
+        Registrierung.Close()
 
         MDIForm.Personen_laden()
     End Sub
