@@ -56,10 +56,10 @@ Public Class frmTerminart
 
     Private Sub GridView1_RowClick(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs) Handles GridView1.RowClick
         Dim view As DevExpress.XtraGrid.Views.Grid.GridView = CType(sender, DevExpress.XtraGrid.Views.Grid.GridView)
-        ' The label list is matched by position, so its order must match the grid's visible row
-        ' order.
-        Dim visibleIndex As Integer = view.GetVisibleIndex(view.FocusedRowHandle)
-        AppointmentLabelEdit1.SelectedIndex = visibleIndex
+        ' The label list is matched by position, so its order must match the grid's data source
+        ' row order.
+        Dim dataIndex As Integer = view.GetDataSourceRowIndex(view.FocusedRowHandle)
+        AppointmentLabelEdit1.SelectedIndex = dataIndex
     End Sub
 
     Private Sub GridView1_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView1.CellValueChanged

@@ -790,6 +790,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return rowHandle
         End Function
 
+        ''' <summary>The row's place in its table, as the bound list holds it without the grid's sort.</summary>
+        Public Function GetDataSourceRowIndex(rowHandle As Integer) As Integer
+            Dim r = GetDataRow(rowHandle)
+            If r Is Nothing Then Return -1
+            Return r.Table.Rows.Cast(Of DataRow)().Where(Function(x) x.RowState <> DataRowState.Deleted).ToList().IndexOf(r)
+        End Function
+
         Public ReadOnly Property RowCount As Integer
             Get
                 Dim g = Grid
