@@ -6,6 +6,7 @@ Public Class frmgebucht
     End Sub
 
     Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click
+        MDIForm.TerminplanerDataSet.Gebuchtals.RejectChanges()
         Me.Close()
     End Sub
 
@@ -27,7 +28,6 @@ Public Class frmgebucht
             Dim view As DevExpress.XtraGrid.Views.Grid.GridView = sender
             view.DeleteRow(view.FocusedRowHandle)
         End If
-        MDIForm.TerminplanerDataSet.Gebuchtals.AcceptChanges()
         AppointmentStatusEdit1.RefreshEditValue()
     End Sub
 
