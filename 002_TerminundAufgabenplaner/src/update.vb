@@ -24,7 +24,8 @@ Public NotInheritable Class update
             NextProzess.Start()
             Application.Exit()
         Catch ex As Exception
-
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            MessageBox.Show("Das Update konnte nicht gestartet werden: " & ex.Message)
         End Try
     End Sub
 
@@ -47,7 +48,15 @@ Public NotInheritable Class update
 
         Try
             Dim Client As New WebClient()
-            AddHandler Client.DownloadFileCompleted, AddressOf _DownloadFileCompleted
+            AddHandler Client.DownloadFileCompleted, Sub(s As Object, ev As System.ComponentModel.AsyncCompletedEventArgs)
+                                                         If ev.Error Is Nothing AndAlso Not ev.Cancelled Then
+                                                             _DownloadFileCompleted()
+                                                         Else
+                                                             Buttonstart.Enabled = True
+                                                             abbrechenButton.Visible = True
+                                                             MessageBox.Show("Der Download ist fehlgeschlagen.")
+                                                         End If
+                                                     End Sub
             AddHandler Client.DownloadProgressChanged, AddressOf DownloadProgressCallback
             Client.DownloadFileAsync(New Uri(DownloadPfad), pathfile & UdateFile)
         Catch ex As Exception

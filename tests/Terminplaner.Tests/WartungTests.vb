@@ -106,8 +106,13 @@ Public Class WartungTests
             Assert.False(form.Buttonstart.Enabled)
             Assert.True(form.ProgressBar1.Visible)
             Assert.False(form.abbrechenButton.Visible)
-            Assert.True(Warten(Function() form.DialogResult = DialogResult.OK, 30)) ' the download ends (in error) and the installer start is tried
-            Assert.False(Deklar.formschliessen)
+            Wachen(True)
+            Assert.True(Warten(Function() Meldungen.Count > 0, 30)) ' the download ends in error: told, nothing started, the form stays
+            Wachen(False)
+            Assert.Equal(": Der Download ist fehlgeschlagen.", Meldungen.Single())
+            Assert.Equal(DialogResult.None, form.DialogResult)
+            Assert.True(form.Buttonstart.Enabled)
+            Assert.True(form.abbrechenButton.Visible)
             Assert.False(File.Exists(installer) AndAlso New FileInfo(installer).Length > 0)
         End Using
         Deklar.formschliessen = True
