@@ -34,8 +34,10 @@ Public Class useraufgaben
         Dim Notiz As Note = Get_Notiz(row.Cells("ID").Value)
         ' The note and the grid cell are styled alike because InitializeRow later copies the
         ' note's style back onto the cell.
-        Notiz.Appearance.ForeColor = Color.Black
-        Notiz.Appearance.FontData.Bold = DefaultableBoolean.False
+        If Notiz IsNot Nothing Then
+            Notiz.Appearance.ForeColor = Color.Black
+            Notiz.Appearance.FontData.Bold = DefaultableBoolean.False
+        End If
         row.Cells("Notiz").Appearance.ForeColor = Color.Black
         row.Cells("Notiz").Appearance.FontData.Bold = DefaultableBoolean.False
 
@@ -46,8 +48,10 @@ Public Class useraufgaben
         If row Is Nothing Then Exit Sub
 
         Dim Notiz As Note = Get_Notiz(row.Cells("ID").Value)
-        Notiz.Appearance.ForeColor = Color.Red
-        Notiz.Appearance.FontData.Bold = DefaultableBoolean.True
+        If Notiz IsNot Nothing Then
+            Notiz.Appearance.ForeColor = Color.Red
+            Notiz.Appearance.FontData.Bold = DefaultableBoolean.True
+        End If
         row.Cells("Notiz").Appearance.ForeColor = Color.Red
         row.Cells("Notiz").Appearance.FontData.Bold = DefaultableBoolean.True
     End Sub
@@ -57,8 +61,10 @@ Public Class useraufgaben
         If row Is Nothing Then Exit Sub
 
         Dim Notiz As Note = Get_Notiz(row.Cells("ID").Value)
-        Notiz.Appearance.ForeColor = Color.DarkGreen
-        Notiz.Appearance.FontData.Bold = DefaultableBoolean.True
+        If Notiz IsNot Nothing Then
+            Notiz.Appearance.ForeColor = Color.DarkGreen
+            Notiz.Appearance.FontData.Bold = DefaultableBoolean.True
+        End If
         row.Cells("Notiz").Appearance.ForeColor = Color.DarkGreen
         row.Cells("Notiz").Appearance.FontData.Bold = DefaultableBoolean.True
     End Sub
@@ -167,7 +173,7 @@ Public Class useraufgaben
 
             ' Vergangene Rot hervorheben
             If Compare = 1 Then
-                If Notiz.Appearance.BackColor = Color.DarkGreen Then
+                If Notiz.Appearance.ForeColor.ToArgb() = Color.DarkGreen.ToArgb() Then
                     e.Row.Cells("Notiz").Appearance.ForeColor = Color.DarkGreen
                     e.Row.Cells("Notiz").Appearance.FontData.Bold = DefaultableBoolean.True
                 Else
