@@ -29,9 +29,9 @@ Public Class ArtenUndFeiertageTests
     End Sub
 
     ' The Delete key in the grid, as the user presses it on the row of that type.
-    Private Shared Sub Entf(v As GridView, art As String)
+    Private Shared Sub Entf(v As GridView, art As String, Optional spalte As String = "Art")
         Dim g = v.GridControl.Controls.OfType(Of DataGridView)().Single()
-        g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Equals(CType(r.DataBoundItem, DataRowView)("Art"), art)).Cells(0)
+        g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Equals(CType(r.DataBoundItem, DataRowView)(spalte), art)).Cells(0)
         Eingeben(g, "OnKeyDown", New KeyEventArgs(Keys.Delete))
     End Sub
 
@@ -83,6 +83,14 @@ Public Class ArtenUndFeiertageTests
             haupt.GebuchtalsTableAdapter.Fill(haupt.TerminplanerDataSet.Gebuchtals)
             Assert.Equal("vorläufig", haupt.TerminplanerDataSet.Gebuchtals.Rows(0)("gebucht"))
             Assert.Contains(haupt.SchedulerDataStorage1.Statuses.Items.Cast(Of AppointmentStatus)(), Function(s) s.DisplayName = "vorläufig")
+            Antworten.Enqueue(Function(f) ' deleted with the Delete key and Yes, then OK: gone from the file too
+                                  ImDialog(f, Sub() Entf(CType(f, frmgebucht).GridView1, "vorläufig", "gebucht"), DialogResult.Yes)
+                                  CType(f, frmgebucht).OK_Button.PerformClick()
+                                  Return DialogResult.OK
+                              End Function)
+            haupt.BarButtonAnzeigenAls.PerformClick()
+            haupt.GebuchtalsTableAdapter.Fill(haupt.TerminplanerDataSet.Gebuchtals)
+            Assert.Equal(0, haupt.TerminplanerDataSet.Gebuchtals.Count)
             Assert.Empty(Fehler)
         Finally
             Beenden(haupt)
@@ -118,27 +126,27 @@ Public Class ArtenUndFeiertageTests
         Dim haupt = Starten()
         Try
             Dim zahlen As New List(Of Integer)
+            Dim tabelle = haupt.TerminplanerDataSet.Kategorie
+            Dim loeschen = Sub(g As DataGridView, name As String)
+                               g.Focus()
+                               g.ClearSelection()
+                               g.Rows.Cast(Of DataGridViewRow)().Single(Function(z) Equals(z.Cells(1).Value, name)).Selected = True
+                               Taste(g, Keys.Delete)
+                               zahlen.Add(tabelle.Select().Length)
+                           End Sub
             Antworten.Enqueue(Function(f)
                                   Dim k = CType(f, Kategorien)
                                   Dim g = k.DataGridView1
-                                  Dim tabelle = haupt.TerminplanerDataSet.Kategorie
-                                  Dim loeschen = Sub(name As String)
-                                                     g.Focus()
-                                                     g.ClearSelection()
-                                                     g.Rows.Cast(Of DataGridViewRow)().Single(Function(z) Equals(z.Cells(1).Value, name)).Selected = True
-                                                     Taste(g, Keys.Delete)
-                                                     zahlen.Add(tabelle.Select().Length)
-                                                 End Sub
                                   ImDialog(f, Sub()
-                                                  loeschen("Allgemein")
+                                                  loeschen(g, "Allgemein")
                                                   Klicken(g, g.Rows(g.NewRowIndex), 1)
                                                   Tippen(g, "Vertrieb")
                                                   Klicken(g, g.Rows(0), 1)
                                                   Klicken(g, g.Rows(g.NewRowIndex), 1)
                                                   Tippen(g, "Einkauf")
                                                   zahlen.Add(tabelle.Select("Kategorie IS NOT NULL").Length)
-                                                  loeschen("Einkauf")
-                                                  loeschen("Vertrieb")
+                                                  loeschen(g, "Einkauf")
+                                                  loeschen(g, "Vertrieb")
                                               End Sub, DialogResult.OK, DialogResult.No, DialogResult.Yes)
                                   k.OK_Button.PerformClick()
                                   Return DialogResult.OK
@@ -149,6 +157,19 @@ Public Class ArtenUndFeiertageTests
             Assert.Equal({"Löschen nicht möglich", frage, frage}, Meldungen.Skip(1).ToArray())
             haupt.KategorieTableAdapter.Fill(haupt.TerminplanerDataSet.Kategorie)
             Assert.Equal({"Allgemein", "Einkauf"}, haupt.TerminplanerDataSet.Kategorie.Select().Select(Function(r) r("Kategorie").ToString()).ToArray())
+            Antworten.Enqueue(Function(f) ' two saved ones: once one is deleted, the other is the last
+                                  Dim g = CType(f, Kategorien).DataGridView1
+                                  ImDialog(f, Sub()
+                                                  loeschen(g, "Einkauf")
+                                                  loeschen(g, "Allgemein")
+                                              End Sub, DialogResult.Yes)
+                                  CType(f, Kategorien).OK_Button.PerformClick()
+                                  Return DialogResult.OK
+                              End Function)
+            haupt.BarButtonKategorie.PerformClick()
+            Assert.Equal("Löschen nicht möglich", Meldungen.Last())
+            haupt.KategorieTableAdapter.Fill(haupt.TerminplanerDataSet.Kategorie)
+            Assert.Equal("Allgemein", tabelle.Select().Single()("Kategorie"))
             Assert.Empty(Fehler)
         Finally
             Beenden(haupt)

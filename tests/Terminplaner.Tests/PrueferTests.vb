@@ -19,6 +19,9 @@ Public Class PrueferTests
             Assert.True(Warten(Function() Sekunden(haupt) > 0))
             Dim erste = Sekunden(haupt)
             Assert.True(Warten(Function() Sekunden(haupt) = erste - 1, 3))
+            haupt.Synprüfer.Tim.Interval = 100 ' each sync interval starts the countdown again (the demo's tick saves nothing)
+            Warten(Function() False, 3)
+            Assert.InRange(haupt.Synprüfer.SZaehler, Deklar.SynTime \ 1000 - 1, Deklar.SynTime \ 1000)
             Assert.Equal(Res.Meldung1, haupt.StatusBar1.Panels("Meldung").Text)
         Finally
             Beenden(haupt)

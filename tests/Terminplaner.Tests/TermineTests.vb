@@ -124,6 +124,7 @@ Public Class TermineTests
                 haupt.SchedulerControl1.ShowEditAppointmentForm(termin)
             Next
             Assert.Equal({"Serie", "Termin"}, geoeffnet)
+            Assert.Equal(Termin_und_Aufgabenplaner.My.Resources.Meldung1, haupt.StatusBar1.Panels("Meldung").Text) ' a cancelled form lets the sync run again
             Assert.StartsWith("Serientermin: Dies ist ein Serien-Termin!", Meldungen(1))
         Finally
             Beenden(haupt)
