@@ -5,7 +5,7 @@ Imports Termin_und_Aufgabenplaner
 Imports Termin_und_Aufgabenplaner.TerminplanerDataSetTableAdapters
 Imports Xunit
 
-' Jobs 6 to 8: the Adressen page, the address import from Excel, the addresses from a MySQL/MariaDB database.
+' The Adressen page, the address import from Excel, the addresses from a MySQL/MariaDB database.
 Public Class AdressenTests
 
     ''' <summary>The addresses in the running start's database file.</summary>
@@ -33,7 +33,7 @@ Public Class AdressenTests
         Next
     End Sub
 
-    ' Job 6: add (today's date from InitNewRow), save, browse, edit, delete with the question.
+    ' Add (today's date from InitNewRow), save, browse, edit, delete with the question.
     <Fact>
     Public Sub AdressenAnlegenBlaetternAendernUndLoeschen()
         Dim haupt = Starten()
@@ -70,7 +70,7 @@ Public Class AdressenTests
         End Try
     End Sub
 
-    ' Job 6: "Neue Adresse" again before saving, a move away and back, then one "Daten speichern": each address keeps what
+    ' "Neue Adresse" again before saving, a move away and back, then one "Daten speichern": each address keeps what
     ' was typed (the field typed last too, the user's click on the navigator leaves the focus in it) and today's date.
     <Fact>
     Public Sub MehrereAdressenErstZumSchlussSpeichern()
@@ -97,7 +97,7 @@ Public Class AdressenTests
         End Try
     End Sub
 
-    ' Job 6: "in Adressen suchen" after adding, the new address current and further down than the matches: the grid keeps the
+    ' "in Adressen suchen" after adding, the new address current and further down than the matches: the grid keeps the
     ' matching rows, a found row clicked shows its address in the fields; the new one keeps today's date.
     <Fact>
     Public Sub AdressenSuchenNachDemAnlegen()
@@ -130,7 +130,7 @@ Public Class AdressenTests
         End Try
     End Sub
 
-    ' Job 6, the links: their button (inside the group "Kontakt-Daten", where the user can click it) switches them to
+    ' The links: their button (inside the group "Kontakt-Daten", where the user can click it) switches them to
     ' editing, leaving switches back; the mail link opens with "MailTo:".
     <Fact>
     Public Sub WebUndMailLinks()
@@ -217,7 +217,7 @@ Public Class AdressenTests
         Return CType(imp.AdrFelder.Controls("Combo" & i), ComboBox)
     End Function
 
-    ' Job 7: the .xls read into fifteen field combos, three mapped, the rows with a Firma imported into Adressen.
+    ' The .xls read into fifteen field combos, three mapped, the rows with a Firma imported into Adressen.
     <Fact>
     Public Sub ExcelAdressenImportieren()
         Dim haupt = Starten()
@@ -245,7 +245,7 @@ Public Class AdressenTests
         End Try
     End Sub
 
-    ' Job 7: the mapping saved to and loaded from Feldzuordnung.res (none saved: the notice); a workbook without Tabelle1.
+    ' The mapping saved to and loaded from Feldzuordnung.res (none saved: the notice); a workbook without Tabelle1.
     <Fact>
     Public Sub ZuordnungSpeichernLadenUndBlattOhneTabelle1()
         Dim haupt = Starten()
@@ -273,7 +273,7 @@ Public Class AdressenTests
         End Try
     End Sub
 
-    ' Job 7: "alle Adressen löschen" asks (No keeps them) and empties the table; refused when the addresses come from SQL.
+    ' "alle Adressen löschen" asks (No keeps them) and empties the table; refused when the addresses come from SQL.
     <Fact>
     Public Sub AlleAdressenLoeschenUndSqlAdressenOhneImport()
         Dim haupt = Starten()
@@ -302,7 +302,7 @@ Public Class AdressenTests
         End Try
     End Sub
 
-    ' Job 8: the MariaDB that .ci/run starts on loopback, its test database, table and user.
+    ' The MariaDB that .ci/run starts on loopback, its test database, table and user.
     Private Const Server = "127.0.0.1", Benutzer = "planer", Passwort = "planer-test", Datenbank = "terminplaner_test"
 
     ''' <summary>Fails at once with the reason when the MariaDB server is not there (bash .ci/run installs and starts it).</summary>
@@ -340,7 +340,7 @@ Public Class AdressenTests
         Eingeben(c, "OnDropDown", EventArgs.Empty)
     End Sub
 
-    ' Job 8: frmSQL with MySQL lists databases and tables, reads the table into 18 field combos and saves MySQLPfade.res;
+    ' FrmSQL with MySQL lists databases and tables, reads the table into 18 field combos and saves MySQLPfade.res;
     ' the next start loads the addresses from MariaDB, hides add/delete/save and reloads with "Aktualisieren"; frmSQL opened again
     ' shows MySQL ticked. The password box shows "*" for each character.
     <Fact>
@@ -407,7 +407,7 @@ Public Class AdressenTests
         End Try
     End Sub
 
-    ' Job 8, the SQL Server branches (no SQL Server here): the server list finds none, the database list runs to SqlClient's connection error message;
+    ' The SQL Server branches (no SQL Server here): the server list finds none, the database list runs to SqlClient's connection error message;
     ' saved settings without the MySQL choice make the start's SQLOLEDB read fail with its message, and the window still opens.
     <Fact>
     Public Sub SqlServerZweigeEndenMitDemVerbindungsfehler()

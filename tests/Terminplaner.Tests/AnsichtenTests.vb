@@ -5,7 +5,7 @@ Imports Termin_und_Aufgabenplaner
 Imports Termin_und_Aufgabenplaner.TerminplanerDataSetTableAdapters
 Imports Xunit
 
-' Job 4: the ribbon pages and nav bar groups through Ansichten, the participant tree and the resource box.
+' The ribbon pages and nav bar groups through Ansichten, the participant tree and the resource box.
 Public Class AnsichtenTests
 
     <Fact>
@@ -77,7 +77,7 @@ Public Class AnsichtenTests
         Eingeben(baum, "OnKeyDown", New KeyEventArgs(Keys.Space))
     End Sub
 
-    ' Jobs 1 and 4: the program opens on today and a page change keeps the scheduler's day (the hidden search grid selects nothing).
+    ' The program opens on today and a page change keeps the scheduler's day (the hidden search grid selects nothing).
     <Fact>
     Public Sub StartUndSeitenwechselBleibenAmTag()
         Dim datei = Kopie()

@@ -6,7 +6,7 @@ Imports DevExpress.Schedule
 Imports Termin_und_Aufgabenplaner
 Imports Xunit
 
-' Jobs 13 and 14: types, categories and statuses edited in their dialogs, and the holidays.
+' Types, categories and statuses edited in their dialogs, and the holidays.
 Public Class ArtenUndFeiertageTests
 
     ' Fills the grid's new-item row as the user does: a click into it, each value typed into its cell's editor
@@ -35,7 +35,7 @@ Public Class ArtenUndFeiertageTests
         Eingeben(g, "OnKeyDown", New KeyEventArgs(Keys.Delete))
     End Sub
 
-    ' Job 13: a new type is saved and becomes a label; Delete asks, No keeps the row, Yes removes it.
+    ' A new type is saved and becomes a label; Delete asks, No keeps the row, Yes removes it.
     <Fact>
     Public Sub TerminartenBearbeitenLoeschenUndSpeichern()
         Dim haupt = Starten()
@@ -68,7 +68,7 @@ Public Class ArtenUndFeiertageTests
         End Try
     End Sub
 
-    ' Job 13: a status is saved and reaches the scheduler's statuses.
+    ' A status is saved and reaches the scheduler's statuses.
     <Fact>
     Public Sub StatusWirdGespeichert()
         Dim haupt = Starten()
@@ -118,7 +118,7 @@ Public Class ArtenUndFeiertageTests
         If ende <> Keys.None Then Taste(g, ende)
     End Sub
 
-    ' Job 13: the last category can't be deleted; a category typed into the grid's new-item row (a click on it, the
+    ' The last category can't be deleted; a category typed into the grid's new-item row (a click on it, the
     ' text, Enter) is kept once, also with two present after a click on another row (Mono's grid then opens the row
     ' itself); the Delete key on a selected row asks (No keeps it, Yes deletes it); OK saves no blank row.
     <Fact>
@@ -183,7 +183,7 @@ Public Class ArtenUndFeiertageTests
         Return h
     End Function
 
-    ' Job 14: a saved holiday is added to the work days and heads its day in red; unchecking keeps the weekdays only.
+    ' A saved holiday is added to the work days and heads its day in red; unchecking keeps the weekdays only.
     <Fact>
     Public Sub FeiertageSpeichernUndImKalenderZeigen()
         Dim haupt = Starten()

@@ -2,7 +2,7 @@ Imports DevExpress.XtraGrid.Views.Base
 Imports Termin_und_Aufgabenplaner
 Imports Xunit
 
-' Job 5: the task lists of the Aufgaben page (AufgabenEintragen, MyAufgaben) and the task buttons of the ribbon.
+' The task lists of the Aufgaben page (AufgabenEintragen, MyAufgaben) and the task buttons of the ribbon.
 Public Class AufgabenTests
 
     Private Shared Function Liste(haupt As MDIForm, id As Integer) As MyAufgaben
@@ -87,7 +87,7 @@ Public Class AufgabenTests
         End Try
     End Sub
 
-    ' Job 5: a click on a task's "Erledigt" box ticks that task in its row at once, and the program's save at the end writes it.
+    ' A click on a task's "Erledigt" box ticks that task in its row at once, and the program's save at the end writes it.
     <Fact>
     Public Sub KlickAufErledigtHaktDieAufgabeAbUndSieWirdGespeichert()
         Dim datei = Kopie()
@@ -110,7 +110,7 @@ Public Class AufgabenTests
         End Try
     End Sub
 
-    ' Jobs 5 and 22: F2 on a task's note opens its editor and pauses the sync; Escape closes it unchanged and the sync runs again.
+    ' F2 on a task's note opens its editor and pauses the sync; Escape closes it unchanged and the sync runs again.
     <Fact>
     Public Sub EscapeImNotizEditorSetztDieSynchronisierungFort()
         Dim haupt = Starten()
@@ -129,7 +129,7 @@ Public Class AufgabenTests
         End Try
     End Sub
 
-    ' Job 5: each list shows its tasks newest first, also the ones that come in later ("auch erledigte" on and off); the clicked row reads black on light cyan.
+    ' Each list shows its tasks newest first, also the ones that come in later ("auch erledigte" on and off); the clicked row reads black on light cyan.
     <Fact>
     Public Sub AuchErledigteZeigtAlleSonstNurOffeneAufgabenNeuesteZuerst()
         Dim haupt = Starten()
@@ -154,7 +154,7 @@ Public Class AufgabenTests
         End Try
     End Sub
 
-    ' Job 5: a date typed into a task that moves it in its sorted list (Enter, or a click on another row) changes that task alone; the selection goes with it.
+    ' A date typed into a task that moves it in its sorted list (Enter, or a click on another row) changes that task alone; the selection goes with it.
     <Fact>
     Public Sub NeuesDatumVerschiebtNurDieseAufgabeUndDieAuswahlFolgt()
         Dim haupt = Starten()

@@ -7,7 +7,7 @@ Imports Termin_und_Aufgabenplaner.TerminplanerDataSetTableAdapters
 Imports Xunit
 Imports Res = Termin_und_Aufgabenplaner.My.Resources
 
-' Jobs 18 to 21 and 25: the backstage view (archive, open another database, print, info, Ende) and the window's close.
+' The backstage view (archive, open another database, print, info, Ende) and the window's close.
 Public Class BackstageTests
 
     <Fact>

@@ -4,7 +4,7 @@ Imports DevExpress.XtraScheduler
 Imports Termin_und_Aufgabenplaner
 Imports Xunit
 
-' Jobs 9 to 14: the settings panels and dialogs of the Einstellungen page, the reminders and the holidays.
+' The settings panels and dialogs of the Einstellungen page, the reminders and the holidays.
 Public Class EinstellungenTests
 
     Private Shared Function Panel(Of T As Control)(haupt As MDIForm) As T
@@ -30,7 +30,7 @@ Public Class EinstellungenTests
         Return Feld(Of DevExpress.XtraEditors.CheckEdit)(uk, name)
     End Function
 
-    ' Job 9: the values load, edits reach the day view at once, "speichern" writes them and a restart shows them.
+    ' The values load, edits reach the day view at once, "speichern" writes them and a restart shows them.
     <Fact>
     Public Sub KalenderEinstellungenWirkenSofortUndBleibenNachNeustart()
         Dim haupt = Starten()
@@ -92,7 +92,7 @@ Public Class EinstellungenTests
         End Try
     End Sub
 
-    ' Job 10: a new participant is saved to Personen and reaches the tree and the scheduler's resources.
+    ' A new participant is saved to Personen and reaches the tree and the scheduler's resources.
     <Fact>
     Public Sub NeuerTeilnehmerWirdGespeichertUndErscheintImBaumUndAlsRessource()
         Dim haupt = Starten()
@@ -145,7 +145,7 @@ Public Class EinstellungenTests
         End Try
     End Sub
 
-    ' Job 11: photos on, participants per page, and the order of the participants saved and applied by Personen_laden.
+    ' Photos on, participants per page, and the order of the participants saved and applied by Personen_laden.
     <Fact>
     Public Sub DesignFotosZahlUndReihenfolge()
         Dim haupt = Starten()
@@ -199,7 +199,7 @@ Public Class EinstellungenTests
         End Try
     End Sub
 
-    ' Job 12: the chosen participants are saved and checked again; a due reminder of theirs opens "Termin von ..."
+    ' The chosen participants are saved and checked again; a due reminder of theirs opens "Termin von ..."
     ' in their colour, one of another participant does not.
     <Fact>
     Public Sub AlarmAuswahlGespeichertUndErinnerungNurFuerGewaehlte()
@@ -265,7 +265,7 @@ Public Class EinstellungenTests
         End Try
     End Sub
 
-    ' Job 15: different passwords are refused and cleared, equal ones are stored in Einstellungen.login; after a restart
+    ' Different passwords are refused and cleared, equal ones are stored in Einstellungen.login; after a restart
     ' with login required, only both values log in, and logging out clears them.
     <Fact>
     Public Sub PasswortSpeichernUndAnmeldenAbmelden()

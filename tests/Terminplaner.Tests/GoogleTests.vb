@@ -3,7 +3,7 @@ Imports Google.Apis.Calendar.v3.Data
 Imports Termin_und_Aufgabenplaner
 Imports Xunit
 
-' Job 16: Google Calendar through frmGoogle, Google_Verbindung, Google_Teilnehmer_anlegen and GoogleSync, with the
+' Google Calendar through frmGoogle, Google_Verbindung, Google_Teilnehmer_anlegen and GoogleSync, with the
 ' Calendar stand-in; the sign-in is passed with a token in the auth library's FileDataStore (XDG_DATA_HOME in Ordner).
 Public Class GoogleTests
 

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Intro_modul
 Imports Xunit
 
-' Job 1 (the splash) and job 2 (the licence screen) through meldLaden.
+' The splash and the licence screen through meldLaden.
 Public Class IntromodulTests
     <Fact>
     Public Sub OhneSeriennummerZeigtDemoUndWeiterDemoStartetLaden()

@@ -4,7 +4,7 @@ Imports Termin_und_Aufgabenplaner.TerminplanerDataSetTableAdapters
 Imports Xunit
 Imports Res = Termin_und_Aufgabenplaner.My.Resources
 
-' Job 22: the sync timer (Prüfer): the countdown, and behind the licence its tick (run at once by a short interval).
+' The sync timer (Prüfer): the countdown, and behind the licence its tick (run at once by a short interval).
 Public Class PrueferTests
 
     Private Shared Function Sekunden(haupt As MDIForm) As Integer

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Termin_und_Aufgabenplaner
 Imports Xunit
 
-' Job 1: the start as "Terminplaner.exe Datei.ri11" runs it, and the missing-database branch.
+' The start as "Terminplaner.exe Datei.ri11" runs it, and the missing-database branch.
 Public Class StartTests
     <Fact>
     Public Sub WeiterDemoLaedtDieDatenbankUndZeigtDasHauptfenster()

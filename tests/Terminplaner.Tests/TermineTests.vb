@@ -2,7 +2,7 @@ Imports DevExpress.XtraScheduler
 Imports Termin_und_Aufgabenplaner
 Imports Xunit
 
-' Job 3: appointments through SchedulerControl1 → EditAppointmentFormShowing → OutlookAppointmentForm, the delete
+' Appointments through SchedulerControl1 → EditAppointmentFormShowing → OutlookAppointmentForm, the delete
 ' question and login gates of AppointmentDeleting, the "done" menu item, display text and images.
 Public Class TermineTests
 
@@ -149,7 +149,7 @@ Public Class TermineTests
         End Try
     End Sub
 
-    ' Job 3: an occurrence changed on its own and then deleted becomes a deleted occurrence of its series; its day stays free.
+    ' An occurrence changed on its own and then deleted becomes a deleted occurrence of its series; its day stays free.
     <Fact>
     Public Sub GeaenderterSerienterminWirdBeimLoeschenZumGeloeschtenTerminDerSerie()
         Dim datei = Kopie()
@@ -237,7 +237,7 @@ Public Class TermineTests
         End Try
     End Sub
 
-    ' Job 17: "Termine suchen" shows the search grid; its selected rows select their appointments in the scheduler; the find
+    ' "Termine suchen" shows the search grid; its selected rows select their appointments in the scheduler; the find
     ' box keeps the grid's rows holding the typed text, the scheduler's stay; deleting the selected appointment removes its row.
     <Fact>
     Public Sub SuchgitterWaehltDieTermineImKalenderAus()

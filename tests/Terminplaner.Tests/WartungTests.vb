@@ -6,7 +6,7 @@ Imports Termin_und_Aufgabenplaner
 Imports Termin_und_Aufgabenplaner.TerminplanerDataSetTableAdapters
 Imports Xunit
 
-' Job 24 (repair: the damaged database, the faulty recurrences of Bilder_anzeigen) and job 23 (the update form).
+' The repair (the damaged database, the faulty recurrences of Bilder_anzeigen) and the update form.
 ' An exception that leaves an event handler goes to Application.ThreadException (without a handler Mono ends the
 ' test host's forms), so the tests that reach one catch it there.
 Public Class WartungTests
