@@ -93,8 +93,8 @@ Public Class frmSQL
             con1 = New MySqlConnection
             con1.ConnectionString = "server=" & ComboSQL.Text & "; User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & "; Database=" & ComboDatenbank.Text & ";"
 
-            con1.Open()
             Try
+            con1.Open()
             DS = New DataSet()
 
             SQL1 = "select * from `" & ComboAdressen.Text.Replace("`", "``") & "`;"
@@ -104,6 +104,9 @@ Public Class frmSQL
             DataAdapter1.SelectCommand = Command1
             DataAdapter1.Fill(DS)
 
+            Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString)
+            Exit Sub
             Finally
             con1.Close()
             End Try
@@ -115,8 +118,14 @@ Public Class frmSQL
             Dim CN1 = cn
             dataadapter = New OleDb.OleDbDataAdapter("select * from [" & ComboAdressen.Text.Replace("]", "]]") & "]", CN1)
             DS = New DataSet()
+            Try
             dataadapter.Fill(DS)
+            Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString)
+            Exit Sub
+            Finally
             CN1.Close()
+            End Try
         End If
 
 
@@ -279,6 +288,7 @@ Public Class frmSQL
             Dim con1 As New MySqlConnection
 
             con1.ConnectionString = "server=" & ComboSQL.Text & "; User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & "; Database=" & ComboDatenbank.Text & ";"
+            Try
             con1.Open()
 
             sql1 = "SELECT DISTINCT TABLE_NAME FROM INFORMATION_SCHEMA.COLUMNS WHERE  TABLE_SCHEMA=@schema;"
@@ -291,7 +301,11 @@ Public Class frmSQL
             ComboAdressen.DataSource = datatable1
             ComboAdressen.DisplayMember = "TABLE_NAME"
 
+            Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString)
+            Finally
             con1.Close()
+            End Try
 
 
 
@@ -300,6 +314,7 @@ Public Class frmSQL
 
             cn = New OleDb.OleDbConnection
             cn.ConnectionString = "Provider=SQLOLEDB;Data Source=" & ComboSQL.Text & ";User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & ";Initial Catalog=" & ComboDatenbank.Text
+            Try
             cn.Open()
 
             Dim dt As DataTable
@@ -313,7 +328,11 @@ Public Class frmSQL
                 ComboAdressen.Items.Add(dt.Rows(i).Item("TABLE_NAME").ToString)
             Next
 
+            Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString)
+            Finally
             cn.Close()
+            End Try
         End If
 
     End Sub
