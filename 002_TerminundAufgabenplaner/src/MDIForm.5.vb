@@ -20,16 +20,16 @@ Partial Public Class MDIForm
             If getDatenpfad(appData + "Teilnehmer_" + KalenderTitel + ".res") Then
                 Using reader As New ResourceReader(appData + "Teilnehmer_" + KalenderTitel + ".res")
 
-                Dim Eintrag As IDictionaryEnumerator = reader.GetEnumerator
-                While Eintrag.MoveNext
-                    Dim _Node As TreeListNode = TreeListTeilnehmer.FindNodeByFieldValue("Person", Eintrag.Key)
-                    If _Node IsNot Nothing Then
-                        ' Entries whose name has no node are skipped. A checked node also makes
-                        ' the matching scheduler resource visible.
-                        _Node.Checked = CBool(Eintrag.Value)
-                        SchedulerDataStorage1.Resources.GetResourceById(CInt(_Node.GetValue("ID"))).Visible = _Node.Checked
-                    End If
-                End While
+                    Dim Eintrag As IDictionaryEnumerator = reader.GetEnumerator
+                    While Eintrag.MoveNext
+                        Dim _Node As TreeListNode = TreeListTeilnehmer.FindNodeByFieldValue("Person", Eintrag.Key)
+                        If _Node IsNot Nothing Then
+                            ' Entries whose name has no node are skipped. A checked node also makes
+                            ' the matching scheduler resource visible.
+                            _Node.Checked = CBool(Eintrag.Value)
+                            SchedulerDataStorage1.Resources.GetResourceById(CInt(_Node.GetValue("ID"))).Visible = _Node.Checked
+                        End If
+                    End While
                 End Using
             End If
         Catch ex As Exception
@@ -40,19 +40,19 @@ Partial Public Class MDIForm
         Try
             If getDatenpfad(appData + "Ansicht.res") Then
                 Using reader As New ResourceReader(appData + "Ansicht.res")
-                Dim Eintrag As IDictionaryEnumerator = reader.GetEnumerator
-                While Eintrag.MoveNext
-                    Select Case Eintrag.Key
-                        Case "Fenster"
-                            ' The saved value is either the enum Maximized or a Point whose X is
-                            ' the width and Y is the height, as written in FormClosing.
-                            If Eintrag.Value.ToString = "Maximized" Then
-                                Me.WindowState = FormWindowState.Maximized
-                            Else
-                                Me.Size = CType(Eintrag.Value, Point)
-                            End If
-                    End Select
-                End While
+                    Dim Eintrag As IDictionaryEnumerator = reader.GetEnumerator
+                    While Eintrag.MoveNext
+                        Select Case Eintrag.Key
+                            Case "Fenster"
+                                ' The saved value is either the enum Maximized or a Point whose X is
+                                ' the width and Y is the height, as written in FormClosing.
+                                If Eintrag.Value.ToString = "Maximized" Then
+                                    Me.WindowState = FormWindowState.Maximized
+                                Else
+                                    Me.Size = CType(Eintrag.Value, Point)
+                                End If
+                        End Select
+                    End While
                 End Using
             Else
                 ' Without a saved view the window opens in normal state.
@@ -216,24 +216,24 @@ Partial Public Class MDIForm
         Wartefenster.Label1.Text = "Einen Moment noch..., ich lege den Kalender bei Google an!"
         Wartefenster.Show()
         Try
-        Dim calendarList As IList(Of CalendarListEntry) = service.CalendarList.List().Execute().Items
-        Dim G_ID As String = String.Empty
+            Dim calendarList As IList(Of CalendarListEntry) = service.CalendarList.List().Execute().Items
+            Dim G_ID As String = String.Empty
 
-        For Each calendarListEntry As CalendarListEntry In calendarList
-            If calendarListEntry.Summary = _Name Then
-                G_ID = calendarListEntry.Id
+            For Each calendarListEntry As CalendarListEntry In calendarList
+                If calendarListEntry.Summary = _Name Then
+                    G_ID = calendarListEntry.Id
+                End If
+            Next
+            ' A calendar is created only when no calendar with this title exists, so repeated calls do
+            ' not add duplicates.
+            If G_ID = String.Empty Then
+
+                Dim _calendar As New Calendar
+                _calendar.Summary = _Name
+                _calendar.Location = "Teilnehmer"
+                _calendar.TimeZone = "Europe/Berlin"
+                Dim created As Calendar = service.Calendars.Insert(_calendar).Execute()
             End If
-        Next
-        ' A calendar is created only when no calendar with this title exists, so repeated calls do
-        ' not add duplicates.
-        If G_ID = String.Empty Then
-
-            Dim _calendar As New Calendar
-            _calendar.Summary = _Name
-            _calendar.Location = "Teilnehmer"
-            _calendar.TimeZone = "Europe/Berlin"
-            Dim created As Calendar = service.Calendars.Insert(_calendar).Execute()
-        End If
         Finally
             Wartefenster.Close()
         End Try

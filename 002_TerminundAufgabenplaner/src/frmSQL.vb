@@ -94,21 +94,21 @@ Public Class frmSQL
             con1.ConnectionString = "server=" & ComboSQL.Text & "; User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & "; Database=" & ComboDatenbank.Text & ";"
 
             Try
-            con1.Open()
-            DS = New DataSet()
+                con1.Open()
+                DS = New DataSet()
 
-            SQL1 = "select * from `" & ComboAdressen.Text.Replace("`", "``") & "`;"
-            Command1.Connection = con1
-            Command1.CommandText = SQL1
+                SQL1 = "select * from `" & ComboAdressen.Text.Replace("`", "``") & "`;"
+                Command1.Connection = con1
+                Command1.CommandText = SQL1
 
-            DataAdapter1.SelectCommand = Command1
-            DataAdapter1.Fill(DS)
+                DataAdapter1.SelectCommand = Command1
+                DataAdapter1.Fill(DS)
 
             Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
-            Exit Sub
+                MessageBox.Show(ex.Message.ToString)
+                Exit Sub
             Finally
-            con1.Close()
+                con1.Close()
             End Try
         Else
             If SQLJANEIN = True OrElse cn Is Nothing Then
@@ -119,12 +119,12 @@ Public Class frmSQL
             dataadapter = New OleDb.OleDbDataAdapter("select * from [" & ComboAdressen.Text.Replace("]", "]]") & "]", CN1)
             DS = New DataSet()
             Try
-            dataadapter.Fill(DS)
+                dataadapter.Fill(DS)
             Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
-            Exit Sub
+                MessageBox.Show(ex.Message.ToString)
+                Exit Sub
             Finally
-            CN1.Close()
+                CN1.Close()
             End Try
         End If
 
@@ -289,22 +289,22 @@ Public Class frmSQL
 
             con1.ConnectionString = "server=" & ComboSQL.Text & "; User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & "; Database=" & ComboDatenbank.Text & ";"
             Try
-            con1.Open()
+                con1.Open()
 
-            sql1 = "SELECT DISTINCT TABLE_NAME FROM INFORMATION_SCHEMA.COLUMNS WHERE  TABLE_SCHEMA=@schema;"
-            command1.Connection = con1
-            command1.CommandText = sql1
-            command1.Parameters.AddWithValue("@schema", ComboDatenbank.Text)
+                sql1 = "SELECT DISTINCT TABLE_NAME FROM INFORMATION_SCHEMA.COLUMNS WHERE  TABLE_SCHEMA=@schema;"
+                command1.Connection = con1
+                command1.CommandText = sql1
+                command1.Parameters.AddWithValue("@schema", ComboDatenbank.Text)
 
-            dataadapter1.SelectCommand = command1
-            dataadapter1.Fill(datatable1)
-            ComboAdressen.DataSource = datatable1
-            ComboAdressen.DisplayMember = "TABLE_NAME"
+                dataadapter1.SelectCommand = command1
+                dataadapter1.Fill(datatable1)
+                ComboAdressen.DataSource = datatable1
+                ComboAdressen.DisplayMember = "TABLE_NAME"
 
             Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+                MessageBox.Show(ex.Message.ToString)
             Finally
-            con1.Close()
+                con1.Close()
             End Try
 
 
@@ -315,23 +315,23 @@ Public Class frmSQL
             cn = New OleDb.OleDbConnection
             cn.ConnectionString = "Provider=SQLOLEDB;Data Source=" & ComboSQL.Text & ";User ID=" & UsernameTextBox.Text & ";Password=" & PasswordTextBox.Text & ";Initial Catalog=" & ComboDatenbank.Text
             Try
-            cn.Open()
+                cn.Open()
 
-            Dim dt As DataTable
+                Dim dt As DataTable
 
-            dt = cn.GetOleDbSchemaTable _
-                    (System.Data.OleDb.OleDbSchemaGuid.Tables, _
-                      New Object() {Nothing, Nothing, Nothing, "TABLE"})
+                dt = cn.GetOleDbSchemaTable _
+                        (System.Data.OleDb.OleDbSchemaGuid.Tables, _
+                          New Object() {Nothing, Nothing, Nothing, "TABLE"})
 
-            ComboAdressen.Items.Clear()
-            For i = 0 To dt.Rows.Count - 1
-                ComboAdressen.Items.Add(dt.Rows(i).Item("TABLE_NAME").ToString)
-            Next
+                ComboAdressen.Items.Clear()
+                For i = 0 To dt.Rows.Count - 1
+                    ComboAdressen.Items.Add(dt.Rows(i).Item("TABLE_NAME").ToString)
+                Next
 
             Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+                MessageBox.Show(ex.Message.ToString)
             Finally
-            cn.Close()
+                cn.Close()
             End Try
         End If
 
