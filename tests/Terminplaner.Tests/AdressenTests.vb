@@ -340,7 +340,7 @@ Public Class AdressenTests
         Eingeben(c, "OnDropDown", EventArgs.Empty)
     End Sub
 
-    ' FrmSQL with MySQL lists databases and tables, reads the table into 18 field combos and saves MySQLPfade.res;
+    ' frmSQL with MySQL lists databases and tables, reads the table into 18 field combos and saves MySQLPfade.res;
     ' the next start loads the addresses from MariaDB, hides add/delete/save and reloads with "Aktualisieren"; frmSQL opened again
     ' shows MySQL ticked. The password box shows "*" for each character.
     <Fact>
