@@ -198,6 +198,10 @@ Partial Public Class MDIForm
                 MsgBox(ex.Message.ToString)
             End If
         End Try
+        If Deklar.EinstellungenRow Is Nothing Then ' without the settings the form can't be set up: the start ends
+            Deklar.formschliessen = False
+            Me.Close() : Application.Exit() : Exit Sub
+        End If
         Aufbau_Termin_Form()
     End Sub
 
@@ -210,7 +214,7 @@ Partial Public Class MDIForm
         If File.Exists(alt) = True Then File.Delete(alt)
         File.Copy(Deklar.DatenbankPfad, defekt)
         File.Move(Deklar.DatenbankPfad, alt)
-        Dim command As String = Application.StartupPath & "\JETCOMP.exe -src:" & alt & " -dest:" & Pfad & "\" & Dateiname & " -v4 -L1 -y"
+        Dim command As String = """" & Application.StartupPath & "\JETCOMP.exe"" -src:""" & alt & """ -dest:""" & Pfad & "\" & Dateiname & """ -v4 -L1 -y"
         Shell(command, AppWinStyle.MinimizedFocus, True)
         File.Delete(alt)
         Dim msb As New Meldung()
@@ -535,7 +539,7 @@ Partial Public Class MDIForm
             Dim TerminID As String = _Text.Substring(StartPos + geI.Length + 1, 36)
             Return TerminID
         Else
-            Return 0
+            Return ""
 
         End If
     End Function

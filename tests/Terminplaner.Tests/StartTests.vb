@@ -31,4 +31,22 @@ Public Class StartTests
             Beenden(haupt)
         End Try
     End Sub
+
+    ' A database without its settings row ends the start instead of failing while the window is set up.
+    <Fact>
+    Public Sub OhneEinstellungenEndetDerStart()
+        Dim datei = Kopie(), ds As New TerminplanerDataSet
+        Dim ta = Adapter(Of TerminplanerDataSetTableAdapters.EinstellungenTableAdapter)(datei)
+        ta.Fill(ds.Einstellungen)
+        ds.Einstellungen.Rows(0).Delete()
+        ta.Update(ds.Einstellungen)
+        Deklar.EinstellungenRow = Nothing ' as at the program's start
+        Dim haupt = Starten(datei)
+        Try
+            Assert.Empty(Fehler)
+            Assert.True(haupt.IsDisposed OrElse Not haupt.Visible)
+        Finally
+            Beenden(haupt)
+        End Try
+    End Sub
 End Class

@@ -19,7 +19,9 @@ Public Class WartungTests
 
     <Fact>
     Public Sub DefekteDatenbankWirdBeiseiteKopiertUndRepariert()
-        Dim datei = Kopie()
+        Dim datei = Kopie(), ordner = Path.GetDirectoryName(datei) & " mit Leerzeichen" ' as under a user profile
+        Directory.Move(Path.GetDirectoryName(datei), ordner)
+        datei = Path.Combine(ordner, "Terminplaner.ri11")
         Dim ds As New TerminplanerDataSet
         For i = 1 To 60
             NeuerTermin(ds, "Termin " & i, Date.Today.AddHours(i))
@@ -41,7 +43,6 @@ Public Class WartungTests
             Assert.Equal("Datenbank Fehler: Ihre Datenbank ist defekt und muss repariert werden!", Meldungen(0))
             Assert.IsType(Of NotSupportedException)(fehler) ' Application.Restart: the test host has no entry assembly
             Assert.Equal("die Datenbank wurde repariert! Terminplaner wird neu gestartet!", Application.OpenForms.OfType(Of Meldung).Single().Label1.Text)
-            Dim ordner = Path.GetDirectoryName(datei)
             Assert.Equal(defekt, File.ReadAllBytes(Path.Combine(ordner, "Terminplaner_defekt.ri11")))
             Assert.False(File.Exists(Path.Combine(ordner, "Terminplaner_Temp.ri11")))
             Dim neu As New TerminplanerDataSet ' the repaired file reads: the appointments before the broken page are back
@@ -62,6 +63,7 @@ Public Class WartungTests
         Dim datei = Kopie()
         Dim ds As New TerminplanerDataSet
         Dim g1 = Guid.NewGuid(), g2 = Guid.NewGuid()
+        NeuerTermin(ds, "ohne Id", Date.Today.AddHours(7), art:=3).RecurrenceInfo = "<RecurrenceInfo Index=""0"" />" ' no series to look for
         Dim serie = NeuerTermin(ds, "Serie", Date.Today.AddHours(8), art:=1)
         serie.RecurrenceInfo = "<RecurrenceInfo Id=""" & g1.ToString() & """ Type=""0"" Range=""1"" OccurrenceCount=""5"" Periodicity=""1"" />"
         NeuerTermin(ds, "geändert", Date.Today.AddDays(1).AddHours(9), art:=3).RecurrenceInfo = "<RecurrenceInfo Id=""" & g1.ToString() & """ Index=""1"" />"
@@ -76,7 +78,7 @@ Public Class WartungTests
         Try
             Assert.Equal("Fehler in Termin-Datenbank: ", Meldungen(0).Substring(0, 28))
             Assert.True(haupt.Visible)
-            Assert.Equal(5, Adapter(Of TermineTableAdapter)(datei).Anzahl())
+            Assert.Equal(6, Adapter(Of TermineTableAdapter)(datei).Anzahl())
 
             Assert.Null(Assembly.GetEntryAssembly()) ' so Application.Restart throws here and restarts nothing
             Antworte(DialogResult.OK)
@@ -84,7 +86,7 @@ Public Class WartungTests
             Dim neu As New TerminplanerDataSet
             Adapter(Of TermineTableAdapter)(datei).Fill(neu.Termine)
             Dim arten = neu.Termine.Rows.Cast(Of TerminplanerDataSet.TermineRow).ToDictionary(Function(r) CStr(r("Betreff")), Function(r) r.EventType)
-            Assert.Equal(New Dictionary(Of String, Integer) From {{"Serie", 1}, {"geändert", 3}, {"gespeichertes Vorkommen", 3}, {"einzeln", 0}}, arten)
+            Assert.Equal(New Dictionary(Of String, Integer) From {{"ohne Id", 3}, {"Serie", 1}, {"geändert", 3}, {"gespeichertes Vorkommen", 3}, {"einzeln", 0}}, arten)
             Assert.False(Deklar.formschliessen)
         Finally
             Beenden(haupt)
