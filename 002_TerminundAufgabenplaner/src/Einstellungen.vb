@@ -330,7 +330,7 @@ Public Class Einstellungen
     Private Sub Button2_Click_1(sender As System.Object, e As System.EventArgs) Handles Button2.Click
 
         If Pass1.Text = Pass2.Text Then
-            _Passwort = Pass1.Text
+            _Passwort = PasswortHash(Pass1.Text)
             _Benutzer = TextBoxBenutzer.Text
             Dim Einstellungeninfo As EinstellungenInfo = CType(wandler.ByteArrayToObject(MDIForm.EinstellungenBindingSource(0)("alledaten")), EinstellungenInfo)
             Einstellungeninfo.Passwort = _Passwort

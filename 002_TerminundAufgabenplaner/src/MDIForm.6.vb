@@ -406,7 +406,7 @@ Partial Public Class MDIForm
     Private Sub BarButtonAnmelden_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonAnmelden.ItemClick
         ' Both user name and password must match. On a mismatch nothing changes and no message
         ' appears.
-        If _Passwort = TextPasswort.EditValue And _Benutzer = TextBenutzer.EditValue Then
+        If PasswortPasst(TextPasswort.EditValue, _Passwort) And _Benutzer = TextBenutzer.EditValue Then
             _ichbinAngemeldet = True
             BarNoAnmeldung.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
             BarAngemeldet.Visibility = DevExpress.XtraBars.BarItemVisibility.Always

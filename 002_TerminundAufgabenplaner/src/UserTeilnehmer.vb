@@ -39,6 +39,7 @@ Public Class UserTeilnehmer
         MDIForm.PersonenTableAdapter.Fill(MDIForm.TerminplanerDataSet.Personen)
         MDIForm.Personen_laden()
         Buttonspeichern.Visible = False
+        neuTeilnehmer = False
     End Sub
 
     Private Sub GridView1_SelectionChanged(sender As Object, e As DevExpress.Data.SelectionChangedEventArgs) Handles GridView1.SelectionChanged
@@ -67,8 +68,8 @@ Public Class UserTeilnehmer
 
     Private Sub txtName_LostFocus(sender As Object, e As EventArgs) Handles txtName.LostFocus
         ' The Google calendar is created under the name, so renaming an already synced person
-        ' turns syncing off.
-        If CheckBoxUserGoogle.Checked = True And neuTeilnehmer = False Then
+        ' (a name other than the saved one) turns syncing off.
+        If CheckBoxUserGoogle.Checked = True And neuTeilnehmer = False AndAlso txtName.Text <> PersonenBindingSource.Current.Row("Person", DataRowVersion.Original) Then
             MessageBox.Show("Achtung, wenn Sie in diesem Feld den Namen ändern," & Chr(13) & Chr(10) & "müssen Sie die Google-Synchronisierung abschalten!!", "ACHTUNG!!!!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             CheckBoxUserGoogle.Checked = False
         End If

@@ -1,7 +1,7 @@
 Public Class frmSicherheit
     Private Sub ButtonPasswort_Click(sender As Object, e As EventArgs) Handles ButtonPasswort.Click
         If Pass1.Text = Pass2.Text Then
-            _Passwort = Pass1.Text
+            _Passwort = PasswortHash(Pass1.Text)
             _Benutzer = TextBoxBenutzer.Text
             Dim einstellung As New EinstellungenInfo
             einstellung.Passwort = _Passwort

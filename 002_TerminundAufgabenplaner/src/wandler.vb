@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Runtime.Serialization.Formatters.Binary
 
 ''' <summary>
-''' Helpers shared by the forms: whether a file exists, and objects stored in binary database
-''' columns (Einstellungen.login holds a serialized EinstellungenInfo).
+''' Helpers shared by the forms: whether a file exists, objects stored in binary database
+''' columns (Einstellungen.login holds a serialized EinstellungenInfo), and the login password's hash.
 ''' </summary>
 Module wandler
 
@@ -17,6 +17,23 @@ Module wandler
             Dim bf As New BinaryFormatter()
             bf.Serialize(ms, obj)
             Return ms.ToArray()
+        End Using
+    End Function
+
+    ''' <summary>The login password as it is stored: "PBKDF2:" with a random salt and the salted hash (Base64), "" for none.</summary>
+    Public Function PasswortHash(ByVal passwort As String) As String
+        If passwort = "" Then Return ""
+        Using ableitung As New Security.Cryptography.Rfc2898DeriveBytes(passwort, 16, 100000, Security.Cryptography.HashAlgorithmName.SHA256)
+            Return "PBKDF2:" & Convert.ToBase64String(ableitung.Salt) & ":" & Convert.ToBase64String(ableitung.GetBytes(32))
+        End Using
+    End Function
+
+    ''' <summary>True when the entered password fits the stored one; one stored before hashing is compared as it stands.</summary>
+    Public Function PasswortPasst(ByVal eingabe As String, ByVal gespeichert As String) As Boolean
+        If gespeichert Is Nothing OrElse Not gespeichert.StartsWith("PBKDF2:") Then Return eingabe = gespeichert
+        Dim teile As String() = gespeichert.Split(":"c)
+        Using ableitung As New Security.Cryptography.Rfc2898DeriveBytes(If(eingabe, ""), Convert.FromBase64String(teile(1)), 100000, Security.Cryptography.HashAlgorithmName.SHA256)
+            Return Convert.ToBase64String(ableitung.GetBytes(32)) = teile(2)
         End Using
     End Function
 

@@ -104,6 +104,7 @@ Public Class EinstellungenTests
             ut.txtEmailAddress.SelectedIndex = 0
             ut.chkVisible.Checked = True
             ut.chkLocked.Checked = True
+            ut.CheckBoxUserGoogle.Checked = True
             ' a click on the colour box opens the colour dialog: the red field of its palette, OK
             Antworten.Enqueue(Function(f)
                                   Dim palette = f.Controls.Cast(Of Control)().Single(Function(k) k.GetType().Name = "BaseColorControl")
@@ -138,6 +139,12 @@ Public Class EinstellungenTests
             Assert.NotNull(haupt.TreeListTeilnehmer.FindNodeByFieldValue("Person", "Anna"))
             Dim r = haupt.SchedulerDataStorage1.Resources.GetResourceById(p.ID)
             Assert.Equal("Anna", r.Caption)
+            ' synced: tabbing through the unchanged name keeps the sync; a rename turns it off with a warning
+            ut.txtName.Focus() : ut.TextFarbe.Focus()
+            Assert.True(ut.CheckBoxUserGoogle.Checked)
+            ut.txtName.Focus() : ut.txtName.EditValue = "Anna B" : ut.TextFarbe.Focus()
+            Assert.False(ut.CheckBoxUserGoogle.Checked)
+            Assert.Single(Meldungen, Function(m) m.StartsWith("ACHTUNG!!!!: Achtung, wenn Sie in diesem Feld den Namen"))
             ut.ButtonneuenTeilnehmer.PerformClick()
             Assert.Null(ut.PictureEdit1.Image) ' the next one starts without Anna's picture
         Finally
@@ -265,7 +272,7 @@ Public Class EinstellungenTests
         End Try
     End Sub
 
-    ' Different passwords are refused and cleared, equal ones are stored in Einstellungen.login; after a restart
+    ' Different passwords are refused and cleared, equal ones are stored hashed in Einstellungen.login; after a restart
     ' with login required, only both values log in, and logging out clears them.
     <Fact>
     Public Sub PasswortSpeichernUndAnmeldenAbmelden()
@@ -290,7 +297,9 @@ Public Class EinstellungenTests
             Assert.True(geleert)
             Assert.Equal({Termin_und_Aufgabenplaner.My.Resources.Pass4, Termin_und_Aufgabenplaner.My.Resources.Pass2}, Meldungen.Skip(1).ToArray())
             Dim info = CType(wandler.ByteArrayToObject(Deklar.EinstellungenRow.login), EinstellungenInfo)
-            Assert.Equal({"max", "geheim"}, {info.Benutzer, info.Passwort})
+            Assert.Equal("max", info.Benutzer)
+            Assert.StartsWith("PBKDF2:", info.Passwort) ' stored as a salted hash, not as typed
+            Assert.DoesNotContain("geheim", Text.Encoding.UTF8.GetString(Deklar.EinstellungenRow.login))
             Assert.True(info.Anmeldung)
         Finally
             Beenden(haupt)
