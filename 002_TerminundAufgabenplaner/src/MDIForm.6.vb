@@ -23,7 +23,7 @@ Partial Public Class MDIForm
             nodeMaster2.CheckState = CheckState.Checked
             nodeMaster2.ChildrenCheckBoxStyle = DevExpress.XtraTreeList.NodeCheckBoxStyle.Check
             For Each drDetail As TerminplanerDataSet.PersonenRow In Me.TerminplanerDataSet.Personen.Rows
-                If drDetail.sichtbar Then
+                If drDetail.sichtbar And Not drDetail.IsNull("Kategorie") Then ' a person saved without a group has no node
                     If drDetail.Kategorie = drmaster2.ID Then
                         Dim neuerunterKnoten As TreeListNode = TreeListTeilnehmer.AppendNode(New Object() {drDetail.Person, drDetail.ID, i}, nodeMaster2)
                         neuerunterKnoten.CheckState = CheckState.Checked

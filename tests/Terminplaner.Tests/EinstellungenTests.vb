@@ -147,6 +147,10 @@ Public Class EinstellungenTests
             Assert.Single(Meldungen, Function(m) m.StartsWith("ACHTUNG!!!!: Achtung, wenn Sie in diesem Feld den Namen"))
             ut.ButtonneuenTeilnehmer.PerformClick()
             Assert.Null(ut.PictureEdit1.Image) ' the next one starts without Anna's picture
+            ut.txtName.EditValue = "Cora" ' saved without a group: the tree is built again, without her
+            ut.Buttonspeichern.PerformClick()
+            Assert.Equal(2, haupt.TerminplanerDataSet.Personen.Rows.Count)
+            Assert.Null(haupt.TreeListTeilnehmer.FindNodeByFieldValue("Person", "Cora"))
         Finally
             Beenden(haupt)
         End Try
